@@ -1,0 +1,71 @@
+Public Class BlinkingNoticePanel
+    Public Sub New()
+        InitializeComponent()
+        RefreshCaptions()
+    End Sub
+    Public Sub RefreshCaptions()
+        LabelControl1.Text = Localizator.[Shared].Translate("Mask:", 1879, New Object() {})
+        CheckEdit1.Properties.Caption = Localizator.[Shared].Translate("Note the settings below will apply only for relative path", 1092, New Object() {})
+    End Sub
+    Public Sub SetCheckText(ByVal cap As String)
+        CheckEdit1.Text = cap
+    End Sub
+    Public Sub SetDescriptionText(ByVal descriptionText As String)
+        LabelControl1.Text = descriptionText
+    End Sub
+    Public Property Checked() As Boolean
+        Get
+            Return CheckEdit1.Checked
+        End Get
+        Set(ByVal Value As Boolean)
+            CheckEdit1.Checked = Value
+        End Set
+    End Property
+    Private isBlinking As Boolean
+    Public Sub StartBlinking()
+        Dim blinkThread As New Threading.Thread(AddressOf BlinkEffect)
+        isBlinking = True
+        blinkThread.Start()
+    End Sub
+    Public Sub StopBlinking()
+        isBlinking = False
+    End Sub
+    Public Sub SetLinkText(ByVal txt As String)
+        LinkLabel1.Text = txt
+    End Sub
+    Public Sub SetLinkEnabled(ByVal val As Boolean)
+        LinkLabel1.Enabled = val
+    End Sub
+    Private Sub BlinkEffect()
+        While isBlinking
+            RedControl()
+            Threading.Thread.Sleep(500)
+            NormalControl()
+            Threading.Thread.Sleep(500)
+        End While
+    End Sub
+    Private Sub NormalControl()
+        Me.Invoke(New MethodInvoker(AddressOf NormalControlRaw))
+    End Sub
+    Private Sub RedControl()
+        Me.Invoke(New MethodInvoker(AddressOf RedControlRaw))
+    End Sub
+    Public Event LinkActivated As EventHandler
+
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        OnLinkActivated()
+    End Sub
+
+    Private Sub OnLinkActivated()
+        RaiseEvent LinkActivated(Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub NormalControlRaw()
+        GroupControl1.Text = ""
+    End Sub
+
+    Private Sub RedControlRaw()
+        GroupControl1.Text = Localizator.[Shared].Translate("Enter mask and press Enter to search", 1878, New Object() {})
+    End Sub
+
+End Class

@@ -1,0 +1,188 @@
+Public Class ChartControl
+  Private Const MaxScale As Integer = 120
+  Private Const ColumnSpacing As Integer = 100 ' Px
+  Private Const UpdateInterval As Integer = 10
+  Private m_digitalNumbers As Image
+  Private m_panelWidth As Integer
+  Private m_panelHeight As Integer
+
+  Private m_dataSource As ChartSource
+
+  Private m_maxKey As Single
+
+
+#Region "User defined functions"
+
+  Public Sub SetData(ByVal source As ChartSource)
+    Me.m_dataSource = source
+
+    Me.Invalidate()
+  End Sub
+#End Region
+
+#Region "Drawing procedure"
+  Private Sub ChartControl_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    If Me.DesignMode Then Return
+
+    If Me.m_digitalNumbers Is Nothing Then
+      Me.m_digitalNumbers = ImageLoader.Load("")
+      Me.m_panelWidth = Me.m_digitalNumbers.Width
+      Me.m_panelHeight = Me.m_digitalNumbers.Height
+    End If
+
+    If Me.m_dataSource Is Nothing Then Return
+
+    Dim screenFont As New System.Drawing.Font(FontFamily.GenericSansSerif, 7)
+
+    Dim g As Graphics = e.Graphics
+    Dim showFahrenheit As Boolean = SettingsStore.GetValue(Of Boolean)("", False)
+
+
+    For n As Integer = 0 To Me.m_dataSource.GetDisks().Length - 1
+      Dim locE As New Point(30 + ColumnSpacing * n, 40)
+      Dim threshold As Integer = Me.m_dataSource.GetThreshold()
+      Dim activity As Single = Me.m_dataSource.GetDisks()(n).GetActivity()
+
+      ' Round the scale up to the next multiple of 500
+      If Me.m_maxKey < activity OrElse Me.m_maxKey = 0 Then
+        Me.m_maxKey = activity - activity Mod 500.0F + 500.0F
+      End If
+
+      g.DrawImage(Me.m_digitalNumbers, locE)
+
+
+      ' Draw txt
+
+      Dim brushFG As Brush = New SolidBrush(Color.Black)
+      Dim brushGrFG As Brush = New SolidBrush(Color.Gray)
+      Dim brushGrFG2 As Brush = New SolidBrush(Color.Gray)
+      Dim valueFont As New System.Drawing.Font(Me.Font, FontStyle.Bold)
+
+      g.DrawString(Localizator.[Shared].Translate("", 1385) & "" & (n + 1), valueFont, brushFG, locE.X, locE.Y - 35)
+
+      Dim sLine As String = activity & ""
+
+      If Not (Me.m_dataSource.GetDisks()(n).GetTemperature() Is Nothing) Then   ' There is data
+        Dim currentText As String
+        If showFahrenheit Then
+          currentText = ToFahrenheit(Me.m_dataSource.GetDisks()(n).GetTemperature().GetCurrent()) & ""
+        Else
+          currentText = CInt(Fix(Me.m_dataSource.GetDisks()(n).GetTemperature().GetCurrent())) & ""
+        End If
+        sLine = sLine & "" & currentText
+      End If
+
+      Dim width As Integer = TextMeasure.MeasureWidth(screenFont, sLine)
+      ' Draw key avg
+      g.DrawString(sLine, screenFont, brushFG, locE.X + 20 - width \ 2, locE.Y - 23)
+
+
+      ' Draw activity scale
+      Dim lineStep As Integer = Me.m_panelHeight \ 5
+      For i As Integer = 0 To 5
+        Dim keyValue As Single = i * Me.m_maxKey / 5.0F
+        Dim keyText As String = keyValue.ToString()
+
+        If i = 0 Then
+          keyText += Localizator.[Shared].Translate("", 1386)
+        End If
+
+        Dim keyWidth As Integer = TextMeasure.MeasureWidth(screenFont, keyText)
+        g.DrawString(keyText, screenFont, brushGrFG, locE.X - keyWidth, Me.m_panelHeight + locE.Y - lineStep * i - 5)
+      Next
+
+      ' Draw threshold
+      If threshold <= Me.m_maxKey Then
+        Dim thresholdPoint As Single = locE.Y + Me.m_panelHeight - threshold * Me.m_panelHeight / Me.m_maxKey
+        g.DrawLine(New Pen(Color.Black, 1), locE.X + 7, thresholdPoint, locE.X + Me.m_panelWidth \ 2, thresholdPoint)
+      End If
+
+      ' Draw temperature scale
+      lineStep = Me.m_panelHeight \ 6
+      For j As Integer = 0 To 6
+        Dim degrees As Integer = j * 120 \ 6
+        Dim degreeText As String
+
+        If showFahrenheit Then
+          degreeText = ToFahrenheit(CSng(degrees)).ToString()
+        Else
+          degreeText = degrees.ToString()
+        End If
+
+        If j = 0 Then
+          If showFahrenheit Then
+            degreeText = degreeText & ""
+          Else
+            degreeText = degreeText & ""
+          End If
+        End If
+
+        g.DrawString(degreeText, screenFont, brushGrFG2, locE.X + Me.m_panelWidth + 7, Me.m_panelHeight + locE.Y - lineStep * j - 5)
+      Next
+
+      ' Draw activity bar
+      Dim barTop As Single = Fix(locE.Y + Me.m_panelHeight - activity * Me.m_panelHeight / Me.m_maxKey)
+      Dim barX As Integer = locE.X + Me.m_panelWidth \ 2 + 2
+      g.DrawLine(New Pen(Color.Black, 6), barX, locE.Y + Me.m_panelHeight, barX, barTop)
+
+      If Not (Me.m_dataSource.GetDisks()(n).GetTemperature() Is Nothing) Then   ' There is data
+        Dim currentTemp As Single = Me.m_dataSource.GetDisks()(n).GetTemperature().GetCurrent()
+        Dim currentPoint As Single
+        Dim valueE As Single
+
+        ' Draw maximum
+        currentPoint = locE.Y + Me.m_panelHeight - Me.m_dataSource.GetDisks()(n).GetTemperature().GetMaximum() * Me.m_panelHeight / 120.0F
+        g.DrawLine(New Pen(Color.Red, 1), locE.X + Me.m_panelWidth \ 2 + 5, currentPoint, locE.X + Me.m_panelWidth - 4, currentPoint)
+
+        If showFahrenheit Then
+          valueE = ToFahrenheit(Me.m_dataSource.GetDisks()(n).GetTemperature().GetMaximum())
+        Else
+          valueE = Me.m_dataSource.GetDisks()(n).GetTemperature().GetMaximum()
+        End If
+        g.DrawString(valueE.ToString(), screenFont, New SolidBrush(Color.Red), locE.X + Me.m_panelWidth - 4, currentPoint - 12)
+
+        ' Draw minimum
+        currentPoint = locE.Y + Me.m_panelHeight - Me.m_dataSource.GetDisks()(n).GetTemperature().GetMinimum() * Me.m_panelHeight / 120.0F
+        g.DrawLine(New Pen(Color.Green, 1), locE.X + Me.m_panelWidth \ 2 + 5, currentPoint, locE.X + Me.m_panelWidth - 4, currentPoint)
+
+        If showFahrenheit Then
+          valueE = ToFahrenheit(Me.m_dataSource.GetDisks()(n).GetTemperature().GetMinimum())
+        Else
+          valueE = Me.m_dataSource.GetDisks()(n).GetTemperature().GetMinimum()
+        End If
+        g.DrawString(valueE.ToString(), screenFont, New SolidBrush(Color.Green), locE.X + Me.m_panelWidth - 4, currentPoint)
+
+        ' Draw current value
+        Dim barValue As Single
+        If currentTemp <= 120.0F Then
+          barValue = currentTemp
+        Else
+          barValue = 120.0F
+        End If
+
+        currentPoint = Fix(locE.Y + Me.m_panelHeight - barValue * Me.m_panelHeight / 120.0F)
+        barX = locE.X + Me.m_panelWidth \ 2 + 4
+        g.DrawLine(New Pen(Color.Red, 2), barX, locE.Y + Me.m_panelHeight, barX, currentPoint)
+      End If
+    Next n
+  End Sub
+
+  ' From Celsiys to Fahrenheit
+  Private Shared Function ToFahrenheit(ByVal celsius As Single) As Integer
+    Return CInt(Fix((celsius * 9.0 / 5.0) + 32.0))
+  End Function
+#End Region
+
+#Region "Constructors"
+  Public Sub New()
+    InitializeComponent()
+  End Sub
+
+  Private Sub ChartControl_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Click
+    Dim f As New AboutForm2()
+    f.ShowDialog()
+  End Sub
+
+#End Region
+
+End Class

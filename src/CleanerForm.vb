@@ -1,0 +1,75 @@
+Imports Localizator
+Imports RecentCleaner
+
+Public Class CleanerForm
+
+    Public Sub New()
+        InitializeComponent()
+
+        Me.RealPlayerButton.SetLauncher(New CleanRealPlayerFileMenu)
+        Me.RecentDocumentsButton.SetLauncher(New CleanRecentDocumentList)
+        Me.TempFileMenuButton.SetLauncher(New CleanTempFileMenu)
+        Me.WinZipFileMenuButton.SetLauncher(New CleanWinZipFileMenu)
+        Me.RecycleBinButton.SetLauncher(New CleanRecycleBin)
+        Me.DAFileMenuButton.SetLauncher(New CleanDAFileMenu)
+        Me.IEWebAddressesButton.SetLauncher(New CleanIEWebAddresses)
+        Me.MPFileMenuButton.SetLauncher(New CleanMPFileMenu)
+        Me.RunMenuItemsButton.SetLauncher(New CleanRunMenuItems)
+        Me.WinZipSendToButton.SetLauncher(New CleanWinZipSendTo)
+        Me.WordPadFileMenuButton.SetLauncher(New CleanWordPadFileMenu)
+        Me.CleanAllButton.SetLauncher(New LauncherGroup(Me.RealPlayerButton, Me.RecentDocumentsButton, Me.TempFileMenuButton, Me.WinZipFileMenuButton, Me.RecycleBinButton, Me.DAFileMenuButton, Me.IEWebAddressesButton, Me.MPFileMenuButton, Me.RunMenuItemsButton, Me.WinZipSendToButton, Me.WordPadFileMenuButton))
+
+        Me.RealPlayerButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.RecentDocumentsButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.TempFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.WinZipFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.RecycleBinButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.DAFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.IEWebAddressesButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.MPFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.RunMenuItemsButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.WinZipSendToButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.WordPadFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
+
+        Me.RefreshTitle2()
+    End Sub
+
+    Public Sub RefreshTitle2()
+        Const titleKey As Integer = 19
+        Me.TitleLabel.Text = [Shared].Translate([Shared].Translate(DecryptString("", titleKey), 1118, New Object() {}), 1118, New Object() {})
+        Me.Title = [Shared].Translate([Shared].Translate(DecryptString("", titleKey), 1118, New Object() {}), 1118, New Object() {})
+    End Sub
+
+End Class
+
+Friend Class LauncherGroup
+    Implements Interfaces.IProgramsLauncher
+    Private totalgroup As LauncherButton()
+
+    Public Sub New(ByVal ParamArray buttons As LauncherButton())
+        Me.totalgroup = buttons
+    End Sub
+
+    Private ReadOnly Property Name() As String Implements Interfaces.IProgramsLauncher.Name
+        Get
+            Const nameKey As Integer = 12
+            Return [Shared].Translate(DecryptString("", nameKey), 1358, New Object() {})
+        End Get
+    End Property
+
+    Public Sub Launch() Implements Interfaces.IProgramsLauncher.Launch
+        Const messageKey As Integer = 15
+        For Each GroupUI As LauncherButton In Me.totalgroup
+            GroupUI.GetLauncher().Launch()
+            Application.DoEvents()
+        Next
+        Notifier.c([Shared].Translate(DecryptString("", messageKey), 1848, New Object() {}))
+    End Sub
+
+    Private ReadOnly Property Description() As String Implements Interfaces.IProgramsLauncher.Description
+        Get
+            Const descriptionKey As Integer = 3
+            Return [Shared].Translate(DecryptString("", descriptionKey), 1849, New Object() {})
+        End Get
+    End Property
+End Class

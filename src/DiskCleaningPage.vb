@@ -1,0 +1,299 @@
+Imports DevExpress.XtraEditors
+
+''' <summary>
+''' Contains clean up routines. 
+''' </summary>
+Partial Public Class DiskCleaningPage
+	Inherits CheckableListBase(Of FileEntry)
+
+	Public Const LastDiskCleaningKey As String = "LastDiskCleaning"
+
+#Region " Fields "
+
+	Private cleanupItems As List(Of CleanupItem(Of FileEntry))
+	Private summaryPanels() As SummaryPanel
+	Private sources() As CleanupSource
+	Public CleanupCount As Int32
+	Private sortAscending As Boolean
+	Private sortColumn As Int32 = -1
+
+#End Region
+
+	Public Sub New()
+		InitializeComponent()
+
+		Me.launcherButton.LookAndFeel.SkinName = AppTheme.ai
+		Me.startButton.LookAndFeel.SkinName = AppTheme.ai
+		Me.optionsButton.LookAndFeel.SkinName = AppTheme.ai
+		Me.clearButton.LookAndFeel.SkinName = AppTheme.ai
+
+		AddHandler optionsButton.Click, AddressOf optionsButton_Click
+
+		AddHandler Me.HandleCreated, AddressOf Me.DiskCleaningPage_HandleCreated
+
+		Me.ApplyTheme()
+
+		Me.ApplyLocalizedText()
+	End Sub
+
+#Region " Methods "
+
+#Region " Localization Functions "
+
+	Public Sub ApplyLocalizedText()
+		Me.TitleLabel.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 0), 1092), 1092)
+
+		Me.startButton.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1297)
+		Me.optionsButton.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1298)
+		Me.clearButton.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1299)
+
+		Me.fileNameColumn.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1251)
+		Me.fileSizeColumn.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1300)
+		Me.fileDetailColumn.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1301)
+
+		Me.filePathColumn.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1302)
+		Me.filesLabel.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1236)
+
+		Me.toggleColumn.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1291)
+		Me.sourceNameColumn.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1129)
+		Me.countColumn.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1303)
+		Me.detailColumn.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1304)
+		Me.progressColumn.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1305)
+		Me.freedColumn.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1306)
+		Me.secondaryColumn.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1307)
+		Me.primaryColumn.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1308)
+		Me.launcherButton.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1309)
+
+		Me.Title = Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 0), 1092), 1092)
+	End Sub
+
+#End Region
+
+#Region " Themes Util Methods "
+
+	Private Sub ApplyTheme()
+		Me.clearButton.Appearance.Options.UseForeColor = True
+		Me.clearButton.LookAndFeel.UseDefaultLookAndFeel = False
+		Me.clearButton.Appearance.ForeColor = AppTheme.aj
+
+		Me.startButton.Appearance.Options.UseForeColor = True
+		Me.startButton.LookAndFeel.UseDefaultLookAndFeel = False
+		Me.startButton.Appearance.ForeColor = AppTheme.aj
+	End Sub
+
+#End Region
+
+	Private Shared Sub optionsButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+		Dim optionsForm As CleanupOptionsForm = New CleanupOptionsForm()
+
+		optionsForm.ShowDialog()
+	End Sub
+
+	Private Sub DiskCleaningPage_HandleCreated(ByVal sender As Object, ByVal e As System.EventArgs)
+		Me.sources = CleanupSource.a()
+
+		Me.FillSourceList()
+
+		cleanupItems = New List(Of CleanupItem(Of FileEntry))
+
+		Dim row As Int32 = 0
+
+		For Each panel As SummaryPanel In Me.summaryPanels
+			If panel.Model Is Nothing Then Continue For
+
+			Dim sourceItem As CleanupItem(Of FileEntry) = New CleanupItem(Of FileEntry)(panel.OptionToggle, panel.SecondaryButton, panel.DetailLabel, New ItemListSource(panel.Model.d()), panel.PrimaryButton, AppTheme.c())
+
+			sourceItem.i = panel
+
+			Me.cleanupItems.Add(sourceItem)
+			Me.sourceListView.a(sourceItem.c, 4, row)
+
+			row += 1
+		Next
+
+		Me.InitializeControls()
+
+		For Each sourceItem As CleanupItem(Of FileEntry) In Me.cleanupItems
+			sourceItem.b(New EventHandler(Of FileEntry)(AddressOf Me.OnTitleMouseDown))
+		Next
+	End Sub
+
+	Private Sub FillSourceList()
+		Me.sourceListView.BackColor = AppTheme.af
+		Me.sourceListView.ForeColor = AppTheme.aj
+
+		Me.sourceListView.Items.Clear()
+		Dim rows(Me.sources.Length - 1) As ListViewItem
+		Me.summaryPanels = New SummaryPanel(Me.sources.Length - 1) {}
+
+		Dim index As Int32 = 0
+
+		For index = 0 To Me.sources.Length - 1
+			Me.summaryPanels(index) = New SummaryPanel(Me.sources(index))
+			rows(index) = New ListViewItem(New String() {"", Me.sources(index).e(), Me.sources(index).f() & Module1.DecryptString("", 0), "", "", "", "", ""})
+		Next
+
+		Me.sourceListView.Items.AddRange(rows)
+
+		For index = 0 To Me.sources.Length - 1
+			Me.sourceListView.a(Me.summaryPanels(index).OptionToggle, 0, index)
+			Me.sourceListView.a(Me.summaryPanels(index).DetailLabel, 3, index)
+			Me.sourceListView.a(Me.summaryPanels(index).FooterLabel, 5, index)
+			Me.sourceListView.a(Me.summaryPanels(index).SecondaryButton, 6, index)
+			Me.sourceListView.a(Me.summaryPanels(index).PrimaryButton, 7, index)
+		Next
+	End Sub
+
+	Protected Overrides Function GetEntries() As List(Of CleanupItem(Of FileEntry))
+		Return Me.cleanupItems
+	End Function
+
+	Protected Overrides Function GetGroupName() As String
+		Return Module1.DecryptString("", 14)
+	End Function
+
+	Protected Overrides Function CreateClearButton() As SimpleButton
+		Return Me.clearButton
+	End Function
+
+	Protected Overrides Function CreateRunButton() As SimpleButton
+		Return Me.startButton
+	End Function
+
+	Protected Overrides Function GetKeys() As String()
+		Return New String() {Module1.DecryptString("", 12)}
+	End Function
+
+	Protected Overrides Sub BeginRun()
+		AppLog.b(Module1.DecryptString("", 18))
+		MyBase.BeginRun()
+	End Sub
+
+	Protected Overrides Function IsAutoRunEnabled() As Boolean
+		Return True
+	End Function
+
+	Protected Overrides Sub OnTitleMouseDown(ByVal sender As Object, ByVal item As FileEntry)
+		If Me.InvokeRequired Then
+			Dim invoker As MethodInvoker = Sub() Me.OnTitleMouseDown(sender, item)
+
+			Me.Invoke(invoker)
+		Else
+			SyncLock (Me.fileListView)
+				Dim sourceItem As CleanupItem(Of FileEntry) = DirectCast(sender, CleanupItem(Of FileEntry))
+
+				Dim panel As SummaryPanel = DirectCast(sourceItem.i, SummaryPanel)
+
+				Dim total As Int64 = 0
+
+				For Each entry As FileEntry In sourceItem.e
+					total += entry.c
+				Next
+
+				panel.FooterLabel.Text = FormatNumber((total / (1024 * 1024)), 2, TriState.True, TriState.UseDefault)
+			End SyncLock
+
+			MyBase.OnTitleMouseDown(sender, item)
+		End If
+	End Sub
+
+	Protected Overrides Function set_HoverTextColor(ByVal entry As FileEntry) As ListViewItem
+		Dim size As String = FormatNumber((entry.c \ 1024), 2, TriState.True, TriState.UseDefault)
+		Dim lvi As ListViewItem = New ListViewItem(New String() {"", entry.f(), size, entry.d, entry.a})
+
+		lvi.ToolTipText = entry.a()
+		lvi.Tag = entry
+		lvi.Checked = CType(entry, Interfaces.IBooleanTweaker).Value
+		lvi.Name = Me.set_DefaultTextColor(entry)
+
+		Return lvi
+	End Function
+
+	Protected Overrides Sub OnLoadCompleted()
+		Me.RebuildItems()
+	End Sub
+
+	Private Sub fileListView_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+		Me.filePathColumn.Width = Me.fileListView.Width - Me.fileSizeColumn.Width - Me.fileDetailColumn.Width - Me.fileNameColumn.Width - Me.fileCheckColumn.Width - 30
+	End Sub
+
+	Private Sub sourceListView_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+		Me.detailColumn.Width = Me.sourceListView.Width - Me.toggleColumn.Width - Me.sourceNameColumn.Width - Me.countColumn.Width - Me.progressColumn.Width - Me.freedColumn.Width - Me.secondaryColumn.Width - Me.primaryColumn.Width - 30
+	End Sub
+
+	Protected Overrides Function CreateListView() As EntryListView
+		Return Me.fileListView
+	End Function
+
+	Protected Overrides Function GetResetButton() As LauncherButton
+		Return Me.launcherButton
+	End Function
+
+	Protected Overrides Function set_DefaultTextColor(ByVal entry As FileEntry) As String
+		Return entry.a
+	End Function
+
+	Private Sub fileListView_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs)
+		If Me.sortColumn = e.Column Then
+			Me.sortAscending = Not Me.sortAscending
+		End If
+
+		Me.sortColumn = e.Column
+
+		If e.Column = 2 Then
+			Me.fileListView.ListViewItemSorter = New NumericColumnComparer(e.Column, Me.sortAscending)
+		Else
+			Me.fileListView.ListViewItemSorter = New TextColumnComparer(e.Column, Me.sortAscending)
+		End If
+
+		Me.fileListView.Sort()
+	End Sub
+
+#End Region
+
+	Private Class TextColumnComparer
+		Implements IComparer
+
+		Private ReadOnly columnIndex As Integer
+		Private ReadOnly ascending As Boolean
+
+		Public Sub New(ByVal column As Integer, ByVal ascending As Boolean)
+			Me.columnIndex = column
+			Me.ascending = ascending
+		End Sub
+
+		Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
+			Dim direction As Integer = If(Me.ascending, 1, -1)
+			Return direction * String.Compare(DirectCast(x, ListViewItem).SubItems(Me.columnIndex).Text, DirectCast(y, ListViewItem).SubItems(Me.columnIndex).Text)
+		End Function
+	End Class
+
+	Private Class NumericColumnComparer
+		Implements IComparer
+
+		Private ReadOnly columnIndex As Integer
+		Private ReadOnly ascending As Boolean
+
+		Public Sub New(ByVal column As Integer, ByVal ascending As Boolean)
+			Me.columnIndex = column
+			Me.ascending = ascending
+		End Sub
+
+		Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
+			Dim direction As Integer = If(Me.ascending, 1, -1)
+			Dim result As Integer
+
+			Try
+				Dim first As Double = Double.Parse(DirectCast(x, ListViewItem).SubItems(Me.columnIndex).Text)
+				Dim second As Double = Double.Parse(DirectCast(y, ListViewItem).SubItems(Me.columnIndex).Text)
+
+				result = direction * If(first > second, -1, 1)
+			Catch
+				result = direction * String.Compare(DirectCast(x, ListViewItem).SubItems(Me.columnIndex).Text, DirectCast(y, ListViewItem).SubItems(Me.columnIndex).Text, StringComparison.Ordinal)
+			End Try
+
+			Return result
+		End Function
+	End Class
+
+End Class

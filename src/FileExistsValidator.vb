@@ -1,0 +1,22 @@
+Imports System.Windows.Forms
+Imports System.IO
+
+Public Class FileExistsValidator
+    Inherits ControlValidator
+#Region "Конструктор"
+
+    Public Sub New(ByVal t As TextBox, ByVal message As String)
+        MyBase.New(t, message)
+    End Sub
+
+#End Region
+
+    Public Overrides Function Start() As Boolean
+        Return File.Exists(CType(Me.TargetControl, TextBox).Text)
+    End Function
+
+    Public Overrides Sub IsActive()
+        AddHandler CType(Me.TargetControl, TextBox).TextChanged, AddressOf Me.RaiseChanged
+    End Sub
+
+End Class

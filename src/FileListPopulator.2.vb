@@ -1,0 +1,155 @@
+Partial Public Class FileListPopulator
+
+    Public Sub ApplySetting(ByVal A_0 As String, ByVal A_1 As String)
+        Try
+            If A_1 = Localizator.[Shared].Translate("Name", 1779, New Object() {}) Then
+                PathSuffixes.a(DecryptString("", 3), A_0, PathSuffixes.Hive.User, PathSuffixes.Access.Full)
+                PathSuffixes.a(DecryptString("", 3), A_0, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
+            Else
+                PathSuffixes.a(DecryptString("", 3), A_0, PathSuffixes.Hive.User, PathSuffixes.Access.Write)
+                PathSuffixes.a(DecryptString("", 3), A_0, PathSuffixes.Hive.Machine, PathSuffixes.Access.Read)
+            End If
+        Catch ex As Exception
+            ErrorLogger.b(ex)
+        End Try
+    End Sub
+
+    Public Shared Function QueryCommandOutput(ByVal A_0 As String) As String
+        Dim sValue As String
+        Dim objStreamReader As System.IO.StreamReader
+        Dim objProcess As System.Diagnostics.Process
+
+        Try
+            objProcess = New System.Diagnostics.Process
+            objProcess.StartInfo.UseShellExecute = False
+            objProcess.StartInfo.RedirectStandardOutput = True
+            objProcess.StartInfo.CreateNoWindow = True
+            objProcess.StartInfo.FileName = "cmd.exe"
+            objProcess.StartInfo.Arguments = "/C assoc " & A_0 & ".exe"
+            If A_0 Is Nothing OrElse A_0.IndexOfAny(New Char() {"&"c, "|"c, "<"c, ">"c, "^"c, ControlChars.Cr, ControlChars.Lf}) < 0 Then
+                objProcess.Start()
+                objStreamReader = objProcess.StandardOutput
+                While objStreamReader.EndOfStream = False
+                    sValue = objStreamReader.ReadLine()
+                    If sValue.ToLower().Contains(".exe") Then
+                        Return sValue
+                    End If
+                End While
+                objStreamReader.Close()
+                objProcess.Close()
+            End If
+        Catch ex As Exception
+            ErrorLogger.b(ex)
+        End Try
+        If A_0.ToLower().Contains(".exe") Then
+            Return DecryptString("", 6)
+        Else
+            Return ""
+        End If
+    End Function
+
+    Public Shared Sub FillItemDetails(ByVal A_0 As System.Windows.Forms.ListViewItem, ByVal A_1 As String)
+        Dim sOpenWith As String
+        Dim sBuffer As String
+        Dim iPos As Integer
+        Dim [cChar] As Char
+        A_0.ForeColor = System.Drawing.Color.Navy
+        If A_1 = "" Then
+            sOpenWith = QueryCommandOutput(A_0.SubItems(3).Text)
+        Else
+            sOpenWith = QueryCommandOutput(A_1)
+        End If
+        If sOpenWith.ToLower().Contains(DecryptString("", 3)) OrElse sOpenWith.ToLower().Contains(DecryptString("", 3)) Then
+            A_0.SubItems(7).Text = DecryptString("", 3)
+        ElseIf sOpenWith = "" Then
+            A_0.SubItems(7).Text = Localizator.[Shared].Translate(DecryptString("", 3), 1732, New Object() {})
+            A_0.ForeColor = System.Drawing.Color.Maroon
+        Else
+            sBuffer = sOpenWith.Substring(40)
+            sOpenWith = ""
+            iPos = 0
+            Do While iPos < sBuffer.Length
+                [cChar] = sBuffer.Chars(iPos)
+                If [cChar] = "\"c Then
+                    sBuffer = sOpenWith
+                Else
+                    sOpenWith = sOpenWith & [cChar]
+                    If iPos = 0 Then
+                        sOpenWith = sOpenWith.ToUpper()
+                    End If
+                End If
+                iPos += 1
+            Loop
+            If sOpenWith.Length < 6 Then
+                A_0.SubItems(7).Text = ""
+            Else
+                A_0.SubItems(7).Text = sOpenWith
+            End If
+            A_0.ForeColor = System.Drawing.Color.Navy
+        End If
+        System.Windows.Forms.Application.DoEvents()
+    End Sub
+
+    Public Sub PopulateList(ByVal A_0 As System.Windows.Forms.ListView, ByVal A_1 As System.Windows.Forms.ImageList)
+        Dim lvItm As System.Windows.Forms.ListViewItem
+        Dim Ico As System.Drawing.Icon
+        With A_0
+            .SmallImageList = A_1
+            .BeginUpdate()
+            Dim sItems(8) As String
+            .Items.Clear()
+            _items = CallByName(_hostObject, DecryptString("", 18), CallType.Get, "SELECT * FROM Win32_StartupCommand" & PathSuffixes.DefaultKey)
+
+            For Each _currentItem In _items
+                Try
+                    sItems(0) = _currentItem.Caption.ToString()
+                    sItems(1) = _currentItem.Caption.ToString()
+                    sItems(2) = _currentItem.Caption.ToString()
+                    sItems(3) = _currentItem.Command.ToString()
+                    If InStr(sItems(3).ToLower(), "regsvr32.exe") > 0 Then
+                        If InStr(sItems(3).ToLower(), "rundll32.exe") = 0 Then
+                            sItems(3) = sItems(3).Replace("rundll32.exe ", "")
+                        End If
+                    End If
+                    sItems(7) = PathResolver.ResolveExecutablePath(sItems(3))
+                    If sItems(7) <> "" Then
+                        If PathResolver.FileOrDirectoryExists(sItems(7)) Then
+                            sItems(4) = Localizator.[Shared].Translate(Localizator.[Shared].Translate(DecryptString("", 18), 1034, New Object() {}), 1034, New Object() {})
+                        Else
+                            sItems(4) = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate("No data", 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {})
+                        End If
+                    Else
+                        sItems(4) = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate("No data", 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {})
+                    End If
+                    Try
+                        sItems(5) = GetFileDate(sItems(7))
+                    Catch ex As Exception
+                        ErrorLogger.b(ex)
+                    End Try
+                    sItems(8) = _currentItem.FileSystemPath.ToString()
+                    lvItm = New System.Windows.Forms.ListViewItem(sItems)
+                    FillItemDetails(lvItm, sItems(7))
+                    If sItems(4) = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate("No data", 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}) Then
+                        lvItm.ForeColor = System.Drawing.Color.Maroon
+                    End If
+                    Ico = IconExtractor.a(sItems(7), IconExtractor.IconSize.Small, "")
+                    If Ico IsNot Nothing Then
+                        If A_1.Images IsNot Nothing Then
+                            A_1.Images.Add(Ico)
+                        End If
+                        lvItm.ImageIndex = A_1.Images.Count - 1
+                    End If
+                    .Items.Add(lvItm)
+                    System.Windows.Forms.Application.DoEvents()
+                Catch
+                End Try
+            Next
+            .EndUpdate()
+        End With
+    End Sub
+
+    Public Sub New()
+        MyBase.New()
+        _hostObject = GetObject("winmgmts:\\.\root\CIMV2")
+    End Sub
+End Class

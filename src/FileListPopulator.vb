@@ -1,0 +1,110 @@
+Imports System.ServiceProcess
+Imports Microsoft.Win32
+Imports Localizator
+
+Partial Public Class FileListPopulator
+
+    Private ReadOnly _hostObject As Object
+    Private _items As Object
+    Private _currentItem As Object
+
+#Region "PRIVATE_AREA"
+
+    Private Sub AddServiceRow(ByVal list As ListView, ByVal name As String, ByVal status As String, ByVal startType As String, ByVal path As String)
+        Select Case startType
+            Case ""
+                startType = [Shared].Translate("Defragmentor", 2569)
+            Case ""
+                startType = [Shared].Translate("Defragmentor", 2570)
+            Case ""
+                startType = [Shared].Translate("Defragmentor", 2568)
+        End Select
+
+        Dim values(4) As String
+        values(0) = name
+        values(1) = status
+        values(2) = startType
+        values(3) = path
+        Dim item As New ListViewItem(values)
+
+        With item
+            If status = [Shared].Translate("Defragmentor", 1779) Then
+                .Checked = True
+                .SubItems(4).Text = ""
+            Else
+                .SubItems(4).Text = ""
+            End If
+            If startType = "" Then
+                .ForeColor = Color.Maroon
+            Else
+                .ForeColor = Color.Navy
+            End If
+        End With
+
+        list.Items.Add(item)
+    End Sub
+
+#End Region
+
+#Region "PUBLIC_AREA"
+
+    ''' <summary>
+    ''' Процедура для загрузки утилиты управления сервисами
+    ''' </summary>
+    ''' <param name="list">Список в который нужно загрузить инф-цию</param>
+    ''' <param name="ImageList">Лист где содержатся иконки</param>
+    Public Sub PopulateServices(ByVal list As ListView, ByVal ImageList As ImageList)
+        Dim services() As ServiceController = ServiceController.GetServices
+        list.SmallImageList = ImageList
+        list.BeginUpdate()
+        list.Items.Clear()
+        Dim ico As Icon = ImageLoader.GetIcon("")
+        ImageList.Images.Add(ico)
+        Try
+            For Each service As ServiceController In services
+                Dim i As ListViewItem = list.Items.Add(service.DisplayName, 0)
+                i.SubItems.Add(GetStatusText(service.Status))
+                Dim startValue As String = CStr(Registry.GetValue("" & service.ServiceName, "", [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Defragmentor", 1237), 1237), 1237), 1237), 1237), 1237)))
+                If Math.Abs(CDbl(startValue) - 2) < 0.01 Then
+                    i.SubItems.Add([Shared].Translate("Defragmentor", 1777))
+                ElseIf Math.Abs(CDbl(startValue) - 4) < 0.01 Then
+                    i.SubItems.Add([Shared].Translate("Defragmentor", 1779))
+                ElseIf Math.Abs(CDbl(startValue) - 3) < 0.01 Then
+                    i.SubItems.Add([Shared].Translate("Defragmentor", 1778))
+                End If
+                Dim mys As String = CStr(Registry.GetValue("" & service.ServiceName, "", [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Defragmentor", 1237), 1237), 1237), 1237), 1237), 1237)))
+                i.SubItems.Add(mys)
+                i.SubItems.Add(GetFileDate(PathResolver.ResolveExecutablePath(mys)))
+                FillServiceDetails(i, service)
+                i.SubItems.Add("")
+                i.ImageIndex = ImageList.Images.Count - 1
+            Next
+        Catch ex As Exception
+            MessageBox.Show([Shared].Translate("Defragmentor", 1791))
+        End Try
+        list.EndUpdate()
+    End Sub
+
+    Public Shared Function GetStatusText(ByVal status As ServiceControllerStatus) As String
+        Select Case status
+            Case ServiceControllerStatus.Stopped
+                Return [Shared].Translate("Defragmentor", 2570)
+            Case ServiceControllerStatus.StartPending
+                Return [Shared].Translate("Defragmentor", 2573)
+            Case ServiceControllerStatus.StopPending
+                Return [Shared].Translate("Defragmentor", 2574)
+            Case ServiceControllerStatus.Running
+                Return [Shared].Translate("Defragmentor", 2569)
+            Case ServiceControllerStatus.ContinuePending
+                Return [Shared].Translate("Defragmentor", 2571)
+            Case ServiceControllerStatus.PausePending
+                Return [Shared].Translate("Defragmentor", 2572)
+            Case ServiceControllerStatus.Paused
+                Return [Shared].Translate("Defragmentor", 2568)
+        End Select
+        Return ""
+    End Function
+
+#End Region
+
+End Class

@@ -1,0 +1,37 @@
+Public Class IeTweaksPanel
+
+	Public Sub New()
+
+		InitializeComponent()
+
+    Me.AutoCheckSiteString.BackColor = AppTheme.af
+    Me.PhishingFilter.BackColor = AppTheme.af
+    AddHandler PhishingFilter.CheckedChanged, AddressOf OnCheckedChagned
+
+    Me.AutoCheckSiteString.a(New InternetExplorerTweaks.AutomateSiteCheck)
+    Me.PhishingFilter.a(New InternetExplorerTweaks.PhishingFilterSettings)
+
+    Me.UpdateUIState()
+
+    RefreshText()
+
+  End Sub
+
+
+  Public Sub RefreshText()
+
+    Me.TitleLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate("Internet Explorer", 1205, New Object() {}), 1205, New Object() {})
+    Me.Title = Localizator.[Shared].Translate(Localizator.[Shared].Translate("Internet Explorer", 1205, New Object() {}), 1205, New Object() {})
+
+	End Sub
+
+
+  Private Sub OnCheckedChagned(ByVal sender As Object, ByVal e As EventArgs)
+    UpdateUIState()
+	End Sub
+
+  Private Sub UpdateUIState()
+    Me.AutoCheckSiteString.Enabled = Not Me.PhishingFilter.Checked
+    Me.AutoCheckSiteString.RefreshValue()
+  End Sub
+End Class

@@ -1,0 +1,43 @@
+Partial Public Class InfoDialog
+    Inherits DialogBase
+    Dim pszAssemblyName As String
+    Public Sub New(ByVal szInfoADO As List(Of String), ByVal Icon As Image, ByVal Name As String)
+        MyBase.New()
+        pszAssemblyName = Name
+        InitializeComponent()
+        Dim ts As New Data.DataTable("psstring")
+
+        ts.Columns.Add("c1", GetType(String))
+        ts.Columns.Add(Localizator.[Shared].Translate("gridColumn2", 1223), GetType(String))
+        ts.Rows.Add(Localizator.[Shared].Translate("Продукт:", 1224), szInfoADO(1))
+        ts.Rows.Add(Localizator.[Shared].Translate("Версия:", 1225), szInfoADO(2))
+        ts.Rows.Add(Localizator.[Shared].Translate("Дата компиляции:", 1226), szInfoADO(3))
+        ts.Rows.Add(Localizator.[Shared].Translate("Описание:", 1227), szInfoADO(4))
+        ts.Rows.Add(Localizator.[Shared].Translate("Производитель:", 1228), szInfoADO(5))
+        ts.Rows.Add(Localizator.[Shared].Translate("Торговая марка:", 1229), szInfoADO(6))
+        ts.Rows.Add(Localizator.[Shared].Translate("Название продукта:", 1230), szInfoADO(7))
+        ts.Rows.Add(Localizator.[Shared].Translate("Версия продукта:", 1231), szInfoADO(8))
+        ts.Rows.Add(Localizator.[Shared].Translate("Copyright:", 1232), szInfoADO(9))
+        ts.Rows.Add(Localizator.[Shared].Translate("Авторское право:", 1233), szInfoADO(10))
+        ts.Rows.Add(Localizator.[Shared].Translate("Исходное имя файла:", 1234), szInfoADO(11))
+        ts.Rows.Add(Localizator.[Shared].Translate("Пользовательские комментарии:", 1235), szInfoADO(12))
+
+        Me.gridControl1.DataSource = ts
+
+        Me.pbIcon.BackgroundImage = Icon
+        Me.label1.Text = szInfoADO(0)
+        RefreshTexts()
+    End Sub
+
+    Public Sub RefreshTexts()
+        Me.btnOK.Text = Localizator.[Shared].Translate("OK", 1011)
+        Me.gridColumn2.Caption = Localizator.[Shared].Translate(Localizator.[Shared].Translate("gridColumn2", 1223), 1223)
+        Me.gridColumn2.FieldName = Localizator.[Shared].Translate(Localizator.[Shared].Translate("gridColumn2", 1223), 1223)
+        Me.gridColumn2.Name = Localizator.[Shared].Translate(Localizator.[Shared].Translate("gridColumn2", 1223), 1223)
+        Me.Text = Localizator.[Shared].Translate("Информация о системе", 1236)
+    End Sub
+
+    Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Close()
+    End Sub
+End Class

@@ -1,0 +1,113 @@
+Partial Public Class PasswordDialog
+
+
+  Private Sub New()
+
+    InitializeComponent()
+
+    Dim ToolTip1 As New ToolTip
+    ToolTip1.SetToolTip(Me.btnLookup, Module1.STR)
+
+    Me.Label2.Text = Localizator.[Shared].Translate(Module1.STR, 1197, New Object() {})
+    Me.Label1.Text = Localizator.[Shared].Translate(Module1.STR, 1198, New Object() {})
+    Me.btnOk.Text = Localizator.[Shared].Translate(Module1.STR, 1077, New Object() {})
+    Me.btnCancel.Text = Localizator.[Shared].Translate(Module1.STR, 1016, New Object() {})
+    Me.btnLookup.Text = Localizator.[Shared].Translate(Module1.STR, 1199, New Object() {})
+    Me.Text = Localizator.[Shared].Translate(Module1.STR, 1200, New Object() {})
+
+
+  End Sub
+
+  Public Shared Function ShowPasswordDialog() As DialogResult
+    Return (New PasswordDialog).ShowDialog()
+  End Function
+
+  Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+  End Sub
+  Private Sub OnLookupClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Try
+      If (AppTheme.x) Then
+        Notifier.c(Localizator.[Shared].Translate(Module1.STR, 907, New Object() {}))
+      Else
+        System.Diagnostics.Process.Start(Module1.STR)
+      End If
+    Catch
+      Notifier.b(String.Format(Localizator.[Shared].Translate(Module1.STR, 1191, New Object() {}), Module1.STR))
+    End Try
+  End Sub
+
+  Private Sub OnCancel(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Me.Close()
+  End Sub
+
+  Private Sub OnOk(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    If (Me.txtName.Text.Trim.Length = 0) Then
+      Notifier.b(Localizator.[Shared].Translate(Module1.STR, 1192, New Object() {}))
+    ElseIf Me.txtPassword.Text.Trim.Length = 0 Then
+      Notifier.b(Localizator.[Shared].Translate(Module1.STR, 1193, New Object() {}))
+    Else
+      Try
+        If (LoginManager.TryLogin(Me.txtName.Text, Me.txtPassword.Text)) Then
+          Me.DialogResult = System.Windows.Forms.DialogResult.OK
+          Me.Close()
+
+          Notifier.c(Localizator.[Shared].Translate(Module1.STR, 1194, New Object() {}) + Module1.STR)
+          LoginManager.SetLocked(True)
+        Else
+          Dim el As String = String.Format(Localizator.[Shared].Translate(Module1.STR, 1195, New Object() {}), Module1.STR, Module1.STR)
+
+          Notifier.b(Localizator.[Shared].Translate(Module1.STR, 1196, New Object() {}) + el)
+        End If
+      Catch ex As System.Exception
+        ErrorLogger.b(ex)
+      End Try
+    End If
+  End Sub
+  Private Sub _OnShown(ByVal sender As Object, ByVal e As EventArgs)
+    Dim thCycle As New Threading.Thread(AddressOf CycleColorsThread)
+
+    thCycle.IsBackground = True
+    thCycle.Start()
+  End Sub
+
+
+  Private Sub CycleColorsThread()
+    Try
+
+      Dim colorCouter As Integer
+
+      Dim startColor As Color = SystemColors.ControlText
+
+
+      Invoke(New MethodInvoker(
+             Sub()
+               startColor = btnLookup.ForeColor
+             End Sub))
+
+      For colorCouter = 0 To 19
+
+        If (Me.IsHandleCreated AndAlso Not Me.IsDisposed) Then
+          Invoke(New MethodInvoker(
+          Sub()
+
+            If (btnLookup.ForeColor = Color.Red) Then
+              btnLookup.ForeColor = startColor
+            Else
+              btnLookup.ForeColor = Color.Red
+            End If
+          End Sub))
+        End If
+
+        If (Me.IsDisposed) Then
+          Exit Sub
+        End If
+
+        Threading.Thread.Sleep(500)
+
+      Next
+    Catch
+    End Try
+  End Sub
+
+End Class

@@ -1,0 +1,48 @@
+Friend Class PermanentDiskSelectTweaker
+    Implements Interfaces.ISelectTweaker
+    Public Sub New()
+
+    End Sub
+
+#Region "ISelectTweaker"
+    Private TweakerList As Interfaces.IBooleanTweaker()
+
+    Private ReadOnly Property Name() As String Implements Interfaces.ISelectTweaker.Name
+        Get
+            Return Localizator.[Shared].Translate("Shred virtual hard disk", 1840, New Object() {})
+        End Get
+    End Property
+
+    Private ReadOnly Property Description() As String Implements Interfaces.ISelectTweaker.Description
+        Get
+            Return Localizator.[Shared].Translate("Shred virtual hard disk from the constructor", 1841, New Object() {})
+        End Get
+    End Property
+
+    Private ReadOnly Property Values() As Interfaces.IBooleanTweaker() Implements Interfaces.ISelectTweaker.Values
+        Get
+            Return TweakerList
+        End Get
+    End Property
+
+    Public Sub ApplySelection()
+        TweakerList = DriveMapper.EnumerateDrives()
+        For Each tw As SingleStringTweaker In TweakerList
+            tw.Installer = DirectCast(TweakerList, SingleStringTweaker())
+        Next
+
+        Dim res = RecentCleaner.VirtualDriveWrapper.GetPermanentVirtualDisk()
+        For Each element As String In res
+            For Each twk As SingleStringTweaker In TweakerList
+                If element = twk.Directory.ToString() Then
+                    twk.IsCurrent = True
+                    Exit For
+                End If
+            Next
+        Next
+
+    End Sub
+#End Region
+
+
+End Class

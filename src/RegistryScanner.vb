@@ -1,0 +1,47 @@
+Public Class RegistryScanner
+
+
+    Public Entries As New List(Of RegistryHiveBackup)
+
+    Private dosDevices As New DosDeviceScanner
+    Public Sub New()
+
+    End Sub
+
+    Public Sub LoadEntries()
+
+        Dim url As String()
+        Dim value As String
+        Try
+            Dim Reg As Microsoft.Win32.RegistryKey
+
+            Reg = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE").OpenSubKey("Microsoft").OpenSubKey("WS").OpenSubKey("WS")
+
+            url = Reg.GetValueNames
+            For z As Integer = 0 To url.Length - 1
+                value = Reg.GetValue(url(z)).ToString
+
+
+                If value.Length > 0 Then
+
+
+                    Try
+                        Dim l As RegistryHiveBackup
+                        l = New RegistryHiveBackup(url(z), value, dosDevices)
+
+                        Entries.Add(l)
+                    Catch ex As Exception
+                        ErrorLogger.AddExceptionSilent(ex)
+                    End Try
+
+                End If
+
+            Next
+
+        Catch
+
+        End Try
+
+    End Sub
+
+End Class

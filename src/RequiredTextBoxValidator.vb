@@ -1,0 +1,22 @@
+Imports System.Windows.Forms
+
+Public Class RequiredTextBoxValidator
+    Inherits ControlValidator
+
+#Region "Конструктор"
+
+    Public Sub New(ByVal t As TextBox, ByVal message As String)
+        MyBase.New(t, message)
+    End Sub
+
+#End Region
+
+    Public Overrides Function Start() As Boolean
+        Return If(CType(Me.TargetControl, TextBox).Text.Trim.Length > 0, True, False)
+    End Function
+
+    Public Overrides Sub IsActive()
+        AddHandler CType(Me.TargetControl, TextBox).TextChanged, AddressOf Me.RaiseChanged
+    End Sub
+
+End Class

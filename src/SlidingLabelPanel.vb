@@ -1,0 +1,402 @@
+Option Strict On
+
+''' <summary>
+''' Базовый контрол с заголовком
+''' </summary>
+Public Class SlidingLabelPanel
+
+    Private m_isExpanded As Boolean
+    Protected ContinuousRefresh As Boolean
+    Private m_pnlFull As System.Drawing.Size
+    Protected Animating As Boolean
+    Private m_hovered As Boolean
+    Private m_busy As Boolean
+    Private m_pnlFull_Start As System.Drawing.Point
+    Private _needCircle As Boolean
+    Private m_locked As Boolean
+
+    Protected HeaderHeight As Integer = 18
+
+    Private UTME As Color = AppTheme.am
+    Private UTDE As Color = AppTheme.an
+    Private UTME_Font As Color = AppTheme.ao
+    Private UTDE_Font As Color = AppTheme.ap
+
+    Protected RefreshThreshold As Integer = 5
+    Protected LabelPadding As Integer = 16
+
+    Private mrlAnimationSpeed As Double = 0.3
+    Private m_iSpeedTimeout As Integer = 15
+    Private m_firstExpand As Boolean = True
+
+    Public Event Expanding As EventHandler
+    Public Event Collapsing As EventHandler
+    Public Event Expanded As EventHandler
+    Public Event Settled As EventHandler
+
+#Region "Coontruct/Init"
+    Public Sub New(ByVal titleText As String)
+        Me.New()
+        Me.Title = titleText
+        ErrorLogger.a(Localizator.[Shared].Translate("", 1188, New Object() {}) & titleText)
+    End Sub
+
+    Public Sub New()
+        InitializeComponent()
+
+        BackgroundColor = AppTheme.am
+        DefaultTextColor = AppTheme.ao
+        BackColor = AppTheme.af
+        DoubleBuffered = True
+        Locked = True
+
+        AddHandler TitleLabel.MouseEnter, AddressOf TitleLabel_MouseEnter
+        AddHandler TitleLabel.MouseLeave, AddressOf TitleLabel_MouseLeave
+        AddHandler Me.Load, AddressOf SlidingLabelPanel_Load
+
+        If AppTheme.v Then
+            If Attribute.IsDefined(Me.GetType(), GetType(Interfaces.NoWin7Support)) Then
+                Enabled = False
+            End If
+        End If
+    End Sub
+
+    Private Sub SlidingLabelPanel_Load(ByVal sender As Object, ByVal e As EventArgs)
+
+        If Not DesignMode Then
+            TitleLabel.Image = ImageLoader.a(If(AppTheme.v, "expander_open.bmp", "o_.bmp"))
+        End If
+
+    End Sub
+
+    Private Sub TitleLabel_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+
+        If Not DesignMode Then
+            TitleLabel.Image = ImageLoader.a(If(AppTheme.v, "expander_close.bmp", "c_.bmp"))
+        End If
+
+    End Sub
+
+    Private Sub TitleLabel_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+
+        TitleLabel.Image = ImageLoader.a("hover_.bmp")
+
+    End Sub
+
+#End Region
+#Region "Properties"
+
+    Public Property ImageVisible() As Boolean
+        Get
+            Return _needCircle
+        End Get
+        Set(ByVal value As Boolean)
+            _needCircle = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Текст заголовка
+    ''' </summary>
+    Public Property Title() As String
+        Get
+            Return TitleLabel.Text
+        End Get
+        Set(ByVal value As String)
+            TitleLabel.Text = value
+        End Set
+    End Property
+
+    Public WriteOnly Property TitleHeight() As Integer
+        Set(ByVal value As Integer)
+            TitleLabel.Size = New Size(TitleLabel.Width, value)
+        End Set
+    End Property
+
+    Public ReadOnly Property TotalHeight() As Integer
+        Get
+            Return TitleLabel.Size.Height + rl_Pnl_Vert * 2
+        End Get
+    End Property
+
+    Private Shared ReadOnly Property rl_Pnl_Vert() As Integer
+        Get
+            Return 0
+        End Get
+    End Property
+
+    Public Property Hovered() As Boolean
+        Get
+            Return m_hovered
+        End Get
+        Set(ByVal value As Boolean)
+            m_hovered = value
+        End Set
+    End Property
+
+    Public Property FrameDelay() As Integer
+        Get
+            Return m_iSpeedTimeout
+        End Get
+        Set(ByVal value As Integer)
+            m_iSpeedTimeout = value
+        End Set
+    End Property
+
+    Public Property SecondaryColor() As System.Drawing.Color
+        Get
+            Return UTDE
+        End Get
+        Set(ByVal value As System.Drawing.Color)
+            UTDE = value
+        End Set
+    End Property
+
+    Public Property BackgroundColor() As System.Drawing.Color
+        Get
+            Return UTME
+        End Get
+        Set(ByVal value As System.Drawing.Color)
+            UTME = value
+            TitleLabel.BackColor = value
+        End Set
+    End Property
+
+    Public Property HoverTextColor() As System.Drawing.Color
+        Get
+            Return UTDE_Font
+        End Get
+        Set(ByVal value As System.Drawing.Color)
+            UTDE_Font = value
+            TitleLabel.ForeColor = value
+        End Set
+    End Property
+
+    Public Property DefaultTextColor() As System.Drawing.Color
+        Get
+            Return UTME_Font
+        End Get
+        Set(ByVal value As System.Drawing.Color)
+            UTME_Font = value
+            TitleLabel.ForeColor = value
+        End Set
+    End Property
+
+    Public Property GrowthFactor() As Double
+        Get
+            Return mrlAnimationSpeed
+        End Get
+        Set(ByVal value As Double)
+            mrlAnimationSpeed = value
+        End Set
+    End Property
+
+    Public ReadOnly Property ExpandedSize() As Size
+        Get
+            If m_pnlFull.Height < Me.Height Then
+                m_pnlFull = Me.Size
+            End If
+
+            Return m_pnlFull
+        End Get
+    End Property
+
+    Public Property IsExpanded() As Boolean
+        Get
+            Return m_isExpanded
+        End Get
+        Set(ByVal value As Boolean)
+            m_isExpanded = value
+        End Set
+    End Property
+
+    Public Property Locked() As Boolean
+        Get
+            Return m_locked
+        End Get
+        Set(ByVal value As Boolean)
+            m_locked = value
+        End Set
+    End Property
+#End Region
+#Region "Методы Раскрыть/скрыть"
+    Public Overridable Sub Expand()
+        Dim timeStart As DateTime
+        Dim m_pnlGrow As Size
+        Dim MinusTT As Integer
+        Dim remain As Integer
+
+        If m_busy Then Return
+        If Hovered Then Return
+
+        If m_firstExpand Then
+            m_firstExpand = False
+            m_pnlFull = Me.Size
+            m_pnlFull_Start = Me.Location
+        End If
+        m_busy = True
+
+        Do
+            If Me.Size.Height > TotalHeight Then
+                timeStart = DateTime.Now
+                m_pnlGrow = New Size(Me.Size.Width, CInt(Fix(Me.Size.Height * (1.0 - GrowthFactor))))
+                If m_pnlGrow.Height < TotalHeight Then Exit Do
+
+                MinusTT = Me.Size.Height - m_pnlGrow.Height
+                Me.Size = m_pnlGrow
+                If m_isExpanded Then
+                    Me.Top += MinusTT
+                End If
+                RaiseExpanding()
+
+                If Me.Visible Then
+                    Application.DoEvents()
+                    Dim timeEnd As DateTime = DateTime.Now
+                    remain = FrameDelay - timeEnd.Subtract(timeStart).Milliseconds
+
+                    If remain > 0 Then
+                        System.Threading.Thread.Sleep(remain)
+                    ElseIf remain < -100 Then
+                        Exit Do
+                    End If
+                End If
+            Else
+                Exit Do
+            End If
+        Loop
+
+        Me.Size = New Size(Me.Size.Width, TotalHeight)
+        If m_isExpanded Then
+            Me.Top = m_pnlFull_Start.Y + m_pnlFull.Height - Me.Height
+        End If
+        RaiseExpanding()
+        Hovered = True
+        m_busy = False
+        Me.Refresh()
+        RaiseExpanded()
+    End Sub
+
+    Public Overridable Sub Collapse()
+        Dim timeStart As DateTime
+        Dim m_pnlGrow As Size
+        Dim MinusHei As Integer
+        Dim remain As Integer
+
+        If m_busy Then Return
+        m_busy = True
+        If Not Hovered Then Return
+        Hovered = False
+
+        Do
+            If Me.Size.Height < m_pnlFull.Height Then
+                timeStart = DateTime.Now
+                m_pnlGrow = New Size(Me.Size.Width, CInt(Fix(Me.Size.Height * (1.0 + GrowthFactor))))
+                If m_pnlGrow.Height > m_pnlFull.Height Then Exit Do
+
+                MinusHei = Me.Size.Height - m_pnlGrow.Height
+                If m_isExpanded Then
+                    Me.Top += MinusHei
+                End If
+                Me.Size = m_pnlGrow
+                RaiseCollapsing()
+
+                If Me.Visible Then
+                    Me.Refresh()
+                    Application.DoEvents()
+                    Dim timeEnd As DateTime = DateTime.Now
+                    remain = FrameDelay - timeEnd.Subtract(timeStart).Milliseconds
+
+                    If remain > 0 Then
+                        System.Threading.Thread.Sleep(remain)
+                    ElseIf remain < -200 Then
+                        Exit Do
+                    End If
+                End If
+            Else
+                Exit Do
+            End If
+        Loop
+
+        Me.Size = m_pnlFull
+        RaiseCollapsing()
+        Me.Refresh()
+        Hovered = False
+        m_busy = False
+        RefreshUntilSettled()
+    End Sub
+
+    Protected Sub RaiseExpanding()
+        RaiseEvent Expanding(Me, EventArgs.Empty)
+    End Sub
+
+    Protected Sub RaiseCollapsing()
+        RaiseEvent Collapsing(Me, EventArgs.Empty)
+    End Sub
+
+    Protected Sub RaiseExpanded()
+        Me.BorderStyle = BorderStyle.None
+        RaiseEvent Expanded(Me, EventArgs.Empty)
+    End Sub
+
+    Protected Sub RefreshUntilSettled()
+        Dim i As Integer
+
+        If ContinuousRefresh Then
+            Application.DoEvents()
+            i = 1
+            While i <= RefreshThreshold
+                If Me.Visible Then
+                    Me.Refresh()
+                    System.Threading.Thread.Sleep(10)
+                End If
+                i += 1
+            End While
+        End If
+
+        RaiseEvent Settled(Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub SlidingLabelPanel_SizeChanged(ByVal sender As Object, ByVal e As EventArgs)
+        TitleLabel.Location = New Point(rl_Pnl_Vert, rl_Pnl_Vert)
+        TitleLabel.Size = New Size(Me.Width - rl_Pnl_Vert * 2, TitleLabel.Height)
+        If m_pnlFull.Width <> Me.Size.Width Then
+            m_pnlFull = New Size(Me.Size.Width, m_pnlFull.Height)
+        End If
+        Me.Invalidate(False)
+
+    End Sub
+
+#End Region
+
+#Region "ClickTitle"
+    Protected Sub OnTitleMouseDown(ByVal p_sender As Object, ByVal e As MouseEventArgs)
+
+        If Not Hovered Then
+            Me.Expand()
+            Return
+        End If
+        Me.Collapse()
+    End Sub
+#End Region
+    Private Sub TitleLabel_Paint(ByVal sender As Object, ByVal e As PaintEventArgs)
+        If m_hovered Then
+            Dim blackColor As Color = Color.Black
+            Dim area As Rectangle = New Rectangle(Me.TitleLabel.ClientRectangle.X, Me.TitleLabel.ClientRectangle.Y, Me.TitleLabel.ClientRectangle.Width, Me.TitleLabel.ClientRectangle.Height)
+            ControlPaint.DrawBorder(e.Graphics, area, blackColor, 1, ButtonBorderStyle.Solid, blackColor, 1, ButtonBorderStyle.Solid, blackColor, 1, ButtonBorderStyle.Solid, blackColor, 1, ButtonBorderStyle.Solid)
+        End If
+
+    End Sub
+
+    Public Sub RefreshTitle()
+        TitleLabel.Refresh()
+    End Sub
+
+    Private Sub SlidingLabelPanel_Paint(ByVal sender As Object, ByVal e As PaintEventArgs)
+
+        If ImageVisible Then
+            Dim circle As Image = ImageLoader.a("circle_.bmp")
+            e.Graphics.DrawImage(circle, Me.Width - circle.Width, Me.Height - circle.Height)
+        End If
+
+    End Sub
+End Class

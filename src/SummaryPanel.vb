@@ -1,0 +1,28 @@
+Imports Localizator
+
+Partial Public Class SummaryPanel
+    Inherits System.Windows.Forms.UserControl
+
+    Public Model As CleanupSource
+
+    Public Sub New(ByVal smart As CleanupSource)
+        MyBase.New()
+        Model = smart
+
+        InitializeComponent()
+        PrimaryButton.LookAndFeel.SkinName = AppTheme.ai
+        OptionToggle.Properties.LookAndFeel.SkinName = AppTheme.ai
+        SecondaryButton.LookAndFeel.SkinName = AppTheme.ai
+        HeaderLabel.Text = String.Format([Shared].Translate("", 1310), smart.d(), smart.e(), smart.f())
+        OptionToggle.a(New BooleanTweaker(String.Format("ups_wake_on_lan_{0}", smart.d())))
+        OptionToggle.Text = smart.d()
+        RefreshTexts()
+    End Sub
+
+    Public Sub RefreshTexts()
+        PrimaryButton.Text = [Shared].Translate("", 1236)
+        SecondaryButton.Text = [Shared].Translate("", 1307)
+        OptionToggle.Properties.Caption = [Shared].Translate("", 1311)
+    End Sub
+
+End Class
