@@ -34,7 +34,7 @@ Public Partial Class AboutForm3
                                                            AppTheme.NewVersionDownloadLink, AppTheme.NewVersionId, _
                                                            "", Environment.OSVersion))
         Catch ex1 As Exception
-            ErrorLogger.AddException(ex1)
+            ErrorLogger.LogException(ex1)
         End Try
     End Sub
 

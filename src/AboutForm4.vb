@@ -23,7 +23,7 @@ Public Class AboutForm4
     Try
       Process.Start(String.Format(DecryptString("", 18), DecryptString("", 18), DecryptString("", 18), AppTheme.ar, AppTheme.[as], DecryptString("", 18), DecryptString("", 18), Environment.OSVersion))
     Catch ex As Exception
-      ErrorLogger.b(ex)
+      ErrorLogger.ReportException(ex)
     End Try
   End Sub
 End Class

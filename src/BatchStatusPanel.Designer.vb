@@ -24,7 +24,7 @@ Partial Class BatchStatusPanel
         '
         Me.clearAllButton.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
         Me.clearAllButton.Location = New System.Drawing.Point(369, 0)
-        Me.clearAllButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.clearAllButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.clearAllButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.clearAllButton.Name = "AlertsList"
         Me.clearAllButton.Size = New System.Drawing.Size(274, 20)

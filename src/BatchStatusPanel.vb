@@ -56,7 +56,7 @@ Partial Public Class BatchStatusPanel
             Try
                 Me.ProcessPending()
             Catch exc As Exception
-                ErrorLogger.c(exc)
+                ErrorLogger.LogException(exc)
             End Try
         End If
     End Sub
@@ -139,7 +139,7 @@ Partial Public Class BatchStatusPanel
             End Try
 
         Catch exc As Exception
-            ErrorLogger.c(exc)
+            ErrorLogger.LogException(exc)
         End Try
     End Sub
 
@@ -158,7 +158,7 @@ Partial Public Class BatchStatusPanel
             End Try
 
         Catch exc As Exception
-            ErrorLogger.c(exc)
+            ErrorLogger.LogException(exc)
         End Try
     End Sub
 
@@ -183,7 +183,7 @@ Partial Public Class BatchStatusPanel
                 Me.pendingItems.Remove(item)
             End While
         Catch exc As Exception
-            ErrorLogger.b(exc)
+            ErrorLogger.ReportException(exc)
         End Try
     End Sub
 
@@ -270,7 +270,7 @@ Partial Public Class BatchStatusPanel
                 Me.Controls.Add(control)
             Next
         Catch exc As Exception
-            ErrorLogger.a(exc)
+            ErrorLogger.LogException(exc)
         End Try
     End Sub
 

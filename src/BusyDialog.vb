@@ -16,7 +16,7 @@ Partial Public Class BusyDialog
     Private Sub New()
         Me.InitializeComponent()
 
-        Me.GroupControl1.LookAndFeel.SkinName = AppTheme.ai
+        Me.GroupControl1.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.GroupControl1.BackColor = AppTheme.af
         Me.ApplyLocalization()
     End Sub
@@ -43,7 +43,7 @@ Partial Public Class BusyDialog
             End With
 
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 
@@ -51,7 +51,7 @@ Partial Public Class BusyDialog
         Try
             Show(Nothing, Localizator.[Shared].Translate("Сохранение параметров настроек...", 1886), action)
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 
@@ -59,7 +59,7 @@ Partial Public Class BusyDialog
         Try
             Show(Owner, text, action)
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 
@@ -75,7 +75,7 @@ Partial Public Class BusyDialog
 
             Me.mThread.Start()
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 
@@ -87,14 +87,14 @@ Partial Public Class BusyDialog
                 Me.mAction.Invoke()
             End If
         Catch abortEx As ThreadAbortException
-            Notifier.b(Localizator.[Shared].Translate("Действие прервано пользователем", 1887))
+            Notifier.ShowError(Localizator.[Shared].Translate("Действие прервано пользователем", 1887))
         Catch ex As Exception
             With New ErrorHolder
                 .[Error] = ex
                 MyBase.Invoke(New MethodInvoker(AddressOf Me.Close))
                 If (.[Error].Message.Contains("Действие прервано пользователем")) Then
                     BusyDialog.Owner.Invoke(New MethodInvoker(AddressOf BusyDialog.ReportAborted))
-                    ErrorLogger.c(.[Error])
+                    ErrorLogger.LogException(.[Error])
                 Else
                     BusyDialog.Owner.Invoke(New MethodInvoker(AddressOf .Report))
                 End If
@@ -105,7 +105,7 @@ Partial Public Class BusyDialog
 
                 MyBase.Invoke(New MethodInvoker(AddressOf Me.Close))
             Catch ex As Exception
-                ErrorLogger.a(ex)
+                ErrorLogger.LogException(ex)
             End Try
         End Try
     End Sub
@@ -114,11 +114,11 @@ Partial Public Class BusyDialog
         Public [Error] As Exception
 
         Public Sub Report()
-            ErrorLogger.b(Me.[Error])
+            ErrorLogger.ReportException(Me.[Error])
         End Sub
     End Class
 
     Private Shared Sub ReportAborted()
-        Notifier.b(Localizator.[Shared].Translate("Действие прервано пользователем", 1888))
+        Notifier.ShowError(Localizator.[Shared].Translate("Действие прервано пользователем", 1888))
     End Sub
 End Class

@@ -25,7 +25,7 @@ Public Class ChartControl
     If Me.DesignMode Then Return
 
     If Me.m_digitalNumbers Is Nothing Then
-      Me.m_digitalNumbers = ImageLoader.Load("")
+      Me.m_digitalNumbers = ImageLoader.GetImage("")
       Me.m_panelWidth = Me.m_digitalNumbers.Width
       Me.m_panelHeight = Me.m_digitalNumbers.Height
     End If

@@ -84,7 +84,7 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
                 DirectCast(item.Tag, IBooleanTweaker).Value = (e.NewValue = CheckState.Checked)
             End If
         Catch ex As Exception
-            ErrorLogger.Log(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -124,7 +124,7 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
                 Me.UpdateClearButton()
             End SyncLock
         Catch ex As Exception
-            ErrorLogger.Log(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 

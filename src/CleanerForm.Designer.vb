@@ -60,7 +60,7 @@ Partial Class CleanerForm
         Me.RealPlayerButton.Dock = DockStyle.Fill
         Me.RealPlayerButton.SetIcon(Nothing)
         Me.RealPlayerButton.Location = New System.Drawing.Point(3, 32)
-        Me.RealPlayerButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.RealPlayerButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.RealPlayerButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.RealPlayerButton.Name = DecryptString("", key)
         Me.RealPlayerButton.Size = New System.Drawing.Size(456, 23)
@@ -77,7 +77,7 @@ Partial Class CleanerForm
         Me.RecentDocumentsButton.Dock = DockStyle.Fill
         Me.RecentDocumentsButton.SetIcon(Nothing)
         Me.RecentDocumentsButton.Location = New System.Drawing.Point(3, 61)
-        Me.RecentDocumentsButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.RecentDocumentsButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.RecentDocumentsButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.RecentDocumentsButton.Name = DecryptString("", key)
         Me.RecentDocumentsButton.Size = New System.Drawing.Size(456, 23)
@@ -94,7 +94,7 @@ Partial Class CleanerForm
         Me.TempFileMenuButton.Dock = DockStyle.Fill
         Me.TempFileMenuButton.SetIcon(Nothing)
         Me.TempFileMenuButton.Location = New System.Drawing.Point(3, 90)
-        Me.TempFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.TempFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.TempFileMenuButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.TempFileMenuButton.Name = DecryptString("", key)
         Me.TempFileMenuButton.Size = New System.Drawing.Size(456, 23)
@@ -111,7 +111,7 @@ Partial Class CleanerForm
         Me.WinZipFileMenuButton.Dock = DockStyle.Fill
         Me.WinZipFileMenuButton.SetIcon(Nothing)
         Me.WinZipFileMenuButton.Location = New System.Drawing.Point(3, 119)
-        Me.WinZipFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.WinZipFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.WinZipFileMenuButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.WinZipFileMenuButton.Name = DecryptString("", key)
         Me.WinZipFileMenuButton.Size = New System.Drawing.Size(456, 23)
@@ -128,7 +128,7 @@ Partial Class CleanerForm
         Me.RecycleBinButton.Dock = DockStyle.Fill
         Me.RecycleBinButton.SetIcon(Nothing)
         Me.RecycleBinButton.Location = New System.Drawing.Point(3, 148)
-        Me.RecycleBinButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.RecycleBinButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.RecycleBinButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.RecycleBinButton.Name = DecryptString("", key)
         Me.RecycleBinButton.Size = New System.Drawing.Size(456, 23)
@@ -145,7 +145,7 @@ Partial Class CleanerForm
         Me.DAFileMenuButton.Dock = DockStyle.Fill
         Me.DAFileMenuButton.SetIcon(Nothing)
         Me.DAFileMenuButton.Location = New System.Drawing.Point(3, 177)
-        Me.DAFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.DAFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.DAFileMenuButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.DAFileMenuButton.Name = DecryptString("", key)
         Me.DAFileMenuButton.Size = New System.Drawing.Size(456, 27)
@@ -162,7 +162,7 @@ Partial Class CleanerForm
         Me.IEWebAddressesButton.Dock = DockStyle.Fill
         Me.IEWebAddressesButton.SetIcon(Nothing)
         Me.IEWebAddressesButton.Location = New System.Drawing.Point(465, 148)
-        Me.IEWebAddressesButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.IEWebAddressesButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.IEWebAddressesButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.IEWebAddressesButton.Name = DecryptString("", key)
         Me.IEWebAddressesButton.Size = New System.Drawing.Size(457, 23)
@@ -179,7 +179,7 @@ Partial Class CleanerForm
         Me.MPFileMenuButton.Dock = DockStyle.Fill
         Me.MPFileMenuButton.SetIcon(Nothing)
         Me.MPFileMenuButton.Location = New System.Drawing.Point(465, 90)
-        Me.MPFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.MPFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.MPFileMenuButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.MPFileMenuButton.Name = DecryptString("", key)
         Me.MPFileMenuButton.Size = New System.Drawing.Size(457, 23)
@@ -196,7 +196,7 @@ Partial Class CleanerForm
         Me.RunMenuItemsButton.Dock = DockStyle.Fill
         Me.RunMenuItemsButton.SetIcon(Nothing)
         Me.RunMenuItemsButton.Location = New System.Drawing.Point(465, 119)
-        Me.RunMenuItemsButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.RunMenuItemsButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.RunMenuItemsButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.RunMenuItemsButton.Name = DecryptString("", key)
         Me.RunMenuItemsButton.Size = New System.Drawing.Size(457, 23)
@@ -213,7 +213,7 @@ Partial Class CleanerForm
         Me.WinZipSendToButton.Dock = DockStyle.Fill
         Me.WinZipSendToButton.SetIcon(Nothing)
         Me.WinZipSendToButton.Location = New System.Drawing.Point(465, 32)
-        Me.WinZipSendToButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.WinZipSendToButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.WinZipSendToButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.WinZipSendToButton.Name = DecryptString("", key)
         Me.WinZipSendToButton.Size = New System.Drawing.Size(457, 23)
@@ -230,7 +230,7 @@ Partial Class CleanerForm
         Me.WordPadFileMenuButton.Dock = DockStyle.Fill
         Me.WordPadFileMenuButton.SetIcon(Nothing)
         Me.WordPadFileMenuButton.Location = New System.Drawing.Point(465, 61)
-        Me.WordPadFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.WordPadFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.WordPadFileMenuButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.WordPadFileMenuButton.Name = DecryptString("", key)
         Me.WordPadFileMenuButton.Size = New System.Drawing.Size(457, 23)
@@ -247,7 +247,7 @@ Partial Class CleanerForm
         Me.CleanAllButton.Dock = DockStyle.Fill
         Me.CleanAllButton.SetIcon(Nothing)
         Me.CleanAllButton.Location = New System.Drawing.Point(3, 3)
-        Me.CleanAllButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.CleanAllButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.CleanAllButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.CleanAllButton.Name = DecryptString("", key)
         Me.CleanAllButton.Size = New System.Drawing.Size(456, 23)

@@ -19,17 +19,17 @@ Public Class CleanerForm
         Me.WordPadFileMenuButton.SetLauncher(New CleanWordPadFileMenu)
         Me.CleanAllButton.SetLauncher(New LauncherGroup(Me.RealPlayerButton, Me.RecentDocumentsButton, Me.TempFileMenuButton, Me.WinZipFileMenuButton, Me.RecycleBinButton, Me.DAFileMenuButton, Me.IEWebAddressesButton, Me.MPFileMenuButton, Me.RunMenuItemsButton, Me.WinZipSendToButton, Me.WordPadFileMenuButton))
 
-        Me.RealPlayerButton.LookAndFeel.SkinName = AppTheme.ai
-        Me.RecentDocumentsButton.LookAndFeel.SkinName = AppTheme.ai
-        Me.TempFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
-        Me.WinZipFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
-        Me.RecycleBinButton.LookAndFeel.SkinName = AppTheme.ai
-        Me.DAFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
-        Me.IEWebAddressesButton.LookAndFeel.SkinName = AppTheme.ai
-        Me.MPFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
-        Me.RunMenuItemsButton.LookAndFeel.SkinName = AppTheme.ai
-        Me.WinZipSendToButton.LookAndFeel.SkinName = AppTheme.ai
-        Me.WordPadFileMenuButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.RealPlayerButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        Me.RecentDocumentsButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        Me.TempFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        Me.WinZipFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        Me.RecycleBinButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        Me.DAFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        Me.IEWebAddressesButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        Me.MPFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        Me.RunMenuItemsButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        Me.WinZipSendToButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        Me.WordPadFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
 
         Me.RefreshTitle2()
     End Sub
@@ -63,7 +63,7 @@ Friend Class LauncherGroup
             GroupUI.GetLauncher().Launch()
             Application.DoEvents()
         Next
-        Notifier.c([Shared].Translate(DecryptString("", messageKey), 1848, New Object() {}))
+        Notifier.ShowInfo([Shared].Translate(DecryptString("", messageKey), 1848, New Object() {}))
     End Sub
 
     Private ReadOnly Property Description() As String Implements Interfaces.IProgramsLauncher.Description

@@ -17,7 +17,7 @@ Public Class ControlGroup
 	''' </summary>
 	Public Sub RegisterItem(ByVal item As IStatusNotifier)
 		dependencies.Add(item)
-		AddHandler item.Updated, AddressOf Update
+		item.Updated(AddressOf Update)
 		Update(Nothing, Nothing)
 	End Sub
 

@@ -30,7 +30,7 @@ Class DataPanel
             SetItems(cmpArray)
             Focused = False
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 

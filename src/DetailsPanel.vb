@@ -61,7 +61,7 @@ Partial Public Class DetailsPanel
                 End If
             End If
         Catch ex As Exception
-            ErrorLogger.a(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 

@@ -22,10 +22,10 @@ Partial Public Class DiskCleaningPage
 	Public Sub New()
 		InitializeComponent()
 
-		Me.launcherButton.LookAndFeel.SkinName = AppTheme.ai
-		Me.startButton.LookAndFeel.SkinName = AppTheme.ai
-		Me.optionsButton.LookAndFeel.SkinName = AppTheme.ai
-		Me.clearButton.LookAndFeel.SkinName = AppTheme.ai
+		Me.launcherButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+		Me.startButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+		Me.optionsButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+		Me.clearButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
 
 		AddHandler optionsButton.Click, AddressOf optionsButton_Click
 

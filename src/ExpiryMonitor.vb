@@ -40,7 +40,7 @@ Public Module ExpiryMonitor
             CheckVista()
             CheckXPRAM()
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
 
     End Sub
@@ -88,7 +88,7 @@ Public Module ExpiryMonitor
 
         Catch ex As Exception
 
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
 
         End Try
 
@@ -107,7 +107,7 @@ Public Module ExpiryMonitor
             Next
             Return lr
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
             Return 0
         End Try
     End Function
@@ -123,15 +123,15 @@ Public Module ExpiryMonitor
             If (tmp1) Then Exit Sub
 
             If (SystemState.e()) Then
-                If (SettingsStore.d(Module1.DecryptString("", 18), False)) Then Exit Sub
+                If (SettingsStore.GetValue(Module1.DecryptString("", 18), False)) Then Exit Sub
                 AppLog.a(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), 1009), 1009), String.Format(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1858), Module1.DecryptString("", 18), Module1.DecryptString("", 18))))
-                SettingsStore.c(Module1.DecryptString("", 18), True)
+                SettingsStore.SetValue(Module1.DecryptString("", 18), True)
                 Exit Sub
             End If
 
-            If (SettingsStore.d(Module1.DecryptString("", 18), False)) Then Exit Sub
+            If (SettingsStore.GetValue(Module1.DecryptString("", 18), False)) Then Exit Sub
             AppLog.a(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), 1009), 1009), String.Format(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1857), 1857), SystemState.a(), Module1.DecryptString("", 18))))
-            SettingsStore.c(Module1.DecryptString("", 18), True)
+            SettingsStore.SetValue(Module1.DecryptString("", 18), True)
 
         ElseIf (AppTheme.v) Then
 
@@ -140,9 +140,9 @@ Public Module ExpiryMonitor
 
             If (Not result) Then
 
-                If (SettingsStore.d(Module1.DecryptString("", 18), False)) Then Exit Sub
+                If (SettingsStore.GetValue(Module1.DecryptString("", 18), False)) Then Exit Sub
                 AppLog.a(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), 1009), 1009), String.Format(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1857), 1857), SystemState.a(), Module1.DecryptString("", 18))))
-                SettingsStore.c(Module1.DecryptString("", 18), True)
+                SettingsStore.SetValue(Module1.DecryptString("", 18), True)
 
             End If
 
@@ -153,14 +153,14 @@ Public Module ExpiryMonitor
         Dim tmp1 As Date
 
         Try
-            tmp1 = SettingsStore.d(Module1.DecryptString("", 14), DateTime.MinValue)
+            tmp1 = SettingsStore.GetValue(Module1.DecryptString("", 14), DateTime.MinValue)
             If (tmp1.AddDays(30) <= DateTime.Now) Then
                 AppLog.a(New NotificationInfo(Module1.DecryptString("", 14), NotificationKind.Reminder, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1864), 1864), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1865), 1865), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1866), 1866), AddressOf CheckNeroShowDialog))
             Else
                 AppLog.b(Module1.DecryptString("", 14))
             End If
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
             AppLog.a(New NotificationInfo(Module1.DecryptString("", 14), NotificationKind.Reminder, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1864), 1864), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1865), 1865), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1866), 1866), AddressOf CheckNeroShowDialog))
         End Try
     End Sub
@@ -169,14 +169,14 @@ Public Module ExpiryMonitor
         Dim tmp1 As Date
 
         Try
-            tmp1 = SettingsStore.d(Module1.DecryptString("", 1), DateTime.MinValue)
+            tmp1 = SettingsStore.GetValue(Module1.DecryptString("", 1), DateTime.MinValue)
             If (tmp1.AddDays(14) <= DateTime.Now) Then
                 AppLog.a(New NotificationInfo(Module1.DecryptString("", 1), NotificationKind.Reminder, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1871), 1871), Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1872), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1873), 1873), AddressOf CheckOldShowDialog))
             Else
                 AppLog.b(Module1.DecryptString("", 1))
             End If
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
             AppLog.a(New NotificationInfo(Module1.DecryptString("", 1), NotificationKind.Reminder, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1871), 1871), Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1872), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1873), 1873), AddressOf CheckOldShowDialog))
         End Try
     End Sub
@@ -197,14 +197,14 @@ Public Module ExpiryMonitor
         Dim tmp1 As Date
 
         Try
-            tmp1 = SettingsStore.d(Module1.DecryptString("", 2), DateTime.MinValue)
+            tmp1 = SettingsStore.GetValue(Module1.DecryptString("", 2), DateTime.MinValue)
             If (tmp1.AddDays(14) <= DateTime.Now) Then
                 AppLog.a(New NotificationInfo(Module1.DecryptString("", 2), NotificationKind.Recommendation, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1859), 1859), Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1860), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1861), 1861), AddressOf CheckOldUnusedShowDialog))
             Else
                 AppLog.b(Module1.DecryptString("", 2))
             End If
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
 
             AppLog.a(New NotificationInfo(Module1.DecryptString("", 2), NotificationKind.Recommendation, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1859), 1859), Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1862), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1861), 1861), AddressOf CheckOldUnusedShowDialog))
 
@@ -214,7 +214,7 @@ Public Module ExpiryMonitor
 
     Private Sub CheckOldUnusedShowDialog()
 
-        Dim tmp1 As Date = SettingsStore.d(Module1.DecryptString("", 4), DateTime.MinValue)
+        Dim tmp1 As Date = SettingsStore.GetValue(Module1.DecryptString("", 4), DateTime.MinValue)
 
         If (tmp1.AddDays(14) <= DateTime.Now) Then
             Dim tmp2 As String = Localizator.[Shared].Translate(Module1.DecryptString("", 4), 1863)

@@ -96,7 +96,7 @@ Partial Class FileEntryPanel
         'SimpleButtonDelete
         '
         Me.SimpleButtonDelete.Location = New System.Drawing.Point(721, 13)
-        Me.SimpleButtonDelete.LookAndFeel.SkinName = AppTheme.Skin
+        Me.SimpleButtonDelete.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.SimpleButtonDelete.LookAndFeel.UseDefaultLookAndFeel = False
         Me.SimpleButtonDelete.Name = "SimpleButtonDelete"
         Me.SimpleButtonDelete.Size = New System.Drawing.Size(75, 23)
@@ -115,7 +115,7 @@ Partial Class FileEntryPanel
         Me.SelectCheckBox.Properties.Appearance.Options.UseForeColor = True
         Me.SelectCheckBox.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Default
         Me.SelectCheckBox.Properties.Caption = [Shared].Translate("#1222", 1222)
-        Me.SelectCheckBox.Properties.LookAndFeel.SkinName = AppTheme.Skin
+        Me.SelectCheckBox.Properties.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.SelectCheckBox.Properties.LookAndFeel.UseDefaultLookAndFeel = False
         Me.SelectCheckBox.Size = New System.Drawing.Size(64, 18)
         Me.SelectCheckBox.TabIndex = 11

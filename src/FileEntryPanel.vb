@@ -111,7 +111,7 @@ Public Class FileEntryPanel
                     lDetails.Add(lVersion.Language)
                     lDetails.Add(lVersion.Comments)
                 Catch ex As Exception
-                    ErrorLogger.Log(ex)
+                    ErrorLogger.LogException(ex)
                 End Try
 
                 Dim lIcon As Image = Nothing
@@ -119,17 +119,17 @@ Public Class FileEntryPanel
                 Try
                     lIcon = Bitmap.FromHicon(ExtractIcon(Marshal.GetHINSTANCE(System.Reflection.Assembly.GetExecutingAssembly.GetModules()(0)), FilePath, 0))
                 Catch ex As Exception
-                    ErrorLogger.LogWarning(ex)
+                    ErrorLogger.LogException(ex)
                 End Try
 
                 Dim lInfoForm As New InfoDialog(lDetails, lIcon, ItemName)
 
                 lInfoForm.ShowDialog()
             Else
-                Notifier.Report(String.Format([Shared].Translate("", 1214), FilePath))
+                Notifier.ShowError(String.Format([Shared].Translate("", 1214), FilePath))
             End If
         Catch ex As Exception
-            ErrorLogger.Log(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -140,20 +140,20 @@ Public Class FileEntryPanel
             Process.Start(FilePath)
 
         Catch ex As Exception
-            Notifier.Report(String.Format([Shared].Translate("äãçñéì øãåé ×Ž{0} - ĺСåï Ä{1}ÌéëåÏË ÞÁùåÄÈÏçí Ý×ŽáÌãåÕˋ áä, è×áéí ñØëàæ Ì×ÑãÕ ÄãçòÄéÏÆ. íÈÑÍˋÇëÓ ÌãéÌÍÄÑ × åÒÈéÚë Ý×éÌÉìë.", 1215), FilePath, ex.Message))
+            Notifier.ShowError(String.Format([Shared].Translate("äãçñéì øãåé ×Ž{0} - ĺСåï Ä{1}ÌéëåÏË ÞÁùåÄÈÏçí Ý×ŽáÌãåÕˋ áä, è×áéí ñØëàæ Ì×ÑãÕ ÄãçòÄéÏÆ. íÈÑÍˋÇëÓ ÌãéÌÍÄÑ × åÒÈéÚë Ý×éÌÉìë.", 1215), FilePath, ex.Message))
         End Try
     End Sub
 #End Region
 #Region "OnActionClicked"
     Public Sub OnActionClicked(ByVal sender As Object, ByVal e As System.EventArgs)
-        If Notifier.Warning(String.Format([Shared].Translate("äãçñéì øãåé × äåÄÈÉñ ÌéëåÏ ÄëÙï ×áÉ Au3Info {0}ÌéëåÏË Ý×ŽçåÕˋ Ùå ñëï ÐÙÇòëÓ?", 1216), ItemName)) = Windows.Forms.DialogResult.Yes Then
+        If Notifier.Confirm(String.Format([Shared].Translate("äãçñéì øãåé × äåÄÈÉñ ÌéëåÏ ÄëÙï ×áÉ Au3Info {0}ÌéëåÏË Ý×ŽçåÕˋ Ùå ñëï ÐÙÇòëÓ?", 1216), ItemName)) = Windows.Forms.DialogResult.Yes Then
 
             Try
                 Cursor = Cursors.WaitCursor
                 ActionHandler.DeleteItemFile(Item)
                 RaiseEvent RefreshRequested(Me, EventArgs.Empty)
             Catch ex As Exception
-                ErrorLogger.Log(ex)
+                ErrorLogger.LogException(ex)
             Finally
                 Cursor = Cursors.Default
             End Try

@@ -10,7 +10,7 @@ Partial Public Class FileListPopulator
                 PathSuffixes.a(DecryptString("", 3), A_0, PathSuffixes.Hive.Machine, PathSuffixes.Access.Read)
             End If
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 
@@ -39,7 +39,7 @@ Partial Public Class FileListPopulator
                 objProcess.Close()
             End If
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
         If A_0.ToLower().Contains(".exe") Then
             Return DecryptString("", 6)
@@ -124,7 +124,7 @@ Partial Public Class FileListPopulator
                     Try
                         sItems(5) = GetFileDate(sItems(7))
                     Catch ex As Exception
-                        ErrorLogger.b(ex)
+                        ErrorLogger.ReportException(ex)
                     End Try
                     sItems(8) = _currentItem.FileSystemPath.ToString()
                     lvItm = New System.Windows.Forms.ListViewItem(sItems)

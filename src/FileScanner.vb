@@ -33,7 +33,7 @@ Public Class FileScanner
                         count += 1S
                     Loop
                 Catch ex As Exception
-                    ErrorLogger.c(ex)
+                    ErrorLogger.LogException(ex)
                 End Try
             Finally
                 reader.Close()
@@ -88,7 +88,7 @@ Public Class FileScanner
             _pathInfo = New PathInfo(CStr(target & Path.DirectorySeparatorChar & entryName & Module1.DecryptString("", 19)))
             _pathInfo.e(entryValue)
             _pathInfo.j()
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -173,7 +173,7 @@ Public Class FileScanner
                 File.Delete(CStr(ResolveLocation(item.SubItems.Item(3).Text, item.Checked) & Path.DirectorySeparatorChar & item.Text & Module1.DecryptString("", 12) & item.SubItems.Item(6).Text))
             End If
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -195,11 +195,11 @@ Public Class FileScanner
                     File.Move(srcPath, dstPath)
                     item.SubItems.Item(5).Text = dstPath
                 Catch moveEx As Exception
-                    ErrorLogger.c(moveEx)
+                    ErrorLogger.LogException(moveEx)
                 End Try
             End If
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -214,7 +214,7 @@ Public Class FileScanner
                 AddFileEntries(startupFiles, True, Module1.DecryptString("", 19), suppressCount)
             End If
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
         End Try
 
         Dim disabledFolder As String
@@ -225,7 +225,7 @@ Public Class FileScanner
                 AddFileEntries(startupFiles, False, Module1.DecryptString("", 19), suppressCount)
             End If
         Catch ex2 As Exception
-            ErrorLogger.c(ex2)
+            ErrorLogger.LogException(ex2)
         End Try
     End Sub
 
@@ -240,7 +240,7 @@ Public Class FileScanner
                 AddFileEntries(startupFiles, True, Module1.DecryptString("", 4), suppressCount)
             End If
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
         End Try
 
         Dim disabledFolder As String
@@ -251,7 +251,7 @@ Public Class FileScanner
                 AddFileEntries(startupFiles, False, Module1.DecryptString("", 4), suppressCount)
             End If
         Catch ex2 As Exception
-            ErrorLogger.c(ex2)
+            ErrorLogger.LogException(ex2)
         End Try
     End Sub
 
@@ -275,15 +275,15 @@ Public Class FileScanner
                         End If
                     Catch moduleEx As Exception
                         _processNames(index) = runningProcess.ProcessName
-                        ErrorLogger.c(moduleEx)
+                        ErrorLogger.LogException(moduleEx)
                     End Try
                     index += 1
                 Catch itemEx As Exception
-                    ErrorLogger.c(itemEx)
+                    ErrorLogger.LogException(itemEx)
                 End Try
             Next
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -355,7 +355,7 @@ Public Class FileScanner
                 AddRegistryEntry(key, valueName, enabled, location, suppressCount)
             Next
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -364,7 +364,7 @@ Public Class FileScanner
         Try
             key = root.OpenSubKey(subKey)
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
             Return
         End Try
         If key IsNot Nothing Then
@@ -375,11 +375,11 @@ Public Class FileScanner
                             AddRegistryEntry(key, valueName, enabled, location, suppressCount)
                         End If
                     Catch valueEx As Exception
-                        ErrorLogger.c(valueEx)
+                        ErrorLogger.LogException(valueEx)
                     End Try
                 Next
             Catch listEx As Exception
-                ErrorLogger.c(listEx)
+                ErrorLogger.LogException(listEx)
                 Return
             End Try
         End If
@@ -400,7 +400,7 @@ Public Class FileScanner
                 Next
                 Return False
             Catch ex As Exception
-                ErrorLogger.c(ex)
+                ErrorLogger.LogException(ex)
                 Return False
             End Try
         End If
@@ -446,7 +446,7 @@ Public Class FileScanner
                 _items.Add(item)
             End If
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -497,12 +497,12 @@ Public Class FileScanner
                     End If
                     _items.Add(item)
                 Catch fileEx As Exception
-                    ErrorLogger.c(fileEx)
+                    ErrorLogger.LogException(fileEx)
                     Continue For
                 End Try
             Next
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -516,7 +516,7 @@ Public Class FileScanner
                 End If
             End If
         Catch ex As Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -578,13 +578,13 @@ Public Class FileScanner
                                 _pathInfo = New PathInfo(fileName)
                                 writer.WriteLine(_pathInfo.k())
                             Catch fileEx As Exception
-                                ErrorLogger.c(fileEx)
+                                ErrorLogger.LogException(fileEx)
                             End Try
                         Next
                     End If
                 Next
             Catch ex As Exception
-                ErrorLogger.c(ex)
+                ErrorLogger.LogException(ex)
             End Try
         Finally
             writer.Close()

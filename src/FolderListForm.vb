@@ -13,8 +13,8 @@ Public Class FolderListForm
         LoadEntries()
         cmsMultiConvert = New ContextMenuStrip
         cmsMultiConvert.ImageScalingSize = New Size(24, 24)
-        cmsMultiConvert.Items.Add([Shared].Translate("", &H674), ImageLoader.a(""), New EventHandler(AddressOf OpenMenuItem_Click))
-        cmsMultiConvert.Items.Add([Shared].Translate("", &H675), ImageLoader.a(""), New EventHandler(AddressOf EditMenuItem_Click))
+        cmsMultiConvert.Items.Add([Shared].Translate("", &H674), ImageLoader.GetImage(""), New EventHandler(AddressOf OpenMenuItem_Click))
+        cmsMultiConvert.Items.Add([Shared].Translate("", &H675), ImageLoader.GetImage(""), New EventHandler(AddressOf EditMenuItem_Click))
         _fileList.ContextMenuStrip = cmsMultiConvert
         BarManager1.AllowQuickCustomization = False
         BarManager1.AllowCustomization = False
@@ -45,7 +45,7 @@ Public Class FolderListForm
     End Sub
     Private Sub ListView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _fileList.DoubleClick
         Me.Cursor = Cursors.WaitCursor
-        Try : Process.Start(_fileList.SelectedItems(0).SubItems(1).Text) : Catch ex As Exception : ErrorLogger.b(ex) : End Try
+        Try : Process.Start(_fileList.SelectedItems(0).SubItems(1).Text) : Catch ex As Exception : ErrorLogger.ReportException(ex) : End Try
         Me.Cursor = Cursors.Default
     End Sub
     Private Sub ManualAddressInput(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tbAdd.ItemClick
@@ -53,7 +53,7 @@ Public Class FolderListForm
             If _fileList.SelectedItems.Count = 0 Then Exit Sub
             ListView_DoubleClick(Nothing, Nothing)
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
     Private Sub AddTask(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tbBrowse.ItemClick
@@ -63,7 +63,7 @@ Public Class FolderListForm
             Dim osFolderForm As New RegistryEditorForm
             osFolderForm.ShowDialog()
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
     Private Sub LoadEntries()
@@ -72,7 +72,7 @@ Public Class FolderListForm
             Dim osManager As New RegistryEditorForm
             osManager.LoadRegistryEntries(_fileList)
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 End Class

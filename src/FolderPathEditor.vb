@@ -62,7 +62,7 @@ Public Class FolderPathEditor
                 m_defaultValue = t_value
                 m_toolTip.SetToolTip(Me, m_tweaker.Description)
             Catch ex As Exception
-                ErrorLogger.LogEvent(ex)
+                ErrorLogger.LogException(ex)
             End Try
         End Set
     End Property
@@ -85,7 +85,7 @@ Public Class FolderPathEditor
 
 #End Region
 
-    Public Sub RefreshValue()
+    Public Sub RefreshValue() Implements IRestorable.RefreshValue
         If (m_tweaker Is Nothing) Then
             Return
         End If
@@ -106,7 +106,7 @@ Public Class FolderPathEditor
                 Me.FolderPath = dlgFolder.SelectedPath
             End If
         Catch ex As Exception
-            ErrorLogger.LogEvent(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 

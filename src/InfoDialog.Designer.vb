@@ -58,7 +58,7 @@ Partial Class InfoDialog
         '
         Me.btnOK.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnOK.Location = New System.Drawing.Point(488, 304)
-        Me.btnOK.LookAndFeel.SkinName = AppTheme.ai
+        Me.btnOK.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.btnOK.LookAndFeel.UseDefaultLookAndFeel = False
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(75, 23)

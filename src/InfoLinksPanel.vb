@@ -44,7 +44,7 @@ Partial Public Class InfoLinksPanel
         Try
             Process.Start(String.Format("", ""))
         Catch ex As Exception
-            ErrorLogger.ReportUnexpectedError(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 
@@ -52,7 +52,7 @@ Partial Public Class InfoLinksPanel
         Try
             Process.Start("")
         Catch ex As Exception
-            ErrorLogger.ReportUnexpectedError(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 
@@ -60,7 +60,7 @@ Partial Public Class InfoLinksPanel
         Try
             Process.Start("")
         Catch ex As Exception
-            ErrorLogger.ReportUnexpectedError(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 

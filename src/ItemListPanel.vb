@@ -8,7 +8,7 @@ Public Class ItemListPanel
     Sub New()
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
-        BarAndDockingController1.LookAndFeel.SkinName = AppTheme.ai
+        BarAndDockingController1.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Manager1.AllowQuickCustomization = False
         Manager1.AllowCustomization = False
         Manager1.ShowFullMenus = False
@@ -332,7 +332,7 @@ Public Class ItemListPanel
     Private Sub ApplyButton_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
         Dim key As Integer = 8
         lvSaveChangesClick(Me.ListView1)
-        If Notifier.d([Shared].Translate(Module1.DecryptString("byyqDrttmp[yXLFZGDFEENotXCGEHCAXVQaHSqvplp\Ipx\vq]cHzsKyqTvswE{`J]ǟ{ޟTsjTq", key), 1606)) = Windows.Forms.DialogResult.Yes Then
+        If Notifier.Confirm([Shared].Translate(Module1.DecryptString("byyqDrttmp[yXLFZGDFEENotXCGEHCAXVQaHSqvplp\Ipx\vq]cHzsKyqTvswE{`J]ǟ{ޟTsjTq", key), 1606)) = Windows.Forms.DialogResult.Yes Then
             ItemOperations.a(ItemOperations.RebootMode.Normal)
         End If
     End Sub
@@ -353,11 +353,11 @@ Public Class ItemListPanel
         LoadItems()
         cm1 = New ContextMenuStrip()
         cm1.ImageScalingSize = New System.Drawing.Size(24, 24)
-        cm1.Items.Add([Shared].Translate(Module1.DecryptString("]t}\ctm{", key), 1565), ImageLoader.a(Module1.DecryptString("abCtQ]^dJjd^ĳ", key)), New EventHandler(AddressOf Me.ChangeIconMenu_Click))
-        cm1.Items.Add([Shared].Translate(Module1.DecryptString("F|f{zpGg{a", key), 1563), ImageLoader.a(Module1.DecryptString("abCtQ]^dVyaXgn~", key)), New EventHandler(AddressOf Me.RenameMenu_Click))
-        cm1.Items.Add([Shared].Translate(Module1.DecryptString("F|f{zp\}~xgAp\x{", key), 1566), ImageLoader.a(Module1.DecryptString("abCtQ]^dIyjWy", key)), New EventHandler(AddressOf Me.RestoreMenu_Click))
-        cm1.Items.Add([Shared].Translate(Module1.DecryptString("I`|aZlf", key), 1567), ImageLoader.a(Module1.DecryptString("abCtQ]^dWlRgo^", key)), New EventHandler(AddressOf RestoreAllMenu_Click))
-        cm1.Items.Add([Shared].Translate(Module1.DecryptString("Igp\Ctm{f", key), 1568), ImageLoader.a(Module1.DecryptString("abCtQZ^d]ogr_V^{x{wW|eȇ", key)), New EventHandler(AddressOf ApplyMenu_Click))
+        cm1.Items.Add([Shared].Translate(Module1.DecryptString("]t}\ctm{", key), 1565), ImageLoader.GetImage(Module1.DecryptString("abCtQ]^dJjd^ĳ", key)), New EventHandler(AddressOf Me.ChangeIconMenu_Click))
+        cm1.Items.Add([Shared].Translate(Module1.DecryptString("F|f{zpGg{a", key), 1563), ImageLoader.GetImage(Module1.DecryptString("abCtQ]^dVyaXgn~", key)), New EventHandler(AddressOf Me.RenameMenu_Click))
+        cm1.Items.Add([Shared].Translate(Module1.DecryptString("F|f{zp\}~xgAp\x{", key), 1566), ImageLoader.GetImage(Module1.DecryptString("abCtQ]^dIyjWy", key)), New EventHandler(AddressOf Me.RestoreMenu_Click))
+        cm1.Items.Add([Shared].Translate(Module1.DecryptString("I`|aZlf", key), 1567), ImageLoader.GetImage(Module1.DecryptString("abCtQ]^dWlRgo^", key)), New EventHandler(AddressOf RestoreAllMenu_Click))
+        cm1.Items.Add([Shared].Translate(Module1.DecryptString("Igp\Ctm{f", key), 1568), ImageLoader.GetImage(Module1.DecryptString("abCtQZ^d]ogr_V^{x{wW|eȇ", key)), New EventHandler(AddressOf ApplyMenu_Click))
         Me.ListView1.ContextMenuStrip = cm1
     End Sub
 End Class

@@ -91,14 +91,14 @@ Public Class LauncherButton
 			Dim usesWaitForm As Boolean = Attribute.GetCustomAttribute(launcherType, GetType(WaitFormUser)) IsNot Nothing
 			If usesWaitForm Then
 				BusyDialog.ShowWaiting(New MethodInvoker(AddressOf RunLauncher))
-				Notifier.ShowMessage(Localizator.[Shared].Translate("", 2578, New Object() {}))
+				Notifier.ShowInfo(Localizator.[Shared].Translate("", 2578, New Object() {}))
 			Else
 				Application.DoEvents()
 				_launcher.Launch()
 			End If
 			RaiseEvent LaunchCompleted(Me, EventArgs.Empty)
 		Catch ex As Exception
-			ErrorLogger.Log(ex)
+			ErrorLogger.LogException(ex)
 		Finally
 			Cursor.Current = Cursors.Default
 		End Try

@@ -5,7 +5,7 @@ Partial Public Class LegendDialog
 #Region ""
     Public Sub New()
         InitializeComponent()
-        OkButton.LookAndFeel.SkinName = AppTheme.ai
+        OkButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Retranslate()
     End Sub
 

@@ -45,11 +45,11 @@ Partial Public Class ListPanel
     ''' </summary>
     Shared Sub New()
         Try
-            ComponentBackgroundImage = ImageLoader.a(Module1.DecryptString("", 12))
+            ComponentBackgroundImage = ImageLoader.GetImage(Module1.DecryptString("", 12))
             BackgroundImageHeight = ComponentBackgroundImage.Height
             BackgroundImageWidth = ComponentBackgroundImage.Width
         Catch ex As Exception
-            ErrorLogger.a(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -79,7 +79,7 @@ Partial Public Class ListPanel
     Public Sub New(ByVal caption As String, ByVal ParamArray panels As SlidingLabelPanel())
         Me.New()
         Title = caption
-        ErrorLogger.a(Localizator.[Shared].Translate(Module1.DecryptString("", 15), 1189, New Object() {}) & caption)
+        ErrorLogger.Log(Localizator.[Shared].Translate(Module1.DecryptString("", 15), 1189, New Object() {}) & caption)
         SetItems(panels)
     End Sub
 
@@ -305,7 +305,7 @@ Partial Public Class ListPanel
     ''' Refreshes the control and all its children
     ''' </summary>
     Private Shared Sub LoadTextForComponents(ByVal target As Control)
-        Dim nextComponent As IRefreshable = TryCast(target, IRefreshable)
+        Dim nextComponent As IRestorable = TryCast(target, IRestorable)
         If nextComponent IsNot Nothing Then
             nextComponent.RefreshValue()
         End If

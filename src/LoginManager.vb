@@ -69,21 +69,21 @@ Public NotInheritable Class LoginManager
         If AppTheme.IsDesignMode Then Return
 
         Try
-            Dim userName As String = SettingsStore.ReadValue(Of String)(DecryptString("", 14), String.Empty)
-            Dim licenseKey As String = SettingsStore.ReadValue(Of String)(DecryptString("", 14), String.Empty)
+            Dim userName As String = SettingsStore.GetValue(Of String)(DecryptString("", 14), String.Empty)
+            Dim licenseKey As String = SettingsStore.GetValue(Of String)(DecryptString("", 14), String.Empty)
             VerifyLicense(userName, licenseKey)
-            Dim storedValue As String = SettingsStore.ReadUserValue(Of String)(String.Concat(DecryptString("", 14), AppTheme.ProductKeySuffix), String.Empty)
+            Dim storedValue As String = SettingsStore.GetValue(Of String)(String.Concat(DecryptString("", 14), AppTheme.ProductKeySuffix), String.Empty)
             _locked = _locked AndAlso String.IsNullOrEmpty(storedValue)
             If _locked Then Return
         Catch ex As Exception
-            ErrorLogger.Log(ex)
+            ErrorLogger.LogException(ex)
         End Try
 
         Try
             _session = New LicenseSession(15, AppTheme.LicenseFolder)
             _session.Load()
         Catch ex As Exception
-            ErrorLogger.Log(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -92,10 +92,10 @@ Public NotInheritable Class LoginManager
 
         If _locked Then
             Try
-                SettingsStore.WriteValue(Of String)(DecryptString("", 17), userName)
-                SettingsStore.WriteValue(Of String)(DecryptString("", 17), licenseKey)
+                SettingsStore.SetValue(Of String)(DecryptString("", 17), userName)
+                SettingsStore.SetValue(Of String)(DecryptString("", 17), licenseKey)
             Catch ex As Exception
-                ErrorLogger.Log(ex)
+                ErrorLogger.LogException(ex)
             End Try
         End If
 

@@ -24,14 +24,14 @@ Public Class MainForm
         'Update column width to fill whole tree
         desktopColumn.Width = Me.Width
 
-        _wallpaperPicture.Image = ImageLoader.a("NT_Registry")
-        setupPicture.Image = ImageLoader.a("NT_Registry")
+        _wallpaperPicture.Image = ImageLoader.GetImage("NT_Registry")
+        setupPicture.Image = ImageLoader.GetImage("NT_Registry")
 
         'Context menu
         contextMenu = New ContextMenuStrip
         contextMenu.ImageScalingSize = New Size(24, 24)
-        contextMenu.Items.Add([Shared].Translate("Go to item's location", 1243), ImageLoader.a("NT_ZoomIn"), AddressOf contextMenuResetClick)
-        contextMenu.Items.Add([Shared].Translate("Set as Wallpaper", 1221), ImageLoader.a("NT_Wallpaper"), AddressOf contextMenuRootKeyClick)
+        contextMenu.Items.Add([Shared].Translate("Go to item's location", 1243), ImageLoader.GetImage("NT_ZoomIn"), AddressOf contextMenuResetClick)
+        contextMenu.Items.Add([Shared].Translate("Set as Wallpaper", 1221), ImageLoader.GetImage("NT_Wallpaper"), AddressOf contextMenuRootKeyClick)
         tree.ContextMenuStrip = contextMenu
 
         'Disable customization
@@ -141,7 +141,7 @@ Public Class MainForm
 
             tree.EndUpdate()
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 
@@ -185,7 +185,7 @@ Public Class MainForm
 
             tree.Nodes.Remove(tree.FocusedNode)
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 
@@ -219,7 +219,7 @@ Public Class MainForm
                 noWallpaperButton.Text = [Shared].Translate([Shared].Translate([Shared].Translate("Set No Wallpaper", 1525), 1525), 1525)
             End If
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 
@@ -332,7 +332,7 @@ Public Class MainForm
 
                 MessageBox.Show([Shared].Translate("SetupWallpapers", 1537), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
-                ErrorLogger.b(ex)
+                ErrorLogger.ReportException(ex)
             End Try
         End If
     End Sub

@@ -28,12 +28,12 @@ Partial Public Class PasswordDialog
   Private Sub OnLookupClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
     Try
       If (AppTheme.x) Then
-        Notifier.c(Localizator.[Shared].Translate(Module1.STR, 907, New Object() {}))
+        Notifier.ShowInfo(Localizator.[Shared].Translate(Module1.STR, 907, New Object() {}))
       Else
         System.Diagnostics.Process.Start(Module1.STR)
       End If
     Catch
-      Notifier.b(String.Format(Localizator.[Shared].Translate(Module1.STR, 1191, New Object() {}), Module1.STR))
+      Notifier.ShowError(String.Format(Localizator.[Shared].Translate(Module1.STR, 1191, New Object() {}), Module1.STR))
     End Try
   End Sub
 
@@ -43,24 +43,24 @@ Partial Public Class PasswordDialog
 
   Private Sub OnOk(ByVal sender As System.Object, ByVal e As System.EventArgs)
     If (Me.txtName.Text.Trim.Length = 0) Then
-      Notifier.b(Localizator.[Shared].Translate(Module1.STR, 1192, New Object() {}))
+      Notifier.ShowError(Localizator.[Shared].Translate(Module1.STR, 1192, New Object() {}))
     ElseIf Me.txtPassword.Text.Trim.Length = 0 Then
-      Notifier.b(Localizator.[Shared].Translate(Module1.STR, 1193, New Object() {}))
+      Notifier.ShowError(Localizator.[Shared].Translate(Module1.STR, 1193, New Object() {}))
     Else
       Try
         If (LoginManager.TryLogin(Me.txtName.Text, Me.txtPassword.Text)) Then
           Me.DialogResult = System.Windows.Forms.DialogResult.OK
           Me.Close()
 
-          Notifier.c(Localizator.[Shared].Translate(Module1.STR, 1194, New Object() {}) + Module1.STR)
+          Notifier.ShowInfo(Localizator.[Shared].Translate(Module1.STR, 1194, New Object() {}) + Module1.STR)
           LoginManager.SetLocked(True)
         Else
           Dim el As String = String.Format(Localizator.[Shared].Translate(Module1.STR, 1195, New Object() {}), Module1.STR, Module1.STR)
 
-          Notifier.b(Localizator.[Shared].Translate(Module1.STR, 1196, New Object() {}) + el)
+          Notifier.ShowError(Localizator.[Shared].Translate(Module1.STR, 1196, New Object() {}) + el)
         End If
       Catch ex As System.Exception
-        ErrorLogger.b(ex)
+        ErrorLogger.ReportException(ex)
       End Try
     End If
   End Sub

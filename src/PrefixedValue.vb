@@ -44,7 +44,7 @@ Public Class PrefixedValue
             Next
             Return result
         Catch ex As Exception
-            ErrorLogger.LogError(ex)
+            ErrorLogger.LogException(ex)
             Return ""
         End Try
     End Function

@@ -170,7 +170,7 @@ Module ProcessUtilities
                 Return filePath
             End If
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
 
         Return ""
@@ -239,7 +239,7 @@ Module ProcessUtilities
                 Return True
             End If
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
         Return False
     End Function
@@ -293,7 +293,7 @@ Module ProcessUtilities
             End If
             Return True
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
             Return False
         End Try
     End Function

@@ -13,7 +13,7 @@ Public Class ProgramsForm2
         InitializeComponent()
 
         'Меняем темы на свои
-        BarAndDockingController1.LookAndFeel.SkinName = AppTheme.ai
+        BarAndDockingController1.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.BarManager1.AllowQuickCustomization = False
         Me.BarManager1.AllowCustomization = False
         Me.BarManager1.ShowFullMenus = False
@@ -79,7 +79,7 @@ Public Class ProgramsForm2
             If RegistryHelper.TrySetExpandValue(ListView1.SelectedItems(0).SubItems(3).Text, ListView1.SelectedItems(0).SubItems(2).Text) Then
                 ListView1.SelectedItems(0).SubItems(4).Text = ListView1.SelectedItems(0).SubItems(2).Text
             Else
-                Notifier.b(Localizator.[Shared].Translate("File association already exist.", 1609, New Object(-1) {}))
+                Notifier.ShowError(Localizator.[Shared].Translate("File association already exist.", 1609, New Object(-1) {}))
                 Return
             End If
         End If
@@ -107,7 +107,7 @@ Public Class ProgramsForm2
             Me.RefreshContextMenuSettings(Nothing, Nothing)
             ProgramsRegistry.a()
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
             Return
         End Try
 
@@ -133,7 +133,7 @@ Public Class ProgramsForm2
                 End If
             End If
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
     Private Sub RestoreFileType(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
@@ -160,7 +160,7 @@ Public Class ProgramsForm2
                 Me.RefreshContextMenuSettings(Nothing, Nothing)
                 ProgramsRegistry.a()
             Catch ex As Exception
-                ErrorLogger.b(ex)
+                ErrorLogger.ReportException(ex)
             End Try
         End If
     End Sub
@@ -171,8 +171,8 @@ Public Class ProgramsForm2
         RefreshTimer.Enabled = True
         _ContextMenu = New ContextMenuStrip
         _ContextMenu.ImageScalingSize = New Size(24, 24)
-        _ContextMenu.Items.Add(Localizator.[Shared].Translate("Change", 1565, New Object(-1) {}), ImageLoader.a("FileTypesIcons.ico"), New System.EventHandler(AddressOf Me.ChangeMenuItem_Click))
-        _ContextMenu.Items.Add(Localizator.[Shared].Translate("Reset", 1608, New Object(-1) {}), ImageLoader.a("FileTypesIcons.ico"), New System.EventHandler(AddressOf Me.RestoreMenuItem_Click))
+        _ContextMenu.Items.Add(Localizator.[Shared].Translate("Change", 1565, New Object(-1) {}), ImageLoader.GetImage("FileTypesIcons.ico"), New System.EventHandler(AddressOf Me.ChangeMenuItem_Click))
+        _ContextMenu.Items.Add(Localizator.[Shared].Translate("Reset", 1608, New Object(-1) {}), ImageLoader.GetImage("FileTypesIcons.ico"), New System.EventHandler(AddressOf Me.RestoreMenuItem_Click))
         ListView1.ContextMenuStrip = _ContextMenu
         RegistryHelper.PopulateList(ListView1, ImageList1)
     End Sub

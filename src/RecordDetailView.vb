@@ -36,10 +36,10 @@ Partial Public Class RecordDetailView
             End If
             Try
                 If data.a(cpuid).n() IsNot Nothing Then
-                    pbCpu.BackgroundImage = ImageLoader.a(Reflection.Assembly.GetAssembly(GetType(DataSource)), Module1.DecryptString("", 0) & data.a(cpuid).n().ToLower() & Module1.DecryptString("", 0))
+                    pbCpu.BackgroundImage = ImageLoader.GetImage(Reflection.Assembly.GetAssembly(GetType(DataSource)), Module1.DecryptString("", 0) & data.a(cpuid).n().ToLower() & Module1.DecryptString("", 0))
                 End If
             Catch ex As Exception
-                ErrorLogger.a(Module1.DecryptString("", 0), ex)
+                ErrorLogger.Log(Module1.DecryptString("", 0), ex)
             End Try
             If data.a(cpuid).s().Length > 0 Then
                 Render(data, 0, lbL4, tbLevel1Col1, tbLevel1Col2, tbLevel1Col3, tbLevel1Col4)
@@ -120,7 +120,7 @@ Partial Public Class RecordDetailView
                 End If
             End If
         Catch ex As Exception
-            ErrorLogger.a(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 

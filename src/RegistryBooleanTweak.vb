@@ -24,10 +24,10 @@ Public Class RegistryBooleanTweak
     REM ==========================================================================================================
     Private Property Value() As Boolean Implements IBooleanTweaker.Value
         Get
-            Return SettingsStore.Read(Of Boolean)(keyName, False)
+            Return SettingsStore.GetValue(Of Boolean)(keyName, False)
         End Get
         Set(ByVal value As Boolean)
-            SettingsStore.Write(Of Boolean)(keyName, value)
+            SettingsStore.SetValue(Of Boolean)(keyName, value)
         End Set
     End Property
 

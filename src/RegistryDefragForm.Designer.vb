@@ -45,7 +45,7 @@ Partial Class RegistryDefragForm
         Me.btnPause.Enabled = False
         Me.btnPause.SetIcon(Nothing)
         Me.btnPause.Location = New System.Drawing.Point(214, 30)
-        Me.btnPause.LookAndFeel.SkinName = AppTheme.CurrentSkin
+        Me.btnPause.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.btnPause.LookAndFeel.UseDefaultLookAndFeel = False
         Me.btnPause.Name = "btnPause"
         Me.btnPause.Size = New System.Drawing.Size(168, 31)
@@ -60,7 +60,7 @@ Partial Class RegistryDefragForm
         Me.btn_clean.Cursor = System.Windows.Forms.Cursors.Default
         Me.btn_clean.SetIcon(Nothing)
         Me.btn_clean.Location = New System.Drawing.Point(6, 30)
-        Me.btn_clean.LookAndFeel.SkinName = AppTheme.CurrentSkin
+        Me.btn_clean.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.btn_clean.LookAndFeel.UseDefaultLookAndFeel = False
         Me.btn_clean.Name = "btn_clean"
         Me.btn_clean.Size = New System.Drawing.Size(168, 31)

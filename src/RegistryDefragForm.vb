@@ -10,8 +10,8 @@ Public Class RegistryDefragForm
         InitializeComponent()
         ControlsInit()
 
-        btnPause.LookAndFeel.SkinName = AppTheme.CurrentSkin
-        btn_clean.LookAndFeel.SkinName = AppTheme.CurrentSkin
+        btnPause.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        btn_clean.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         btn_clean.BackColor = AppTheme.LinkColor
         btnPause.BackColor = AppTheme.LinkColor
         ApplyLocalization()
@@ -80,7 +80,7 @@ Public Class RegistryDefragForm
         Try
             BusyDialog.ShowWithText(Translate("RegAutoDefrag", 1343), New MethodInvoker(AddressOf ProcessStart))
         Catch ex As Exception
-            ErrorLogger.Log(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 

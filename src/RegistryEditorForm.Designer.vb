@@ -115,7 +115,7 @@ Partial Class RegistryEditorForm
         '
         'DefaultLookAndFeel1
         '
-        Me.DefaultLookAndFeel1.LookAndFeel.SkinName = AppTheme.SkinName
+        Me.DefaultLookAndFeel1.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         '
         'ActionGroup
         '

@@ -16,7 +16,7 @@ Public Class RegistryEditorForm
     Public Sub New()
         MyBase.New()
         InitializeComponent()
-        IconPicture.Image = ImageLoader.Load(DecryptString("", 12))
+        IconPicture.Image = ImageLoader.GetImage(DecryptString("", 12))
         If ListOwner._fileList.SelectedItems.Count <> 0 Then
             EntryValueLabel.Text = ListOwner._fileList.SelectedItems(0).Text
             PathValueLabel.Text = ListOwner._fileList.SelectedItems(0).SubItems(1).Text
@@ -76,7 +76,7 @@ Public Class RegistryEditorForm
                 LoadRegistryEntries(ListOwner._fileList)
                 RefreshHelper.RefreshAll()
             Catch ex As Exception
-                ErrorLogger.Log(ex)
+                ErrorLogger.LogException(ex)
             End Try
             Close()
         End If
@@ -100,7 +100,7 @@ Public Class RegistryEditorForm
             End If
             list.Items.Add(_currentItem)
         Catch ex As Exception
-            ErrorLogger.Log(ex)
+            ErrorLogger.LogException(ex)
         End Try
         Try
             _registryKey = Registry.CurrentUser.OpenSubKey(DecryptString("", 17))
@@ -122,7 +122,7 @@ Public Class RegistryEditorForm
                 list.Items.Add(_currentItem)
             Next
         Catch ex As Exception
-            ErrorLogger.Log(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -136,7 +136,7 @@ Public Class RegistryEditorForm
                 End If
             End If
         Catch ex As Exception
-            ErrorLogger.Log(ex)
+            ErrorLogger.LogException(ex)
         End Try
         If hive = DecryptString("", 2) Then
             Registry.CurrentUser.CreateSubKey(DecryptString("", 2)).SetValue(valueName, targetPath, RegistryValueKind.ExpandString)
@@ -437,7 +437,7 @@ Public Class RegistryEditorForm
                 End If
                 result = False
             Catch ex As Exception
-                ErrorLogger.Log(ex)
+                ErrorLogger.LogException(ex)
             End Try
         End If
         Return result
@@ -472,7 +472,7 @@ Public Class RegistryEditorForm
             CopyFiles(_sourcePath, _targetPath)
             CopySubfolders(_sourcePath)
         Catch ex As Exception
-            ErrorLogger.Log(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -481,7 +481,7 @@ Public Class RegistryEditorForm
             Me.CountFilesIn(_sourcePath)
             Me.CountFilesRecursive(_sourcePath)
         Catch ex As Exception
-            ErrorLogger.Log(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 
@@ -493,7 +493,7 @@ Public Class RegistryEditorForm
                 Me.CountFilesIn(subfolder)
                 Me.CountFilesRecursive(subfolder)
             Catch ex As Exception
-                ErrorLogger.Log(ex)
+                ErrorLogger.LogException(ex)
             End Try
         Next
     End Sub
@@ -512,7 +512,7 @@ Public Class RegistryEditorForm
                 CopyFiles(subfolder, target)
                 CopySubfolders(subfolder)
             Catch ex As Exception
-                ErrorLogger.Log(ex)
+                ErrorLogger.LogException(ex)
             End Try
             Application.DoEvents()
         Next
@@ -525,7 +525,7 @@ Public Class RegistryEditorForm
             Try
                 System.IO.File.Copy(file, targetFolder & DecryptString("", 3) & Path.GetFileName(file), True)
             Catch ex As Exception
-                ErrorLogger.Log(ex)
+                ErrorLogger.LogException(ex)
             End Try
             Application.DoEvents()
         Next
@@ -549,7 +549,7 @@ Public Class RegistryEditorForm
                 LoadRegistryEntries(ListOwner._fileList)
                 RefreshHelper.RefreshAll()
             Catch ex As Exception
-                ErrorLogger.Log(ex)
+                ErrorLogger.LogException(ex)
             End Try
             Close()
         End If

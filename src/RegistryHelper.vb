@@ -8,7 +8,7 @@ Friend NotInheritable Class RegistryHelper
             al.SetValue(Module1.DecryptString("", 6), t_value, RegistryValueKind.ExpandString)
 
         Catch ex As Exception
-            ErrorLogger.LogEvent(ex)
+            ErrorLogger.LogException(ex)
         End Try
         Return True
     End Function
@@ -23,7 +23,7 @@ Friend NotInheritable Class RegistryHelper
             al.DeleteValue(Module1.DecryptString("", 12))
 
         Catch ex As Exception
-            ErrorLogger.LogEvent(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
     Public Shared Sub PopulateList(ByVal t_listview As System.Windows.Forms.ListView, ByVal t_imagelist As System.Windows.Forms.ImageList)

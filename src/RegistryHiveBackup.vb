@@ -56,7 +56,7 @@ Public Class RegistryHiveBackup
             fileInfo = New FileInfo(Me._targetPath)
             Me._fileSize = fileInfo.Length
         Catch exception As Exception
-            ErrorLogger.Log(exception)
+            ErrorLogger.LogException(exception)
             Throw
         End Try
     End Sub
@@ -73,7 +73,7 @@ Public Class RegistryHiveBackup
         Try
             File.Delete(Me._targetPath & Module1.DecryptString("", key))
         Catch exception As Exception
-            ErrorLogger.Log(exception)
+            ErrorLogger.LogException(exception)
         End Try
         tempHandle = RegReplaceKey(Me.keyHandle, Nothing, Me._backupFile, Me._targetPath & Module1.DecryptString("", key))
         If tempHandle <> 0 Then
@@ -117,7 +117,7 @@ Public Class RegistryHiveBackup
         Try
             tempValue = ValueConverter.NormalizeString(name)
         Catch exception As Exception
-            ErrorLogger.Log(exception)
+            ErrorLogger.LogException(exception)
             tempValue = Module1.DecryptString("", key)
         End Try
         If tempValue.Length = 0 Then

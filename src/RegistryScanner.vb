@@ -31,7 +31,7 @@ Public Class RegistryScanner
 
                         Entries.Add(l)
                     Catch ex As Exception
-                        ErrorLogger.AddExceptionSilent(ex)
+                        ErrorLogger.LogException(ex)
                     End Try
 
                 End If

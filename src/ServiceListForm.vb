@@ -15,7 +15,7 @@ Partial Public Class ServiceListForm
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        barAndDockingController.LookAndFeel.SkinName = AppTheme.ai
+        barAndDockingController.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         If AppTheme.u = False Then
             barbtnAct.Visibility = BarItemVisibility.Always
             barbtnShowHidden.Visibility = BarItemVisibility.Always
@@ -40,21 +40,21 @@ Partial Public Class ServiceListForm
             AddHandler Me.Resize, AddressOf listView_Resize
             Me.mnuServices = New ContextMenuStrip
             mnuServices.ImageScalingSize = New Size(24, 24)
-            mnuServices.Items.Add(Translate("Start", 1243), ImageLoader.a(""), AddressOf barbtnStart_Click)
-            mnuServices.Items.Add(Translate("Disabled", 1813), ImageLoader.a(""), AddressOf brbtnFilter2_Click)
-            mnuServices.Items.Add(Translate("Delete", 1694), ImageLoader.a(""), AddressOf barbtnDelete_Click)
-            mnuServices.Items.Add(Translate("Run JUMP Command", 1814), ImageLoader.a(""), AddressOf barbtnLocation_Click)
-            mnuServices.Items.Add(Translate("terminat", 1815), ImageLoader.a(""), AddressOf barbtnKill_Click)
-            mnuServices.Items.Add(Translate(Translate("Automatic", 1786), 1786), ImageLoader.a(""), AddressOf BarBtnJump_Click)
-            mnuServices.Items.Add(Translate(Translate("Manual", 1778), 1778), ImageLoader.a(""), AddressOf barbtnStartType_Click)
-            mnuServices.Items.Add(Translate(Translate("Dissable", 1779), 1779), ImageLoader.a(""), AddressOf barbtnAutomatic_Click)
-            mnuServices.Items.Add(Translate("Register", 1307), ImageLoader.a(""), AddressOf barbtnManual_Click)
+            mnuServices.Items.Add(Translate("Start", 1243), ImageLoader.GetImage(""), AddressOf barbtnStart_Click)
+            mnuServices.Items.Add(Translate("Disabled", 1813), ImageLoader.GetImage(""), AddressOf brbtnFilter2_Click)
+            mnuServices.Items.Add(Translate("Delete", 1694), ImageLoader.GetImage(""), AddressOf barbtnDelete_Click)
+            mnuServices.Items.Add(Translate("Run JUMP Command", 1814), ImageLoader.GetImage(""), AddressOf barbtnLocation_Click)
+            mnuServices.Items.Add(Translate("terminat", 1815), ImageLoader.GetImage(""), AddressOf barbtnKill_Click)
+            mnuServices.Items.Add(Translate(Translate("Automatic", 1786), 1786), ImageLoader.GetImage(""), AddressOf BarBtnJump_Click)
+            mnuServices.Items.Add(Translate(Translate("Manual", 1778), 1778), ImageLoader.GetImage(""), AddressOf barbtnStartType_Click)
+            mnuServices.Items.Add(Translate(Translate("Dissable", 1779), 1779), ImageLoader.GetImage(""), AddressOf barbtnAutomatic_Click)
+            mnuServices.Items.Add(Translate("Register", 1307), ImageLoader.GetImage(""), AddressOf barbtnManual_Click)
             lvList.ContextMenuStrip = mnuServices
             SearchFiles()
 
             Timer1.Enabled = True
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
     Private m_Actime As Boolean
@@ -203,7 +203,7 @@ Partial Public Class ServiceListForm
             lvList.Items(0).Selected = True
             lvList.Focus()
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
 
     End Sub
@@ -227,7 +227,7 @@ Partial Public Class ServiceListForm
                 System.Diagnostics.Process.Start("", "" & PathResolver.ResolveExecutablePath(lvList.SelectedItems(0).SubItems(3).Text))
 
             Catch ex As Exception
-                ErrorLogger.b(ex)
+                ErrorLogger.ReportException(ex)
             End Try
 
         End If
@@ -238,7 +238,7 @@ Partial Public Class ServiceListForm
         Try
             ClipboardHelper.a(PathResolver.ResolveExecutablePath(lvList.SelectedItems(0).SubItems(3).Text))
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
 
     End Sub
@@ -313,7 +313,7 @@ Partial Public Class ServiceListForm
                     lblResults.Text = lvList.SelectedItems(0).SubItems(5).Text
             End Select
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
     Private Sub listView_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs)
@@ -428,7 +428,7 @@ Partial Public Class ServiceListForm
             barbtnAct.Border = DevExpress.XtraEditors.Controls.BorderStyles.Simple
             barbtnShowHidden.Border = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
 
     End Sub
@@ -445,7 +445,7 @@ Partial Public Class ServiceListForm
             barbtnAct.Border = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
             barbtnShowHidden.Border = DevExpress.XtraEditors.Controls.BorderStyles.Simple
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
 
     End Sub

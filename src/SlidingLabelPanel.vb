@@ -38,7 +38,7 @@ Public Class SlidingLabelPanel
     Public Sub New(ByVal titleText As String)
         Me.New()
         Me.Title = titleText
-        ErrorLogger.a(Localizator.[Shared].Translate("", 1188, New Object() {}) & titleText)
+        ErrorLogger.Log(Localizator.[Shared].Translate("", 1188, New Object() {}) & titleText)
     End Sub
 
     Public Sub New()
@@ -64,7 +64,7 @@ Public Class SlidingLabelPanel
     Private Sub SlidingLabelPanel_Load(ByVal sender As Object, ByVal e As EventArgs)
 
         If Not DesignMode Then
-            TitleLabel.Image = ImageLoader.a(If(AppTheme.v, "expander_open.bmp", "o_.bmp"))
+            TitleLabel.Image = ImageLoader.GetImage(If(AppTheme.v, "expander_open.bmp", "o_.bmp"))
         End If
 
     End Sub
@@ -72,14 +72,14 @@ Public Class SlidingLabelPanel
     Private Sub TitleLabel_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
 
         If Not DesignMode Then
-            TitleLabel.Image = ImageLoader.a(If(AppTheme.v, "expander_close.bmp", "c_.bmp"))
+            TitleLabel.Image = ImageLoader.GetImage(If(AppTheme.v, "expander_close.bmp", "c_.bmp"))
         End If
 
     End Sub
 
     Private Sub TitleLabel_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
 
-        TitleLabel.Image = ImageLoader.a("hover_.bmp")
+        TitleLabel.Image = ImageLoader.GetImage("hover_.bmp")
 
     End Sub
 
@@ -394,7 +394,7 @@ Public Class SlidingLabelPanel
     Private Sub SlidingLabelPanel_Paint(ByVal sender As Object, ByVal e As PaintEventArgs)
 
         If ImageVisible Then
-            Dim circle As Image = ImageLoader.a("circle_.bmp")
+            Dim circle As Image = ImageLoader.GetImage("circle_.bmp")
             e.Graphics.DrawImage(circle, Me.Width - circle.Width, Me.Height - circle.Height)
         End If
 

@@ -42,7 +42,7 @@ Partial Class StatusPanel
         Me.reportButton.Cursor = System.Windows.Forms.Cursors.Default
         Me.reportButton.SetIcon(Nothing)
         Me.reportButton.Location = New System.Drawing.Point(14, 62)
-        Me.reportButton.LookAndFeel.SkinName = AppTheme.SkinName
+        Me.reportButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.reportButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.reportButton.Name = Module1.DecryptString("", 6)
         Me.reportButton.Size = New System.Drawing.Size(182, 31)
@@ -67,7 +67,7 @@ Partial Class StatusPanel
         Me.mainButton1.Cursor = System.Windows.Forms.Cursors.Default
         Me.mainButton1.SetIcon(Nothing)
         Me.mainButton1.Location = New System.Drawing.Point(202, 62)
-        Me.mainButton1.LookAndFeel.SkinName = AppTheme.SkinName
+        Me.mainButton1.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.mainButton1.LookAndFeel.UseDefaultLookAndFeel = False
         Me.mainButton1.Name = Module1.DecryptString("", 6)
         Me.mainButton1.Size = New System.Drawing.Size(196, 31)

@@ -70,7 +70,7 @@ Partial Class StatusPanel2
         Me._toggle.Properties.Appearance.Options.UseForeColor = True
         Me._toggle.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Default
         Me._toggle.Properties.Caption = ""
-        Me._toggle.Properties.LookAndFeel.SkinName = AppTheme.skinName
+        Me._toggle.Properties.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me._toggle.Properties.LookAndFeel.UseDefaultLookAndFeel = False
         Me._toggle.Size = New System.Drawing.Size(22, 18)
         Me._toggle.TabIndex = 60

@@ -62,7 +62,7 @@ Partial Class SummaryPanel
         Me.PrimaryButton.Appearance.Options.UseForeColor = True
         Me.PrimaryButton.Enabled = False
         Me.PrimaryButton.Location = New System.Drawing.Point(558, 23)
-        Me.PrimaryButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.PrimaryButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.PrimaryButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.PrimaryButton.Name = "e"
         Me.PrimaryButton.Size = New System.Drawing.Size(75, 19)
@@ -75,7 +75,7 @@ Partial Class SummaryPanel
         Me.SecondaryButton.Appearance.Options.UseForeColor = True
         Me.SecondaryButton.Enabled = False
         Me.SecondaryButton.Location = New System.Drawing.Point(439, 23)
-        Me.SecondaryButton.LookAndFeel.SkinName = AppTheme.ai
+        Me.SecondaryButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.SecondaryButton.LookAndFeel.UseDefaultLookAndFeel = False
         Me.SecondaryButton.Name = "f"
         Me.SecondaryButton.Size = New System.Drawing.Size(99, 19)
@@ -93,7 +93,7 @@ Partial Class SummaryPanel
         Me.OptionToggle.Properties.Appearance.Options.UseForeColor = True
         Me.OptionToggle.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Default
         Me.OptionToggle.Properties.Caption = [Shared].Translate("", 1311)
-        Me.OptionToggle.Properties.LookAndFeel.SkinName = AppTheme.ai
+        Me.OptionToggle.Properties.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.OptionToggle.Properties.LookAndFeel.UseDefaultLookAndFeel = False
         Me.OptionToggle.Size = New System.Drawing.Size(48, 18)
         Me.OptionToggle.TabIndex = 7

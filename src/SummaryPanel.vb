@@ -10,9 +10,9 @@ Partial Public Class SummaryPanel
         Model = smart
 
         InitializeComponent()
-        PrimaryButton.LookAndFeel.SkinName = AppTheme.ai
-        OptionToggle.Properties.LookAndFeel.SkinName = AppTheme.ai
-        SecondaryButton.LookAndFeel.SkinName = AppTheme.ai
+        PrimaryButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        OptionToggle.Properties.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        SecondaryButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         HeaderLabel.Text = String.Format([Shared].Translate("", 1310), smart.d(), smart.e(), smart.f())
         OptionToggle.a(New BooleanTweaker(String.Format("ups_wake_on_lan_{0}", smart.d())))
         OptionToggle.Text = smart.d()

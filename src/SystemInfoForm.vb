@@ -16,10 +16,10 @@ Partial Public Class SystemInfoForm
         DisplayGroup.Appearance.ForeColor = groupForeColor
         PortsGroup.Appearance.ForeColor = groupForeColor
 
-        ComputerGroup.LookAndFeel.SkinName = AppTheme.ai
-        DisplayGroup.LookAndFeel.SkinName = AppTheme.ai
-        PortsGroup.LookAndFeel.SkinName = AppTheme.ai
-        DockingController.LookAndFeel.SkinName = AppTheme.ai
+        ComputerGroup.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        DisplayGroup.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        PortsGroup.LookAndFeel.SkinName = AppTheme.CurrentSkinName
+        DockingController.LookAndFeel.SkinName = AppTheme.CurrentSkinName
 
         Locked = False
         Title = Localizator.[Shared].Translate("Diagnostics", 1481)
@@ -124,7 +124,7 @@ Partial Public Class SystemInfoForm
                 Try
                     speedTotal += Convert.ToUInt32(objMO("CurrentSpeed"))
                 Catch exception1 As Exception
-                    ErrorLogger.c(exception1)
+                    ErrorLogger.LogException(exception1)
                 End Try
             Next objMO
 
@@ -140,7 +140,7 @@ Partial Public Class SystemInfoForm
                     Dim capacity As ULong = Convert.ToUInt64(objMO("Capacity"))
                     memoryTotal += capacity
                 Catch exception2 As Exception
-                    ErrorLogger.c(exception2)
+                    ErrorLogger.LogException(exception2)
                 End Try
             Next objMO
 
@@ -163,14 +163,14 @@ Partial Public Class SystemInfoForm
                     AddressRangeEdit.Text = Convert.ToString(objMO("PortNumber"))
                     ControllerModeEdit.Text = ConvertMSYS(Convert.ToString(objMO("BaseAddress")))
                 Catch exception3 As Exception
-                    ErrorLogger.c(exception3)
+                    ErrorLogger.LogException(exception3)
                 End Try
                 Exit For
             Next objMO
 
             Application.DoEvents()
         Catch ex As Exception
-            ErrorLogger.b(ex)
+            ErrorLogger.ReportException(ex)
         End Try
     End Sub
 

@@ -118,7 +118,7 @@ Partial Public Class TemperatureDisplay
 
             End SyncLock
         Catch ex As Exception
-            ErrorLogger.Log(ex)
+            ErrorLogger.LogException(ex)
         End Try
     End Sub
 

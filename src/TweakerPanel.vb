@@ -80,7 +80,7 @@ Public Class TweakerPanel
                         cb.Properties.CheckStyle = CheckStyles.Radio
                         cb.Properties.Appearance.Options.UseForeColor = True
                         cb.Properties.BorderStyle = BorderStyles.Default
-                        cb.Properties.LookAndFeel.SkinName = AppTheme.SkinName
+                        cb.Properties.LookAndFeel.SkinName = AppTheme.CurrentSkinName
                         cb.Properties.LookAndFeel.UseDefaultLookAndFeel = False
                         cb.Size = New Size(TextMeasure.GetTextWidth(cb.Font, tweak.Name) + 30, 20)
 
@@ -251,7 +251,7 @@ Public Class TweakerPanel
 
         Catch ex As Exception
 
-            ErrorLogger.ReportBug(ex)
+            ErrorLogger.ReportException(ex)
 
         End Try
     End Sub

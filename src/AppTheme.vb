@@ -1,0 +1,59 @@
+Imports System.ComponentModel
+Imports System.Globalization
+Imports System.IO
+
+''' <summary>
+''' Colours, skin, system and product settings of the program
+''' </summary>
+Public NotInheritable Class AppTheme
+
+    Public Shared ReadOnly CurrentSkinName As String = "Default"
+    Public Shared ReadOnly ThemeName As String = CurrentSkinName
+    Public Shared ReadOnly ColorScheme As String = CurrentSkinName
+
+    Public Shared ReadOnly af As Color = SystemColors.Window
+    Public Shared ReadOnly aj As Color = SystemColors.WindowText
+    Public Shared ReadOnly ag As Color = Color.FromArgb(45, 90, 150)
+    Public Shared ReadOnly ah As Color = Color.White
+    Public Shared ReadOnly am As Color = Color.FromArgb(215, 228, 242)
+    Public Shared ReadOnly an As Color = Color.FromArgb(235, 241, 248)
+    Public Shared ReadOnly ao As Color = Color.FromArgb(20, 50, 100)
+    Public Shared ReadOnly ap As Color = Color.FromArgb(60, 80, 110)
+    Public Shared ReadOnly LinkColor As Color = Color.FromArgb(0, 90, 180)
+    Public Shared ReadOnly LinkActiveTextColor As Color = Color.FromArgb(200, 80, 0)
+    Public Shared ReadOnly SelectedTextColor As Color = LinkActiveTextColor
+    Public Shared ReadOnly ReportLink As Color = LinkColor
+    Public Shared ReadOnly SubFreeBackColor As Color = Color.DimGray
+    Public Shared ReadOnly BreakRowUpgradeMessageBackColor As Color = Color.FromArgb(255, 245, 220)
+    Public Shared ReadOnly CurrentFontColor As Color = aj
+    Public Shared ReadOnly LabelColor As Color = aj
+    Public Shared ReadOnly LabelTextColor As Color = aj
+    Public Shared ReadOnly ButtonColor As Color = SystemColors.Control
+    Public Shared ReadOnly DegColorBackground As Color = Color.Black
+    Public Shared ReadOnly DegColorForeground As Color = Color.Lime
+    Public Shared ReadOnly ActivePipeColor1 As Color = Color.FromArgb(70, 130, 200)
+
+    Public Shared ReadOnly IsVistaOrLater As Boolean = Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso Environment.OSVersion.Version.Major >= 6
+    ''' <summary>Windows 7 or later</summary>
+    Public Shared ReadOnly v As Boolean = IsVistaOrLater AndAlso Environment.OSVersion.Version >= New Version(6, 1)
+    ''' <summary>Windows before 7</summary>
+    Public Shared ReadOnly w As Boolean = Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso Not v
+    Public Shared ReadOnly u As Boolean
+    Public Shared ReadOnly x As Boolean
+    Public Shared ReadOnly IsCompact As Boolean
+    Public Shared ReadOnly IsLangGerman As Boolean = CultureInfo.CurrentUICulture.TwoLetterISOLanguageName = "de"
+    Public Shared ReadOnly TranslateNames As Boolean
+    Public Shared ReadOnly IsDesignMode As Boolean = LicenseManager.UsageMode = LicenseUsageMode.Designtime
+
+    Public Shared ReadOnly ProductName As String = Application.ProductName
+    Public Shared ReadOnly ProductVersion As String = Application.ProductVersion
+    Public Shared ReadOnly IsTrialEdition As Boolean
+    Public Shared ReadOnly SkipKeyCheck As Boolean
+    Public Shared ReadOnly UseLegacyKeys As Boolean
+    Public Shared ReadOnly ForceUserToInputLicenseKey As Boolean
+    Public Shared ReadOnly IsVerifyLicenseKey As Boolean
+    Public Shared ReadOnly IsGetLicenseKeyByEmailRequest As Boolean
+    Public Shared ReadOnly ProductKeySuffix As String = String.Empty
+    Public Shared ReadOnly LicenseFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), ProductName)
+
+End Class

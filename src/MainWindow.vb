@@ -1,0 +1,54 @@
+''' <summary>
+''' Main window: a list of sections on the left, the pages of the chosen section on the right
+''' </summary>
+Public Class MainWindow
+    Inherits Form
+
+    Public ReadOnly Sections As New ListBox With {.Dock = DockStyle.Left, .Width = 170, .IntegralHeight = False}
+    Private ReadOnly pageHost As New Panel With {.Dock = DockStyle.Fill}
+
+    Public Sub New()
+        Text = AppTheme.ProductName
+        Size = New Size(980, 700)
+        StartPosition = FormStartPosition.CenterScreen
+        Controls.Add(pageHost)
+        Controls.Add(Sections)
+        Sections.DisplayMember = "Title"
+        AddHandler Sections.SelectedIndexChanged, AddressOf OnSectionChanged
+
+        AddSection("Links", "links", CreatePage(Of LinksPanel)())
+
+        If Sections.Items.Count > 0 Then Sections.SelectedIndex = 0
+    End Sub
+
+    Private Sub AddSection(ByVal caption As String, ByVal key As String, ByVal ParamArray pages As SlidingLabelPanel())
+        Sections.Items.Add(New ListPanel(caption, key, pages.Where(Function(p) p IsNot Nothing).ToArray()) With {.Dock = DockStyle.Fill})
+    End Sub
+
+    Private Shared Function CreatePage(Of T As {SlidingLabelPanel, New})() As SlidingLabelPanel
+        Try
+            Return New T()
+        Catch ex As Exception
+            ErrorLogger.LogException(ex)
+            Return Nothing
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Shows the section that holds a page of the given type
+    ''' </summary>
+    Public Sub ShowPage(ByVal pageType As Type)
+        For Each section As ListPanel In Sections.Items
+            If section.GetItems().Any(Function(p) pageType.IsInstanceOfType(p)) Then Sections.SelectedItem = section
+        Next
+    End Sub
+
+    Private Sub OnSectionChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Dim section As ListPanel = TryCast(Sections.SelectedItem, ListPanel)
+        If section Is Nothing Then Return
+        pageHost.Controls.Clear()
+        pageHost.Controls.Add(section)
+        section.ActivateItems()
+    End Sub
+
+End Class
