@@ -30,12 +30,12 @@ Partial Public Class BusyDialog
         Me.DefaultLookAndFeel1 = New DefaultLookAndFeel(Me.components)
         Me.GroupControl1 = New GroupControl
         Me.PictureBoxEx1 = New ScrollingBanner
-        Me.b.SuspendLayout()
+        Me.ContentPanel.SuspendLayout()
         CType(Me.GroupControl1, ISupportInitialize).BeginInit()
         Me.GroupControl1.SuspendLayout()
         Me.SuspendLayout()
-        Me.b.Controls.Add(Me.GroupControl1)
-        Me.b.Size = New Size(395, 81)
+        Me.ContentPanel.Controls.Add(Me.GroupControl1)
+        Me.ContentPanel.Size = New Size(395, 81)
         '
         'Label1
         '
@@ -83,7 +83,7 @@ Partial Public Class BusyDialog
         Me.ShowInTaskbar = False
         Me.Text = Localizator.[Shared].Translate("Ïîäîæäèòå", 1889)
         AddHandler Me.Shown, AddressOf Me.WaiterConnect_Shown
-        Me.b.ResumeLayout(False)
+        Me.ContentPanel.ResumeLayout(False)
         CType(Me.GroupControl1, ISupportInitialize).EndInit()
         Me.GroupControl1.ResumeLayout(False)
         Me.ResumeLayout(False)

@@ -57,7 +57,7 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
             entry.AddFound(New EventHandler(Of T)(AddressOf OnTitleMouseDown))
             entry.AddStopped(New EventHandler(AddressOf OnEntryStopped))
             entry.AddEntriesUpdated(New EventHandler(Of EntryDataEventArgs(Of T))(AddressOf OnEntriesUpdated))
-            DirectCast(entry.GetToggle(), ToggleEdit).RegisterTweaker(New BooleanTweaker(String.Format(DecryptString("", 3), GetGroupName(), index)))
+            DirectCast(entry.GetToggle(), ToggleEdit).Tweaker = New BooleanTweaker(String.Format(DecryptString("", 3), GetGroupName(), index))
             index += 1
         Next
 

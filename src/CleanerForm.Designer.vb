@@ -58,7 +58,7 @@ Partial Class CleanerForm
         Me.RealPlayerButton.Appearance.Options.UseForeColor = True
         Me.RealPlayerButton.Cursor = Cursors.Default
         Me.RealPlayerButton.Dock = DockStyle.Fill
-        Me.RealPlayerButton.SetIcon(Nothing)
+        Me.RealPlayerButton.Icon = Nothing
         Me.RealPlayerButton.Location = New System.Drawing.Point(3, 32)
         Me.RealPlayerButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.RealPlayerButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -67,7 +67,7 @@ Partial Class CleanerForm
         Me.RealPlayerButton.TabIndex = 1
         Me.RealPlayerButton.TabStop = False
         Me.RealPlayerButton.Text = DecryptString("", key)
-        Me.RealPlayerButton.SetLauncher(Nothing)
+        Me.RealPlayerButton.Launcher = Nothing
         '
         'RecentDocumentsButton
         '
@@ -75,7 +75,7 @@ Partial Class CleanerForm
         Me.RecentDocumentsButton.Appearance.Options.UseForeColor = True
         Me.RecentDocumentsButton.Cursor = Cursors.Default
         Me.RecentDocumentsButton.Dock = DockStyle.Fill
-        Me.RecentDocumentsButton.SetIcon(Nothing)
+        Me.RecentDocumentsButton.Icon = Nothing
         Me.RecentDocumentsButton.Location = New System.Drawing.Point(3, 61)
         Me.RecentDocumentsButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.RecentDocumentsButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -84,7 +84,7 @@ Partial Class CleanerForm
         Me.RecentDocumentsButton.TabIndex = 2
         Me.RecentDocumentsButton.TabStop = False
         Me.RecentDocumentsButton.Text = DecryptString("", key)
-        Me.RecentDocumentsButton.SetLauncher(Nothing)
+        Me.RecentDocumentsButton.Launcher = Nothing
         '
         'TempFileMenuButton
         '
@@ -92,7 +92,7 @@ Partial Class CleanerForm
         Me.TempFileMenuButton.Appearance.Options.UseForeColor = True
         Me.TempFileMenuButton.Cursor = Cursors.Default
         Me.TempFileMenuButton.Dock = DockStyle.Fill
-        Me.TempFileMenuButton.SetIcon(Nothing)
+        Me.TempFileMenuButton.Icon = Nothing
         Me.TempFileMenuButton.Location = New System.Drawing.Point(3, 90)
         Me.TempFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.TempFileMenuButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -101,7 +101,7 @@ Partial Class CleanerForm
         Me.TempFileMenuButton.TabIndex = 3
         Me.TempFileMenuButton.TabStop = False
         Me.TempFileMenuButton.Text = DecryptString("", key)
-        Me.TempFileMenuButton.SetLauncher(Nothing)
+        Me.TempFileMenuButton.Launcher = Nothing
         '
         'WinZipFileMenuButton
         '
@@ -109,7 +109,7 @@ Partial Class CleanerForm
         Me.WinZipFileMenuButton.Appearance.Options.UseForeColor = True
         Me.WinZipFileMenuButton.Cursor = Cursors.Default
         Me.WinZipFileMenuButton.Dock = DockStyle.Fill
-        Me.WinZipFileMenuButton.SetIcon(Nothing)
+        Me.WinZipFileMenuButton.Icon = Nothing
         Me.WinZipFileMenuButton.Location = New System.Drawing.Point(3, 119)
         Me.WinZipFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.WinZipFileMenuButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -118,7 +118,7 @@ Partial Class CleanerForm
         Me.WinZipFileMenuButton.TabIndex = 4
         Me.WinZipFileMenuButton.TabStop = False
         Me.WinZipFileMenuButton.Text = DecryptString("", key)
-        Me.WinZipFileMenuButton.SetLauncher(Nothing)
+        Me.WinZipFileMenuButton.Launcher = Nothing
         '
         'RecycleBinButton
         '
@@ -126,7 +126,7 @@ Partial Class CleanerForm
         Me.RecycleBinButton.Appearance.Options.UseForeColor = True
         Me.RecycleBinButton.Cursor = Cursors.Default
         Me.RecycleBinButton.Dock = DockStyle.Fill
-        Me.RecycleBinButton.SetIcon(Nothing)
+        Me.RecycleBinButton.Icon = Nothing
         Me.RecycleBinButton.Location = New System.Drawing.Point(3, 148)
         Me.RecycleBinButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.RecycleBinButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -135,7 +135,7 @@ Partial Class CleanerForm
         Me.RecycleBinButton.TabIndex = 5
         Me.RecycleBinButton.TabStop = False
         Me.RecycleBinButton.Text = DecryptString("", key)
-        Me.RecycleBinButton.SetLauncher(Nothing)
+        Me.RecycleBinButton.Launcher = Nothing
         '
         'DAFileMenuButton
         '
@@ -143,7 +143,7 @@ Partial Class CleanerForm
         Me.DAFileMenuButton.Appearance.Options.UseForeColor = True
         Me.DAFileMenuButton.Cursor = Cursors.Default
         Me.DAFileMenuButton.Dock = DockStyle.Fill
-        Me.DAFileMenuButton.SetIcon(Nothing)
+        Me.DAFileMenuButton.Icon = Nothing
         Me.DAFileMenuButton.Location = New System.Drawing.Point(3, 177)
         Me.DAFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.DAFileMenuButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -152,7 +152,7 @@ Partial Class CleanerForm
         Me.DAFileMenuButton.TabIndex = 6
         Me.DAFileMenuButton.TabStop = False
         Me.DAFileMenuButton.Text = DecryptString("", key)
-        Me.DAFileMenuButton.SetLauncher(Nothing)
+        Me.DAFileMenuButton.Launcher = Nothing
         '
         'IEWebAddressesButton
         '
@@ -160,7 +160,7 @@ Partial Class CleanerForm
         Me.IEWebAddressesButton.Appearance.Options.UseForeColor = True
         Me.IEWebAddressesButton.Cursor = Cursors.Default
         Me.IEWebAddressesButton.Dock = DockStyle.Fill
-        Me.IEWebAddressesButton.SetIcon(Nothing)
+        Me.IEWebAddressesButton.Icon = Nothing
         Me.IEWebAddressesButton.Location = New System.Drawing.Point(465, 148)
         Me.IEWebAddressesButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.IEWebAddressesButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -169,7 +169,7 @@ Partial Class CleanerForm
         Me.IEWebAddressesButton.TabIndex = 11
         Me.IEWebAddressesButton.TabStop = False
         Me.IEWebAddressesButton.Text = DecryptString("", key)
-        Me.IEWebAddressesButton.SetLauncher(Nothing)
+        Me.IEWebAddressesButton.Launcher = Nothing
         '
         'MPFileMenuButton
         '
@@ -177,7 +177,7 @@ Partial Class CleanerForm
         Me.MPFileMenuButton.Appearance.Options.UseForeColor = True
         Me.MPFileMenuButton.Cursor = Cursors.Default
         Me.MPFileMenuButton.Dock = DockStyle.Fill
-        Me.MPFileMenuButton.SetIcon(Nothing)
+        Me.MPFileMenuButton.Icon = Nothing
         Me.MPFileMenuButton.Location = New System.Drawing.Point(465, 90)
         Me.MPFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.MPFileMenuButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -186,7 +186,7 @@ Partial Class CleanerForm
         Me.MPFileMenuButton.TabIndex = 9
         Me.MPFileMenuButton.TabStop = False
         Me.MPFileMenuButton.Text = DecryptString("", key)
-        Me.MPFileMenuButton.SetLauncher(Nothing)
+        Me.MPFileMenuButton.Launcher = Nothing
         '
         'RunMenuItemsButton
         '
@@ -194,7 +194,7 @@ Partial Class CleanerForm
         Me.RunMenuItemsButton.Appearance.Options.UseForeColor = True
         Me.RunMenuItemsButton.Cursor = Cursors.Default
         Me.RunMenuItemsButton.Dock = DockStyle.Fill
-        Me.RunMenuItemsButton.SetIcon(Nothing)
+        Me.RunMenuItemsButton.Icon = Nothing
         Me.RunMenuItemsButton.Location = New System.Drawing.Point(465, 119)
         Me.RunMenuItemsButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.RunMenuItemsButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -203,7 +203,7 @@ Partial Class CleanerForm
         Me.RunMenuItemsButton.TabIndex = 10
         Me.RunMenuItemsButton.TabStop = False
         Me.RunMenuItemsButton.Text = DecryptString("", key)
-        Me.RunMenuItemsButton.SetLauncher(Nothing)
+        Me.RunMenuItemsButton.Launcher = Nothing
         '
         'WinZipSendToButton
         '
@@ -211,7 +211,7 @@ Partial Class CleanerForm
         Me.WinZipSendToButton.Appearance.Options.UseForeColor = True
         Me.WinZipSendToButton.Cursor = Cursors.Default
         Me.WinZipSendToButton.Dock = DockStyle.Fill
-        Me.WinZipSendToButton.SetIcon(Nothing)
+        Me.WinZipSendToButton.Icon = Nothing
         Me.WinZipSendToButton.Location = New System.Drawing.Point(465, 32)
         Me.WinZipSendToButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.WinZipSendToButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -220,7 +220,7 @@ Partial Class CleanerForm
         Me.WinZipSendToButton.TabIndex = 7
         Me.WinZipSendToButton.TabStop = False
         Me.WinZipSendToButton.Text = DecryptString("", key)
-        Me.WinZipSendToButton.SetLauncher(Nothing)
+        Me.WinZipSendToButton.Launcher = Nothing
         '
         'WordPadFileMenuButton
         '
@@ -228,7 +228,7 @@ Partial Class CleanerForm
         Me.WordPadFileMenuButton.Appearance.Options.UseForeColor = True
         Me.WordPadFileMenuButton.Cursor = Cursors.Default
         Me.WordPadFileMenuButton.Dock = DockStyle.Fill
-        Me.WordPadFileMenuButton.SetIcon(Nothing)
+        Me.WordPadFileMenuButton.Icon = Nothing
         Me.WordPadFileMenuButton.Location = New System.Drawing.Point(465, 61)
         Me.WordPadFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.WordPadFileMenuButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -237,7 +237,7 @@ Partial Class CleanerForm
         Me.WordPadFileMenuButton.TabIndex = 8
         Me.WordPadFileMenuButton.TabStop = False
         Me.WordPadFileMenuButton.Text = DecryptString("", key)
-        Me.WordPadFileMenuButton.SetLauncher(Nothing)
+        Me.WordPadFileMenuButton.Launcher = Nothing
         '
         'CleanAllButton
         '
@@ -245,7 +245,7 @@ Partial Class CleanerForm
         Me.CleanAllButton.Appearance.Options.UseForeColor = True
         Me.CleanAllButton.Cursor = Cursors.Default
         Me.CleanAllButton.Dock = DockStyle.Fill
-        Me.CleanAllButton.SetIcon(Nothing)
+        Me.CleanAllButton.Icon = Nothing
         Me.CleanAllButton.Location = New System.Drawing.Point(3, 3)
         Me.CleanAllButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.CleanAllButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -254,7 +254,7 @@ Partial Class CleanerForm
         Me.CleanAllButton.TabIndex = 12
         Me.CleanAllButton.TabStop = False
         Me.CleanAllButton.Text = DecryptString("", key)
-        Me.CleanAllButton.SetLauncher(Nothing)
+        Me.CleanAllButton.Launcher = Nothing
         '
         'TableLayoutPanel1
         '

@@ -6,18 +6,18 @@ Public Class CleanerForm
     Public Sub New()
         InitializeComponent()
 
-        Me.RealPlayerButton.SetLauncher(New CleanRealPlayerFileMenu)
-        Me.RecentDocumentsButton.SetLauncher(New CleanRecentDocumentList)
-        Me.TempFileMenuButton.SetLauncher(New CleanTempFileMenu)
-        Me.WinZipFileMenuButton.SetLauncher(New CleanWinZipFileMenu)
-        Me.RecycleBinButton.SetLauncher(New CleanRecycleBin)
-        Me.DAFileMenuButton.SetLauncher(New CleanDAFileMenu)
-        Me.IEWebAddressesButton.SetLauncher(New CleanIEWebAddresses)
-        Me.MPFileMenuButton.SetLauncher(New CleanMPFileMenu)
-        Me.RunMenuItemsButton.SetLauncher(New CleanRunMenuItems)
-        Me.WinZipSendToButton.SetLauncher(New CleanWinZipSendTo)
-        Me.WordPadFileMenuButton.SetLauncher(New CleanWordPadFileMenu)
-        Me.CleanAllButton.SetLauncher(New LauncherGroup(Me.RealPlayerButton, Me.RecentDocumentsButton, Me.TempFileMenuButton, Me.WinZipFileMenuButton, Me.RecycleBinButton, Me.DAFileMenuButton, Me.IEWebAddressesButton, Me.MPFileMenuButton, Me.RunMenuItemsButton, Me.WinZipSendToButton, Me.WordPadFileMenuButton))
+        Me.RealPlayerButton.Launcher = New CleanRealPlayerFileMenu
+        Me.RecentDocumentsButton.Launcher = New CleanRecentDocumentList
+        Me.TempFileMenuButton.Launcher = New CleanTempFileMenu
+        Me.WinZipFileMenuButton.Launcher = New CleanWinZipFileMenu
+        Me.RecycleBinButton.Launcher = New CleanRecycleBin
+        Me.DAFileMenuButton.Launcher = New CleanDAFileMenu
+        Me.IEWebAddressesButton.Launcher = New CleanIEWebAddresses
+        Me.MPFileMenuButton.Launcher = New CleanMPFileMenu
+        Me.RunMenuItemsButton.Launcher = New CleanRunMenuItems
+        Me.WinZipSendToButton.Launcher = New CleanWinZipSendTo
+        Me.WordPadFileMenuButton.Launcher = New CleanWordPadFileMenu
+        Me.CleanAllButton.Launcher = New LauncherGroup(Me.RealPlayerButton, Me.RecentDocumentsButton, Me.TempFileMenuButton, Me.WinZipFileMenuButton, Me.RecycleBinButton, Me.DAFileMenuButton, Me.IEWebAddressesButton, Me.MPFileMenuButton, Me.RunMenuItemsButton, Me.WinZipSendToButton, Me.WordPadFileMenuButton)
 
         Me.RealPlayerButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.RecentDocumentsButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
@@ -60,7 +60,7 @@ Friend Class LauncherGroup
     Public Sub Launch() Implements Interfaces.IProgramsLauncher.Launch
         Const messageKey As Integer = 15
         For Each GroupUI As LauncherButton In Me.totalgroup
-            GroupUI.GetLauncher().Launch()
+            GroupUI.Launcher.Launch()
             Application.DoEvents()
         Next
         Notifier.ShowInfo([Shared].Translate(DecryptString("", messageKey), 1848, New Object() {}))

@@ -2,14 +2,14 @@ Public Module ControlFactory
 
     Public Function CreateBooleanTweaker(ByVal Tweaker As Interfaces.IBooleanTweaker) As Control
         Dim Result As ToggleEdit = New ToggleEdit()
-        Result.a(Tweaker)
+        Result.Tweaker = Tweaker
         Return Result
     End Function
 
     Public Function CreateBooleanTweakerWithFlag(ByVal Tweaker As Interfaces.IBooleanTweaker, ByVal Flag As Boolean) As Control
         Dim Result As ToggleEdit = New ToggleEdit()
-        Result.a(Tweaker)
-        Result.b(True)
+        Result.Tweaker = Tweaker
+        Result.MustBeElevated = True
         Return Result
     End Function
 
@@ -42,7 +42,7 @@ Public Module ControlFactory
 
     Public Function CreateProgramsLauncher(ByVal Launcher As Interfaces.IProgramsLauncher) As Control
         Dim Result As LauncherButton = New LauncherButton()
-        Result.SetLauncher(Launcher)
+        Result.Launcher = Launcher
         Return Result
     End Function
 

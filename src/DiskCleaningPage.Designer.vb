@@ -94,13 +94,13 @@ Partial Class DiskCleaningPage
         Me.fileListView.CheckBoxes = True
         Me.fileListView.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.fileCheckColumn, Me.fileNameColumn, Me.fileSizeColumn, Me.fileDetailColumn, Me.filePathColumn})
         Me.fileListView.FullRowSelect = True
-        Me.fileListView.c(System.Drawing.SystemColors.Highlight)
-        Me.fileListView.b(System.Drawing.SystemColors.HighlightText)
+        Me.fileListView.HighlightBackColorActive = System.Drawing.SystemColors.Highlight
+        Me.fileListView.HighlightForeColor = System.Drawing.SystemColors.HighlightText
         Me.fileListView.Location = New System.Drawing.Point(6, 315)
         Me.fileListView.Name = Module1.DecryptString("", 5)
         Me.fileListView.Size = New System.Drawing.Size(852, 175)
         Me.fileListView.TabIndex = 67
-        Me.fileListView.a(System.Drawing.SystemColors.Control)
+        Me.fileListView.UnfocusedBackColorActive = System.Drawing.SystemColors.Control
         Me.fileListView.UseCompatibleStateImageBehavior = False
         AddHandler Me.fileListView.Resize, AddressOf Me.fileListView_Resize
         AddHandler Me.fileListView.ColumnClick, AddressOf Me.fileListView_ColumnClick
@@ -146,15 +146,15 @@ Partial Class DiskCleaningPage
         Me.sourceListView.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.toggleColumn, Me.sourceNameColumn, Me.countColumn, Me.detailColumn, Me.progressColumn, Me.freedColumn, Me.secondaryColumn, Me.primaryColumn})
         Me.sourceListView.FullRowSelect = True
         Me.sourceListView.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
-        Me.sourceListView.c(System.Drawing.SystemColors.Highlight)
-        Me.sourceListView.b(System.Drawing.SystemColors.HighlightText)
+        Me.sourceListView.HighlightBackColorActive = System.Drawing.SystemColors.Highlight
+        Me.sourceListView.HighlightForeColor = System.Drawing.SystemColors.HighlightText
         Me.sourceListView.Items.AddRange(New System.Windows.Forms.ListViewItem() {listViewItem1, listViewItem2, listViewItem3, listViewItem4, listViewItem5, listViewItem6, listViewItem7})
         Me.sourceListView.Location = New System.Drawing.Point(6, 64)
         Me.sourceListView.Name = Module1.DecryptString("", 5)
         Me.sourceListView.a(25)
         Me.sourceListView.Size = New System.Drawing.Size(852, 218)
         Me.sourceListView.TabIndex = 65
-        Me.sourceListView.a(System.Drawing.SystemColors.Control)
+        Me.sourceListView.UnfocusedBackColorActive = System.Drawing.SystemColors.Control
         Me.sourceListView.UseCompatibleStateImageBehavior = False
         AddHandler Me.sourceListView.Resize, AddressOf Me.sourceListView_Resize
         '
@@ -204,7 +204,7 @@ Partial Class DiskCleaningPage
         '
         Me.launcherButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.launcherButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.launcherButton.SetIcon(Nothing)
+        Me.launcherButton.Icon = Nothing
         Me.launcherButton.Location = New System.Drawing.Point(701, 283)
         Me.launcherButton.LookAndFeel.SkinName = Module1.DecryptString("", 5)
         Me.launcherButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -212,7 +212,7 @@ Partial Class DiskCleaningPage
         Me.launcherButton.Size = New System.Drawing.Size(157, 31)
         Me.launcherButton.TabIndex = 68
         Me.launcherButton.Text = Localizator.Shared.Translate(Module1.DecryptString("", 5), 1309)
-        Me.launcherButton.SetLauncher(Nothing)
+        Me.launcherButton.Launcher = Nothing
         '
         'DiskCleaningPage
         '

@@ -106,7 +106,7 @@ Partial Public Class DiskCleaningPage
 			sourceItem.i = panel
 
 			Me.cleanupItems.Add(sourceItem)
-			Me.sourceListView.a(sourceItem.c, 4, row)
+			Me.sourceListView.SetControl(sourceItem.c, 4, row)
 
 			row += 1
 		Next
@@ -136,11 +136,11 @@ Partial Public Class DiskCleaningPage
 		Me.sourceListView.Items.AddRange(rows)
 
 		For index = 0 To Me.sources.Length - 1
-			Me.sourceListView.a(Me.summaryPanels(index).OptionToggle, 0, index)
-			Me.sourceListView.a(Me.summaryPanels(index).DetailLabel, 3, index)
-			Me.sourceListView.a(Me.summaryPanels(index).FooterLabel, 5, index)
-			Me.sourceListView.a(Me.summaryPanels(index).SecondaryButton, 6, index)
-			Me.sourceListView.a(Me.summaryPanels(index).PrimaryButton, 7, index)
+			Me.sourceListView.SetControl(Me.summaryPanels(index).OptionToggle, 0, index)
+			Me.sourceListView.SetControl(Me.summaryPanels(index).DetailLabel, 3, index)
+			Me.sourceListView.SetControl(Me.summaryPanels(index).FooterLabel, 5, index)
+			Me.sourceListView.SetControl(Me.summaryPanels(index).SecondaryButton, 6, index)
+			Me.sourceListView.SetControl(Me.summaryPanels(index).PrimaryButton, 7, index)
 		Next
 	End Sub
 

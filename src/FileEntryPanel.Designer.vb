@@ -106,7 +106,7 @@ Partial Class FileEntryPanel
         '
         'SelectCheckBox
         '
-        Me.SelectCheckBox.BrokenIntegrityValue = False
+        Me.SelectCheckBox.MustBeElevated = False
         Me.SelectCheckBox.Location = New System.Drawing.Point(651, 15)
         Me.SelectCheckBox.Name = "CheckEditEnabled"
         Me.SelectCheckBox.Properties.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(223, Byte), Integer), CType(CType(240, Byte), Integer), CType(CType(248, Byte), Integer))
@@ -120,7 +120,7 @@ Partial Class FileEntryPanel
         Me.SelectCheckBox.Size = New System.Drawing.Size(64, 18)
         Me.SelectCheckBox.TabIndex = 11
         Me.SelectCheckBox.Tweaker = Nothing
-        Me.SelectCheckBox.WantFixingIntegrityBroken = True
+        Me.SelectCheckBox.UseClassicCheckbox = True
         '
         'FileEntryPanel
         '

@@ -33,27 +33,27 @@ Partial Class IeTweaksPanel
     '
     Me.PhishingFilter.AutoSize = True
     Me.PhishingFilter.BackColor = System.Drawing.Color.FromArgb(CType(CType(48, Byte), Integer), CType(CType(60, Byte), Integer), CType(CType(84, Byte), Integer))
-    Me.PhishingFilter.b(False)
+    Me.PhishingFilter.MustBeElevated = False
     Me.PhishingFilter.Location = New System.Drawing.Point(15, 30)
     Me.PhishingFilter.Name = "PhishingFilter"
     Me.PhishingFilter.Size = New System.Drawing.Size(121, 17)
     Me.PhishingFilter.TabIndex = 6
     Me.PhishingFilter.Text = "PhishingFilter"
-    Me.PhishingFilter.a(CType(Nothing, Interfaces.IBooleanTweaker))
-    Me.PhishingFilter.a(True)
+    Me.PhishingFilter.Tweaker = Nothing
+    Me.PhishingFilter.UseClassicCheckbox = True
     '
     'AutoCheckSiteString
     '
     Me.AutoCheckSiteString.AutoSize = True
     Me.AutoCheckSiteString.BackColor = System.Drawing.Color.FromArgb(CType(CType(48, Byte), Integer), CType(CType(60, Byte), Integer), CType(CType(84, Byte), Integer))
-    Me.AutoCheckSiteString.b(False)
+    Me.AutoCheckSiteString.MustBeElevated = False
     Me.AutoCheckSiteString.Location = New System.Drawing.Point(298, 30)
     Me.AutoCheckSiteString.Name = "AutoCheckSiteString"
     Me.AutoCheckSiteString.Size = New System.Drawing.Size(121, 17)
     Me.AutoCheckSiteString.TabIndex = 7
     Me.AutoCheckSiteString.Text = "SuggestSites"
-    Me.AutoCheckSiteString.a(CType(Nothing, Interfaces.IBooleanTweaker))
-    Me.AutoCheckSiteString.a(True)
+    Me.AutoCheckSiteString.Tweaker = Nothing
+    Me.AutoCheckSiteString.UseClassicCheckbox = True
     '
     'IeTweaksPanel
     '

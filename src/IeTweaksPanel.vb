@@ -8,8 +8,8 @@ Public Class IeTweaksPanel
     Me.PhishingFilter.BackColor = AppTheme.af
     AddHandler PhishingFilter.CheckedChanged, AddressOf OnCheckedChagned
 
-    Me.AutoCheckSiteString.a(New InternetExplorerTweaks.AutomateSiteCheck)
-    Me.PhishingFilter.a(New InternetExplorerTweaks.PhishingFilterSettings)
+    Me.AutoCheckSiteString.Tweaker = New InternetExplorerTweaks.AutomateSiteCheck
+    Me.PhishingFilter.Tweaker = New InternetExplorerTweaks.PhishingFilterSettings
 
     Me.UpdateUIState()
 

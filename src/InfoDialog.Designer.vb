@@ -23,7 +23,7 @@ Partial Class InfoDialog
         Me.gridView1 = New DevExpress.XtraGrid.Views.Grid.GridView
         Me.gridColumn1 = New DevExpress.XtraGrid.Columns.GridColumn
         Me.gridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn
-        Me.b.SuspendLayout()
+        Me.ContentPanel.SuspendLayout()
         CType(Me.pbIcon, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.gridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.gridView1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -31,11 +31,11 @@ Partial Class InfoDialog
         '
         'b
         '
-        Me.b.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.b.Controls.Add(Me.pbIcon)
-        Me.b.Dock = System.Windows.Forms.DockStyle.None
-        Me.b.Location = New System.Drawing.Point(27, 23)
-        Me.b.Size = New System.Drawing.Size(30, 30)
+        Me.ContentPanel.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.ContentPanel.Controls.Add(Me.pbIcon)
+        Me.ContentPanel.Dock = System.Windows.Forms.DockStyle.None
+        Me.ContentPanel.Location = New System.Drawing.Point(27, 23)
+        Me.ContentPanel.Size = New System.Drawing.Size(30, 30)
         '
         'label1
         '
@@ -250,8 +250,8 @@ Partial Class InfoDialog
         Me.Controls.SetChildIndex(Me.btnOK, 0)
         Me.Controls.SetChildIndex(Me.label1, 0)
         Me.Controls.SetChildIndex(Me.gridControl1, 0)
-        Me.Controls.SetChildIndex(Me.b, 0)
-        Me.b.ResumeLayout(False)
+        Me.Controls.SetChildIndex(Me.ContentPanel, 0)
+        Me.ContentPanel.ResumeLayout(False)
         CType(Me.pbIcon, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.gridControl1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.gridView1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -25,7 +25,6 @@ Public Class LauncherButton
 		AddHandler Me.Click, AddressOf LaunchOnClick
 		BackColor = Color.Transparent
 		AddHandler Me.MouseMove, AddressOf GoMouseHand
-		AddHandler Me.MouseClick, AddressOf ProcessMouseClick
 		Appearance.Options.UseForeColor = True
 		BorderStyle = BorderStyles.Default
 		LookAndFeel.UseDefaultLookAndFeel = False
@@ -102,17 +101,6 @@ Public Class LauncherButton
 		Finally
 			Cursor.Current = Cursors.Default
 		End Try
-	End Sub
-
-	Private Sub ProcessMouseClick(ByVal sender As Object, ByVal e As MouseEventArgs)
-		If _icon Is Nothing Then
-			Return
-		End If
-		If e.Y < _icon.Height Then
-			If e.X < _icon.Width Then
-				OnClick(New EventArgs())
-			End If
-		End If
 	End Sub
 
 	Private Sub GoMouseHand(ByVal sender As Object, ByVal e As MouseEventArgs)

@@ -30,23 +30,23 @@ Partial Class LegendDialog
         Me.SeventhCategoryLabel = New System.Windows.Forms.Label()
         Me.SixthCategoryLabel = New System.Windows.Forms.Label()
         Me.OkButton = New DevExpress.XtraEditors.SimpleButton()
-        MyBase.b.SuspendLayout()
+        MyBase.ContentPanel.SuspendLayout()
         Me.SuspendLayout()
         '
         'b
         '
-        MyBase.b.BackColor = System.Drawing.SystemColors.Control
-        MyBase.b.Controls.Add(Me.OkButton)
-        MyBase.b.Controls.Add(Me.SixthCategoryLabel)
-        MyBase.b.Controls.Add(Me.SeventhCategoryLabel)
-        MyBase.b.Controls.Add(Me.FifthCategoryLabel)
-        MyBase.b.Controls.Add(Me.FourthCategoryLabel)
-        MyBase.b.Controls.Add(Me.ThirdCategoryLabel)
-        MyBase.b.Controls.Add(Me.SecondCategoryLabel)
-        MyBase.b.Controls.Add(Me.FirstCategoryLabel)
-        MyBase.b.ForeColor = System.Drawing.Color.Black
-        MyBase.b.Size = New System.Drawing.Size(466, 139)
-        AddHandler MyBase.b.Paint, New System.Windows.Forms.PaintEventHandler(AddressOf Me.LegendPanel_Paint)
+        MyBase.ContentPanel.BackColor = System.Drawing.SystemColors.Control
+        MyBase.ContentPanel.Controls.Add(Me.OkButton)
+        MyBase.ContentPanel.Controls.Add(Me.SixthCategoryLabel)
+        MyBase.ContentPanel.Controls.Add(Me.SeventhCategoryLabel)
+        MyBase.ContentPanel.Controls.Add(Me.FifthCategoryLabel)
+        MyBase.ContentPanel.Controls.Add(Me.FourthCategoryLabel)
+        MyBase.ContentPanel.Controls.Add(Me.ThirdCategoryLabel)
+        MyBase.ContentPanel.Controls.Add(Me.SecondCategoryLabel)
+        MyBase.ContentPanel.Controls.Add(Me.FirstCategoryLabel)
+        MyBase.ContentPanel.ForeColor = System.Drawing.Color.Black
+        MyBase.ContentPanel.Size = New System.Drawing.Size(466, 139)
+        AddHandler MyBase.ContentPanel.Paint, New System.Windows.Forms.PaintEventHandler(AddressOf Me.LegendPanel_Paint)
         '
         'FirstCategoryLabel
         '
@@ -148,8 +148,8 @@ Partial Class LegendDialog
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "hpTzNhFtdUiFCutAtSWCistWT"
-        MyBase.b.ResumeLayout(False)
-        MyBase.b.PerformLayout()
+        MyBase.ContentPanel.ResumeLayout(False)
+        MyBase.ContentPanel.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub

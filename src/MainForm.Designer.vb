@@ -401,7 +401,7 @@ Partial Class MainForm
         Me.setupButton4.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.setupButton4.Appearance.Options.UseForeColor = True
         Me.setupButton4.Cursor = System.Windows.Forms.Cursors.Default
-        Me.setupButton4.SetIcon(Nothing)
+        Me.setupButton4.Icon = Nothing
         Me.setupButton4.Location = New System.Drawing.Point(503, 80)
         Me.setupButton4.LookAndFeel.SkinName = "Money Twins"
         Me.setupButton4.LookAndFeel.UseDefaultLookAndFeel = False
@@ -409,7 +409,7 @@ Partial Class MainForm
         Me.setupButton4.Size = New System.Drawing.Size(327, 27)
         Me.setupButton4.TabIndex = 4
         Me.setupButton4.Text = [Shared].Translate("Onto Coupled LogoNs In Common Usage on 01.Apr.2001 Here Amount 01=02=F=last", 1544)
-        Me.setupButton4.SetLauncher(Nothing)
+        Me.setupButton4.Launcher = Nothing
         AddHandler Me.setupButton4.Click, AddressOf Me.setupButton4_Click
         '
         'setupButton3
@@ -417,7 +417,7 @@ Partial Class MainForm
         Me.setupButton3.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.setupButton3.Appearance.Options.UseForeColor = True
         Me.setupButton3.Cursor = System.Windows.Forms.Cursors.Default
-        Me.setupButton3.SetIcon(Nothing)
+        Me.setupButton3.Icon = Nothing
         Me.setupButton3.Location = New System.Drawing.Point(503, 38)
         Me.setupButton3.LookAndFeel.SkinName = "Money Twins"
         Me.setupButton3.LookAndFeel.UseDefaultLookAndFeel = False
@@ -425,7 +425,7 @@ Partial Class MainForm
         Me.setupButton3.Size = New System.Drawing.Size(327, 27)
         Me.setupButton3.TabIndex = 3
         Me.setupButton3.Text = [Shared].Translate("Onto Coupled LogoNs In Common Usage on 01.Apr.1998 Here Amount 01=03=F=last", 1545)
-        Me.setupButton3.SetLauncher(Nothing)
+        Me.setupButton3.Launcher = Nothing
         AddHandler Me.setupButton3.Click, AddressOf Me.setupButton3_Click
         '
         'setupButton2
@@ -433,7 +433,7 @@ Partial Class MainForm
         Me.setupButton2.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.setupButton2.Appearance.Options.UseForeColor = True
         Me.setupButton2.Cursor = System.Windows.Forms.Cursors.Default
-        Me.setupButton2.SetIcon(Nothing)
+        Me.setupButton2.Icon = Nothing
         Me.setupButton2.Location = New System.Drawing.Point(131, 123)
         Me.setupButton2.LookAndFeel.SkinName = "Money Twins"
         Me.setupButton2.LookAndFeel.UseDefaultLookAndFeel = False
@@ -441,7 +441,7 @@ Partial Class MainForm
         Me.setupButton2.Size = New System.Drawing.Size(327, 27)
         Me.setupButton2.TabIndex = 2
         Me.setupButton2.Text = [Shared].Translate("Onto Coupled LogoNs In Common Usage on 01.Dec.2007 Here Amount 03=00=F=last", 1546)
-        Me.setupButton2.SetLauncher(Nothing)
+        Me.setupButton2.Launcher = Nothing
         AddHandler Me.setupButton2.Click, AddressOf Me.setupButton2_Click
         '
         'setupButton1
@@ -449,7 +449,7 @@ Partial Class MainForm
         Me.setupButton1.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.setupButton1.Appearance.Options.UseForeColor = True
         Me.setupButton1.Cursor = System.Windows.Forms.Cursors.Default
-        Me.setupButton1.SetIcon(Nothing)
+        Me.setupButton1.Icon = Nothing
         Me.setupButton1.Location = New System.Drawing.Point(131, 80)
         Me.setupButton1.LookAndFeel.SkinName = "Money Twins"
         Me.setupButton1.LookAndFeel.UseDefaultLookAndFeel = False
@@ -457,7 +457,7 @@ Partial Class MainForm
         Me.setupButton1.Size = New System.Drawing.Size(327, 27)
         Me.setupButton1.TabIndex = 1
         Me.setupButton1.Text = [Shared].Translate("Onto Coupled LogoNs In Common Usage on 06.Apr.2004 Here Amount 02=03=paren", 1547)
-        Me.setupButton1.SetLauncher(Nothing)
+        Me.setupButton1.Launcher = Nothing
         AddHandler Me.setupButton1.Click, AddressOf Me.setupButton1_Click
         '
         'setupButton0
@@ -465,7 +465,7 @@ Partial Class MainForm
         Me.setupButton0.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.setupButton0.Appearance.Options.UseForeColor = True
         Me.setupButton0.Cursor = System.Windows.Forms.Cursors.Default
-        Me.setupButton0.SetIcon(Nothing)
+        Me.setupButton0.Icon = Nothing
         Me.setupButton0.Location = New System.Drawing.Point(131, 38)
         Me.setupButton0.LookAndFeel.SkinName = "Money Twins"
         Me.setupButton0.LookAndFeel.UseDefaultLookAndFeel = False
@@ -473,7 +473,7 @@ Partial Class MainForm
         Me.setupButton0.Size = New System.Drawing.Size(327, 27)
         Me.setupButton0.TabIndex = 0
         Me.setupButton0.Text = [Shared].Translate("Onto Coupled LogoNs In Common Usage on 06.Jun.2005 Here Amount 02=02=dot=last", 1548)
-        Me.setupButton0.SetLauncher(Nothing)
+        Me.setupButton0.Launcher = Nothing
         AddHandler Me.setupButton0.Click, AddressOf Me.setupButton0_Click
         '
         'initsGrp
@@ -517,7 +517,7 @@ Partial Class MainForm
         Me.noWallpaperButton.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.noWallpaperButton.Appearance.Options.UseForeColor = True
         Me.noWallpaperButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.noWallpaperButton.SetIcon(Nothing)
+        Me.noWallpaperButton.Icon = Nothing
         Me.noWallpaperButton.Location = New System.Drawing.Point(21, 61)
         Me.noWallpaperButton.LookAndFeel.SkinName = "Money Twins"
         Me.noWallpaperButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -525,7 +525,7 @@ Partial Class MainForm
         Me.noWallpaperButton.Size = New System.Drawing.Size(327, 27)
         Me.noWallpaperButton.TabIndex = 6
         Me.noWallpaperButton.Text = [Shared].Translate("Set No Wallpaper", 1525)
-        Me.noWallpaperButton.SetLauncher(Nothing)
+        Me.noWallpaperButton.Launcher = Nothing
         AddHandler Me.noWallpaperButton.Click, AddressOf Me.noWallpaperButton_Click
         '
         'pulsateWallpapersButton
@@ -533,7 +533,7 @@ Partial Class MainForm
         Me.pulsateWallpapersButton.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.pulsateWallpapersButton.Appearance.Options.UseForeColor = True
         Me.pulsateWallpapersButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.pulsateWallpapersButton.SetIcon(Nothing)
+        Me.pulsateWallpapersButton.Icon = Nothing
         Me.pulsateWallpapersButton.Location = New System.Drawing.Point(21, 19)
         Me.pulsateWallpapersButton.LookAndFeel.SkinName = "Money Twins"
         Me.pulsateWallpapersButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -541,7 +541,7 @@ Partial Class MainForm
         Me.pulsateWallpapersButton.Size = New System.Drawing.Size(327, 27)
         Me.pulsateWallpapersButton.TabIndex = 5
         Me.pulsateWallpapersButton.Text = [Shared].Translate("Pulsate Wallpapers", 1523)
-        Me.pulsateWallpapersButton.SetLauncher(Nothing)
+        Me.pulsateWallpapersButton.Launcher = Nothing
         AddHandler Me.pulsateWallpapersButton.Click, AddressOf Me.pulsateWallpapersButton_Click
         '
         'wallpapersContainer
@@ -559,7 +559,7 @@ Partial Class MainForm
         Me.csSelector.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.csSelector.Appearance.Options.UseForeColor = True
         Me.csSelector.Cursor = System.Windows.Forms.Cursors.Default
-        Me.csSelector.SetIcon(Nothing)
+        Me.csSelector.Icon = Nothing
         Me.csSelector.Location = New System.Drawing.Point(21, 19)
         Me.csSelector.LookAndFeel.SkinName = "Money Twins"
         Me.csSelector.LookAndFeel.UseDefaultLookAndFeel = False
@@ -567,7 +567,7 @@ Partial Class MainForm
         Me.csSelector.Size = New System.Drawing.Size(327, 27)
         Me.csSelector.TabIndex = 6
         Me.csSelector.Text = [Shared].Translate("Start Wallpaper Shuffler", 1552)
-        Me.csSelector.SetLauncher(Nothing)
+        Me.csSelector.Launcher = Nothing
         AddHandler Me.csSelector.Click, AddressOf Me.csSelector_Click
         '
         'netFoldersContainer
@@ -586,7 +586,7 @@ Partial Class MainForm
         Me.currentUserFolderButton.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.currentUserFolderButton.Appearance.Options.UseForeColor = True
         Me.currentUserFolderButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.currentUserFolderButton.SetIcon(Nothing)
+        Me.currentUserFolderButton.Icon = Nothing
         Me.currentUserFolderButton.Location = New System.Drawing.Point(21, 61)
         Me.currentUserFolderButton.LookAndFeel.SkinName = "Money Twins"
         Me.currentUserFolderButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -594,7 +594,7 @@ Partial Class MainForm
         Me.currentUserFolderButton.Size = New System.Drawing.Size(327, 27)
         Me.currentUserFolderButton.TabIndex = 6
         Me.currentUserFolderButton.Text = [Shared].Translate("Create a folder for a current user", 1554)
-        Me.currentUserFolderButton.SetLauncher(Nothing)
+        Me.currentUserFolderButton.Launcher = Nothing
         AddHandler Me.currentUserFolderButton.Click, AddressOf Me.currentUserFolderButton_Click
         '
         'sendToFolderButton
@@ -602,7 +602,7 @@ Partial Class MainForm
         Me.sendToFolderButton.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.sendToFolderButton.Appearance.Options.UseForeColor = True
         Me.sendToFolderButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.sendToFolderButton.SetIcon(Nothing)
+        Me.sendToFolderButton.Icon = Nothing
         Me.sendToFolderButton.Location = New System.Drawing.Point(21, 19)
         Me.sendToFolderButton.LookAndFeel.SkinName = "Money Twins"
         Me.sendToFolderButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -610,7 +610,7 @@ Partial Class MainForm
         Me.sendToFolderButton.Size = New System.Drawing.Size(327, 27)
         Me.sendToFolderButton.TabIndex = 5
         Me.sendToFolderButton.Text = [Shared].Translate("Create a folder alias in a SendTo folder", 1555)
-        Me.sendToFolderButton.SetLauncher(Nothing)
+        Me.sendToFolderButton.Launcher = Nothing
         AddHandler Me.sendToFolderButton.Click, AddressOf Me.sendToFolderButton_Click
         '
         'secondaryBarBox
@@ -629,7 +629,7 @@ Partial Class MainForm
         Me.addQuickLaunchButton.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.addQuickLaunchButton.Appearance.Options.UseForeColor = True
         Me.addQuickLaunchButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.addQuickLaunchButton.SetIcon(Nothing)
+        Me.addQuickLaunchButton.Icon = Nothing
         Me.addQuickLaunchButton.Location = New System.Drawing.Point(21, 61)
         Me.addQuickLaunchButton.LookAndFeel.SkinName = "Money Twins"
         Me.addQuickLaunchButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -637,7 +637,7 @@ Partial Class MainForm
         Me.addQuickLaunchButton.Size = New System.Drawing.Size(327, 27)
         Me.addQuickLaunchButton.TabIndex = 6
         Me.addQuickLaunchButton.Text = [Shared].Translate("Add Quicklaunch Bar", 1557)
-        Me.addQuickLaunchButton.SetLauncher(Nothing)
+        Me.addQuickLaunchButton.Launcher = Nothing
         AddHandler Me.addQuickLaunchButton.Click, AddressOf Me.addQuickLaunchButton_Click
         '
         'replaceQuickLaunchButton
@@ -645,7 +645,7 @@ Partial Class MainForm
         Me.replaceQuickLaunchButton.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.replaceQuickLaunchButton.Appearance.Options.UseForeColor = True
         Me.replaceQuickLaunchButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.replaceQuickLaunchButton.SetIcon(Nothing)
+        Me.replaceQuickLaunchButton.Icon = Nothing
         Me.replaceQuickLaunchButton.Location = New System.Drawing.Point(21, 19)
         Me.replaceQuickLaunchButton.LookAndFeel.SkinName = "Money Twins"
         Me.replaceQuickLaunchButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -653,7 +653,7 @@ Partial Class MainForm
         Me.replaceQuickLaunchButton.Size = New System.Drawing.Size(327, 27)
         Me.replaceQuickLaunchButton.TabIndex = 5
         Me.replaceQuickLaunchButton.Text = [Shared].Translate("Replace Quicklaunch Bar", 1558)
-        Me.replaceQuickLaunchButton.SetLauncher(Nothing)
+        Me.replaceQuickLaunchButton.Launcher = Nothing
         AddHandler Me.replaceQuickLaunchButton.Click, AddressOf Me.replaceQuickLaunchButton_Click
         '
         'extraGroupsBox
@@ -672,7 +672,7 @@ Partial Class MainForm
         Me.installGroupsButton.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.installGroupsButton.Appearance.Options.UseForeColor = True
         Me.installGroupsButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.installGroupsButton.SetIcon(Nothing)
+        Me.installGroupsButton.Icon = Nothing
         Me.installGroupsButton.Location = New System.Drawing.Point(21, 61)
         Me.installGroupsButton.LookAndFeel.SkinName = "Money Twins"
         Me.installGroupsButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -680,7 +680,7 @@ Partial Class MainForm
         Me.installGroupsButton.Size = New System.Drawing.Size(327, 27)
         Me.installGroupsButton.TabIndex = 6
         Me.installGroupsButton.Text = [Shared].Translate("Install Extra Groups", 1560)
-        Me.installGroupsButton.SetLauncher(Nothing)
+        Me.installGroupsButton.Launcher = Nothing
         AddHandler Me.installGroupsButton.Click, AddressOf Me.installGroupsButton_Click
         '
         'removeGroupsButton
@@ -688,7 +688,7 @@ Partial Class MainForm
         Me.removeGroupsButton.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.removeGroupsButton.Appearance.Options.UseForeColor = True
         Me.removeGroupsButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.removeGroupsButton.SetIcon(Nothing)
+        Me.removeGroupsButton.Icon = Nothing
         Me.removeGroupsButton.Location = New System.Drawing.Point(21, 19)
         Me.removeGroupsButton.LookAndFeel.SkinName = "Money Twins"
         Me.removeGroupsButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -696,7 +696,7 @@ Partial Class MainForm
         Me.removeGroupsButton.Size = New System.Drawing.Size(327, 27)
         Me.removeGroupsButton.TabIndex = 5
         Me.removeGroupsButton.Text = [Shared].Translate("Remove Extra Groups", 1561)
-        Me.removeGroupsButton.SetLauncher(Nothing)
+        Me.removeGroupsButton.Launcher = Nothing
         AddHandler Me.removeGroupsButton.Click, AddressOf Me.removeGroupsButton_Click
         '
         'MainForm

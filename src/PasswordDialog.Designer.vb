@@ -30,21 +30,21 @@ Partial Class PasswordDialog
     Me.btnOk = New DevExpress.XtraEditors.SimpleButton
     Me.btnCancel = New DevExpress.XtraEditors.SimpleButton
     Me.btnLookup = New DevExpress.XtraEditors.SimpleButton
-    Me.b.SuspendLayout()
+    Me.ContentPanel.SuspendLayout()
     CType(Me.txtName.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
     CType(Me.txtPassword.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
     Me.SuspendLayout()
     '
     'b
     '
-    Me.b.Controls.Add(Me.btnLookup)
-    Me.b.Controls.Add(Me.btnCancel)
-    Me.b.Controls.Add(Me.btnOk)
-    Me.b.Controls.Add(Me.txtPassword)
-    Me.b.Controls.Add(Me.txtName)
-    Me.b.Controls.Add(Me.Label1)
-    Me.b.Controls.Add(Me.Label2)
-    Me.b.Size = New System.Drawing.Size(518, 156)
+    Me.ContentPanel.Controls.Add(Me.btnLookup)
+    Me.ContentPanel.Controls.Add(Me.btnCancel)
+    Me.ContentPanel.Controls.Add(Me.btnOk)
+    Me.ContentPanel.Controls.Add(Me.txtPassword)
+    Me.ContentPanel.Controls.Add(Me.txtName)
+    Me.ContentPanel.Controls.Add(Me.Label1)
+    Me.ContentPanel.Controls.Add(Me.Label2)
+    Me.ContentPanel.Size = New System.Drawing.Size(518, 156)
     '
     'Label2
     '
@@ -124,7 +124,7 @@ Partial Class PasswordDialog
     Me.ShowInTaskbar = False
     Me.Text = "Change file name"
     AddHandler Me.Shown, AddressOf Me._OnShown
-    Me.b.ResumeLayout(False)
+    Me.ContentPanel.ResumeLayout(False)
     CType(Me.txtName.Properties, System.ComponentModel.ISupportInitialize).EndInit()
     CType(Me.txtPassword.Properties, System.ComponentModel.ISupportInitialize).EndInit()
     Me.ResumeLayout(False)

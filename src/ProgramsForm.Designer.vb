@@ -25,15 +25,15 @@ Partial Class ProgramsForm
         Me.currentTaskCancel = New LauncherButton()
         Me.mainButton3 = New LauncherButton()
         Me.controlParent = New ListPanel()
-        Me.plg_tl_container.SuspendLayout()
+        Me.ContentPanel.SuspendLayout()
         Me.SuspendLayout()
         '
         'plg_tl_container
         '
-        Me.plg_tl_container.Controls.Add(Me.currentTaskCancel)
-        Me.plg_tl_container.Controls.Add(Me.mainButton3)
-        Me.plg_tl_container.Controls.Add(Me.controlParent)
-        Me.plg_tl_container.Size = New System.Drawing.Size(486, 372)
+        Me.ContentPanel.Controls.Add(Me.currentTaskCancel)
+        Me.ContentPanel.Controls.Add(Me.mainButton3)
+        Me.ContentPanel.Controls.Add(Me.controlParent)
+        Me.ContentPanel.Size = New System.Drawing.Size(486, 372)
         '
         'currentTaskCancel
         '
@@ -41,7 +41,7 @@ Partial Class ProgramsForm
         Me.currentTaskCancel.Appearance.ForeColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(200, Byte), Integer))
         Me.currentTaskCancel.Appearance.Options.UseForeColor = True
         Me.currentTaskCancel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.currentTaskCancel.SetIcon(Nothing)
+        Me.currentTaskCancel.Icon = Nothing
         Me.currentTaskCancel.Location = New System.Drawing.Point(247, 346)
         Me.currentTaskCancel.LookAndFeel.SkinName = Module1.DecryptString("", 16)
         Me.currentTaskCancel.LookAndFeel.UseDefaultLookAndFeel = False
@@ -49,7 +49,7 @@ Partial Class ProgramsForm
         Me.currentTaskCancel.Size = New System.Drawing.Size(115, 23)
         Me.currentTaskCancel.TabIndex = 2
         Me.currentTaskCancel.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1077)
-        Me.currentTaskCancel.SetLauncher(Nothing)
+        Me.currentTaskCancel.Launcher = Nothing
         Me.currentTaskCancel.Visible = False
         AddHandler Me.currentTaskCancel.Click, AddressOf Me.currentTaskCancelClick
         '
@@ -59,7 +59,7 @@ Partial Class ProgramsForm
         Me.mainButton3.Appearance.ForeColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(200, Byte), Integer))
         Me.mainButton3.Appearance.Options.UseForeColor = True
         Me.mainButton3.Cursor = System.Windows.Forms.Cursors.Default
-        Me.mainButton3.SetIcon(Nothing)
+        Me.mainButton3.Icon = Nothing
         Me.mainButton3.Location = New System.Drawing.Point(368, 346)
         Me.mainButton3.LookAndFeel.SkinName = Module1.DecryptString("", 16)
         Me.mainButton3.LookAndFeel.UseDefaultLookAndFeel = False
@@ -67,7 +67,7 @@ Partial Class ProgramsForm
         Me.mainButton3.Size = New System.Drawing.Size(115, 23)
         Me.mainButton3.TabIndex = 1
         Me.mainButton3.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1011)
-        Me.mainButton3.SetLauncher(Nothing)
+        Me.mainButton3.Launcher = Nothing
         AddHandler Me.mainButton3.Click, AddressOf Me.mainButton3Click
         '
         'controlParent
@@ -93,7 +93,7 @@ Partial Class ProgramsForm
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1075)
-        Me.plg_tl_container.ResumeLayout(False)
+        Me.ContentPanel.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub

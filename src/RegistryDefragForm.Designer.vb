@@ -43,7 +43,7 @@ Partial Class RegistryDefragForm
         Me.btnPause.Appearance.Options.UseForeColor = True
         Me.btnPause.Cursor = System.Windows.Forms.Cursors.Default
         Me.btnPause.Enabled = False
-        Me.btnPause.SetIcon(Nothing)
+        Me.btnPause.Icon = Nothing
         Me.btnPause.Location = New System.Drawing.Point(214, 30)
         Me.btnPause.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.btnPause.LookAndFeel.UseDefaultLookAndFeel = False
@@ -51,14 +51,14 @@ Partial Class RegistryDefragForm
         Me.btnPause.Size = New System.Drawing.Size(168, 31)
         Me.btnPause.TabIndex = 58
         Me.btnPause.Text = Translate("Сбросить", 1262)
-        Me.btnPause.SetLauncher(Nothing)
+        Me.btnPause.Launcher = Nothing
         '
         'btn_clean
         '
         Me.btn_clean.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.btn_clean.Appearance.Options.UseForeColor = True
         Me.btn_clean.Cursor = System.Windows.Forms.Cursors.Default
-        Me.btn_clean.SetIcon(Nothing)
+        Me.btn_clean.Icon = Nothing
         Me.btn_clean.Location = New System.Drawing.Point(6, 30)
         Me.btn_clean.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.btn_clean.LookAndFeel.UseDefaultLookAndFeel = False
@@ -66,7 +66,7 @@ Partial Class RegistryDefragForm
         Me.btn_clean.Size = New System.Drawing.Size(168, 31)
         Me.btn_clean.TabIndex = 50
         Me.btn_clean.Text = Translate("Запустить сейчас", 1297)
-        Me.btn_clean.SetLauncher(Nothing)
+        Me.btn_clean.Launcher = Nothing
         '
         'lv
         '

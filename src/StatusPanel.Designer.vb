@@ -40,7 +40,7 @@ Partial Class StatusPanel
         Me.reportButton.Appearance.ForeColor = System.Drawing.Color.FromArgb(CType(CType(21, Byte), Integer), CType(CType(66, Byte), Integer), CType(CType(139, Byte), Integer))
         Me.reportButton.Appearance.Options.UseForeColor = True
         Me.reportButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.reportButton.SetIcon(Nothing)
+        Me.reportButton.Icon = Nothing
         Me.reportButton.Location = New System.Drawing.Point(14, 62)
         Me.reportButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.reportButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -48,7 +48,7 @@ Partial Class StatusPanel
         Me.reportButton.Size = New System.Drawing.Size(182, 31)
         Me.reportButton.TabIndex = 6
         Me.reportButton.Text = Module1.DecryptString("", 6)
-        Me.reportButton.SetLauncher(Nothing)
+        Me.reportButton.Launcher = Nothing
         '
         'Label1
         '
@@ -65,7 +65,7 @@ Partial Class StatusPanel
         Me.mainButton1.Appearance.ForeColor = System.Drawing.Color.FromArgb(CType(CType(21, Byte), Integer), CType(CType(66, Byte), Integer), CType(CType(139, Byte), Integer))
         Me.mainButton1.Appearance.Options.UseForeColor = True
         Me.mainButton1.Cursor = System.Windows.Forms.Cursors.Default
-        Me.mainButton1.SetIcon(Nothing)
+        Me.mainButton1.Icon = Nothing
         Me.mainButton1.Location = New System.Drawing.Point(202, 62)
         Me.mainButton1.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.mainButton1.LookAndFeel.UseDefaultLookAndFeel = False
@@ -73,7 +73,7 @@ Partial Class StatusPanel
         Me.mainButton1.Size = New System.Drawing.Size(196, 31)
         Me.mainButton1.TabIndex = 8
         Me.mainButton1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 6), 1375)
-        Me.mainButton1.SetLauncher(Nothing)
+        Me.mainButton1.Launcher = Nothing
         '
         'StatusPanel
         '

@@ -7,11 +7,11 @@ Public Class StatusPanel
         reportButton.ForeColor = buttonColor
 
 
-        reportButton.SetLauncher(New ErrorReporter(String.Format(Module1.DecryptString("", 16), Module1.DecryptString("", 16), AppTheme.ThemeName, AppTheme.ColorScheme)))
+        reportButton.Launcher = New ErrorReporter(String.Format(Module1.DecryptString("", 16), Module1.DecryptString("", 16), AppTheme.ThemeName, AppTheme.ColorScheme))
 
 
         Try
-            mainButton1.SetLauncher(General.ExecProcess(System.Environment.SystemDirectory + Module1.DecryptString("", 16), Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1375), "", Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1376), False))
+            mainButton1.Launcher = General.ExecProcess(System.Environment.SystemDirectory + Module1.DecryptString("", 16), Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1375), "", Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1376), False)
         Catch
             mainButton1.Visible = False
         End Try

@@ -61,7 +61,7 @@ Partial Class StatusPanel2
         '_toggle
         '
         Me._toggle.EditValue = True
-        Me._toggle.ItemsStorage = False
+        Me._toggle.MustBeElevated = False
         Me._toggle.Location = New System.Drawing.Point(0, 0)
         Me._toggle.Name = "Checkbox"
         Me._toggle.Properties.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(223, Byte), Integer), CType(CType(240, Byte), Integer), CType(CType(248, Byte), Integer))
@@ -75,7 +75,7 @@ Partial Class StatusPanel2
         Me._toggle.Size = New System.Drawing.Size(22, 18)
         Me._toggle.TabIndex = 60
         Me._toggle.Tweaker = Nothing
-        Me._toggle.Undoable = True
+        Me._toggle.UseClassicCheckbox = True
         '
         'StatusPanel2
         '

@@ -84,7 +84,7 @@ Partial Class SummaryPanel
         '
         'OptionToggle
         '
-        Me.OptionToggle.b(False)
+        Me.OptionToggle.MustBeElevated = False
         Me.OptionToggle.Location = New System.Drawing.Point(0, 0)
         Me.OptionToggle.Name = "c"
         Me.OptionToggle.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
@@ -97,8 +97,8 @@ Partial Class SummaryPanel
         Me.OptionToggle.Properties.LookAndFeel.UseDefaultLookAndFeel = False
         Me.OptionToggle.Size = New System.Drawing.Size(48, 18)
         Me.OptionToggle.TabIndex = 7
-        Me.OptionToggle.a(CType(Nothing, Interfaces.IBooleanTweaker))
-        Me.OptionToggle.a(True)
+        Me.OptionToggle.Tweaker = Nothing
+        Me.OptionToggle.UseClassicCheckbox = True
         '
         'FooterLabel
         '

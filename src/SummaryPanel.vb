@@ -14,7 +14,7 @@ Partial Public Class SummaryPanel
         OptionToggle.Properties.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         SecondaryButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         HeaderLabel.Text = String.Format([Shared].Translate("", 1310), smart.d(), smart.e(), smart.f())
-        OptionToggle.a(New BooleanTweaker(String.Format("ups_wake_on_lan_{0}", smart.d())))
+        OptionToggle.Tweaker = New BooleanTweaker(String.Format("ups_wake_on_lan_{0}", smart.d()))
         OptionToggle.Text = smart.d()
         RefreshTexts()
     End Sub
