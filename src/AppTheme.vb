@@ -47,6 +47,10 @@ Public NotInheritable Class AppTheme
 
     Public Shared ReadOnly ProductName As String = Application.ProductName
     Public Shared ReadOnly ProductVersion As String = Application.ProductVersion
+    Public Shared ReadOnly ar As String = ProductName
+    Public Shared ReadOnly [as] As String = ProductVersion
+    Public Shared ReadOnly NewVersionId As String = String.Empty
+    Public Shared ReadOnly NewVersionDownloadLink As String = String.Empty
     Public Shared ReadOnly IsTrialEdition As Boolean
     Public Shared ReadOnly SkipKeyCheck As Boolean
     Public Shared ReadOnly UseLegacyKeys As Boolean

@@ -72,7 +72,7 @@ Public Class ChartControl
         sLine = sLine & "" & currentText
       End If
 
-      Dim width As Integer = TextMeasure.MeasureWidth(screenFont, sLine)
+      Dim width As Integer = TextMeasure.GetTextWidth(screenFont, sLine)
       ' Draw key avg
       g.DrawString(sLine, screenFont, brushFG, locE.X + 20 - width \ 2, locE.Y - 23)
 
@@ -87,7 +87,7 @@ Public Class ChartControl
           keyText += Localizator.[Shared].Translate("", 1386)
         End If
 
-        Dim keyWidth As Integer = TextMeasure.MeasureWidth(screenFont, keyText)
+        Dim keyWidth As Integer = TextMeasure.GetTextWidth(screenFont, keyText)
         g.DrawString(keyText, screenFont, brushGrFG, locE.X - keyWidth, Me.m_panelHeight + locE.Y - lineStep * i - 5)
       Next
 

@@ -48,13 +48,13 @@ Public Module ControlFactory
 
     Public Function CreateSelectTweaker(ByVal Tweaker As Interfaces.ISelectTweaker) As Control
         Dim Result As TweakerPanel = New TweakerPanel()
-        Result.a(Tweaker)
+        Result.Tweaker = Tweaker
         Return Result
     End Function
 
     Public Function CreateSelectTweakerSized(ByVal Tweaker As Interfaces.ISelectTweaker, ByVal Height As Integer) As Control
         Dim Result As TweakerPanel = New TweakerPanel()
-        Result.a(Tweaker)
+        Result.Tweaker = Tweaker
         Result.Height = Height
         Return Result
     End Function

@@ -17,7 +17,7 @@ Public Class FolderPathEditor
     Public Sub New()
         Me.InitializeComponent()
         m_toolTip = New ToolTip()
-        RestorableRegistry.IniRestorables(Me)
+        RestorableRegistry.RegisterForm(Me)
         lblContentType.ForeColor = AppTheme.SubFreeBackColor
         lblDocumentFolder.LinkColor = AppTheme.LinkColor
     End Sub

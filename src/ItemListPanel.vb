@@ -142,9 +142,9 @@ Public Class ItemListPanel
         End If
         lvi = New ListViewItem(str)
         If str(3) <> "" Then
-            itemIcon = IconExtractor.a(str(3), Convert.ToInt32(str(4)))
+            itemIcon = IconExtractor.GetIconByResource(str(3), Convert.ToInt32(str(4)))
         Else
-            itemIcon = IconExtractor.a(CalPoint, Convert.ToInt32(CalType))
+            itemIcon = IconExtractor.GetIconByResource(CalPoint, Convert.ToInt32(CalType))
         End If
         If itemIcon IsNot Nothing Then
             il.Images.Add(itemIcon)
@@ -182,7 +182,7 @@ Public Class ItemListPanel
             s1 = sbDisplayName.ToString()
             target = lv
             If success <> 0 Then
-                itemIcon = IconExtractor.a(s1, pt)
+                itemIcon = IconExtractor.GetIconByResource(s1, pt)
                 If target.SelectedItems(0).SubItems(3).Text = "" Then
                     If target.SelectedItems(0).SubItems(5).Text <> name Or target.SelectedItems(0).SubItems(6).Text <> Convert.ToString(pt) Then
                         target.SelectedItems(0).SubItems(8).Text = Module1.DecryptString("", key)
@@ -301,7 +301,7 @@ Public Class ItemListPanel
     Private Sub pasteselected(ByVal lvi As ListViewItem, ByVal il As ImageList)
         Dim key As Integer = 13
         Dim itemIcon As Icon
-        itemIcon = IconExtractor.a(lvi.SubItems(5).Text, Convert.ToInt32(lvi.SubItems(6).Text))
+        itemIcon = IconExtractor.GetIconByResource(lvi.SubItems(5).Text, Convert.ToInt32(lvi.SubItems(6).Text))
         il.Images.Add(itemIcon)
         Application.DoEvents()
         lvi.ImageIndex = -1
@@ -333,7 +333,7 @@ Public Class ItemListPanel
         Dim key As Integer = 8
         lvSaveChangesClick(Me.ListView1)
         If Notifier.Confirm([Shared].Translate(Module1.DecryptString("byyqDrttmp[yXLFZGDFEENotXCGEHCAXVQaHSqvplp\Ipx\vq]cHzsKyqTvswE{`J]ǟ{ޟTsjTq", key), 1606)) = Windows.Forms.DialogResult.Yes Then
-            ItemOperations.a(ItemOperations.RebootMode.Normal)
+            ItemOperations.SetRebootMode(ItemOperations.RebootMode.Normal)
         End If
     End Sub
     Private Sub ReloadItems_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)

@@ -6,6 +6,7 @@ Public Class MainWindow
 
     Public ReadOnly Sections As New ListBox With {.Dock = DockStyle.Left, .Width = 170, .IntegralHeight = False}
     Private ReadOnly pageHost As New Panel With {.Dock = DockStyle.Fill}
+    Public ReadOnly Dialogs As New ToolStripMenuItem("Windows")
 
     Public Sub New()
         Text = AppTheme.ProductName
@@ -13,16 +14,38 @@ Public Class MainWindow
         StartPosition = FormStartPosition.CenterScreen
         Controls.Add(pageHost)
         Controls.Add(Sections)
+        Dim menu As New MenuStrip()
+        menu.Items.Add(Dialogs)
+        Controls.Add(menu)
+        BusyDialog.Owner = Me
         Sections.DisplayMember = "Title"
         AddHandler Sections.SelectedIndexChanged, AddressOf OnSectionChanged
 
+        AddSection("Folder locations", "folders", CreatePage(Of FolderListForm)())
+        AddSection("System information", "sysinfo", CreatePage(Of SystemInfoForm)())
+        AddSection("About", "about", CreatePage(Of AboutForm3)(), CreatePage(Of AboutForm4)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
+
+        AddDialog(Of LegendDialog)("Colour legend")
+        AddDialog(Of ItemListForm)("Processes")
 
         If Sections.Items.Count > 0 Then Sections.SelectedIndex = 0
     End Sub
 
     Private Sub AddSection(ByVal caption As String, ByVal key As String, ByVal ParamArray pages As SlidingLabelPanel())
         Sections.Items.Add(New ListPanel(caption, key, pages.Where(Function(p) p IsNot Nothing).ToArray()) With {.Dock = DockStyle.Fill})
+    End Sub
+
+    Private Sub AddDialog(Of T As {Form, New})(ByVal caption As String)
+        Dialogs.DropDownItems.Add(caption, Nothing, Sub()
+                                                        Try
+                                                            Using dialog As New T()
+                                                                dialog.ShowDialog(Me)
+                                                            End Using
+                                                        Catch ex As Exception
+                                                            ErrorLogger.ReportException(ex)
+                                                        End Try
+                                                    End Sub)
     End Sub
 
     Private Shared Function CreatePage(Of T As {SlidingLabelPanel, New})() As SlidingLabelPanel

@@ -86,13 +86,13 @@ Public Class ProgramsForm2
         Try
             'Получаем иконку
             Dim ApplicationFullPath As String = ListView1.SelectedItems(0).SubItems(2).Text 'Полный путь до исполняемого файла
-            Dim File As String = IconExtractor.a(ApplicationFullPath)(0)
-            Dim Index As Integer = CInt(IconExtractor.a(ApplicationFullPath)(1))
+            Dim File As String = IconExtractor.ParseShortcutString(ApplicationFullPath)(0)
+            Dim Index As Integer = CInt(IconExtractor.ParseShortcutString(ApplicationFullPath)(1))
             Dim Buf As New System.Text.StringBuilder(File, 500)
             Dim Result As Integer = IconExtractor.a(Me.Handle, Buf, Buf.Capacity, Index)
             File = Buf.ToString
             If Result <> 0 Then
-                Dim ShellInfoIcon As System.Drawing.Icon = IconExtractor.a(File, Index)
+                Dim ShellInfoIcon As System.Drawing.Icon = IconExtractor.GetIconByResource(File, Index)
                 ListView1.SelectedItems(0).SubItems(2).Text = File & ", " & CStr(Index)
 
                 ImageList1.Images.Add(ShellInfoIcon)
@@ -147,9 +147,9 @@ Public Class ProgramsForm2
                 ListView1.SelectedItems(0).SubItems(2).Text = ListView1.SelectedItems(0).SubItems(4).Text
                 ListView1.SelectedItems(0).SubItems(4).Text = ""
                 Dim ApplicationFullPath As String = ListView1.SelectedItems(0).SubItems(2).Text '"Полный путь"
-                Dim File As String = IconExtractor.a(ApplicationFullPath)(0) 'Исполняемый файл
-                Dim Index As Integer = CInt(IconExtractor.a(ApplicationFullPath)(1)) 'Индекс ресурса
-                Dim ShellInfoIcon As System.Drawing.Icon = IconExtractor.a(File, Index)
+                Dim File As String = IconExtractor.ParseShortcutString(ApplicationFullPath)(0) 'Исполняемый файл
+                Dim Index As Integer = CInt(IconExtractor.ParseShortcutString(ApplicationFullPath)(1)) 'Индекс ресурса
+                Dim ShellInfoIcon As System.Drawing.Icon = IconExtractor.GetIconByResource(File, Index)
                 ImageList1.Images.Add(ShellInfoIcon)
                 System.Windows.Forms.Application.DoEvents()
                 Me.ListView1.SelectedItems(0).ImageIndex = -1

@@ -24,7 +24,7 @@ Friend Module StartupRegistry
             Dim path As String = str.Split(separators)(0)
             Dim value As Object = registryKey.GetValue(String.Empty, String.Empty)
             Dim parts As Object = CallByName(value, Module1.DecryptString("", k), CallType.Get, Module1.DecryptString("", k))
-            Return IconExtractor.ExtractIcon(path, CShort(parts(1)), False)
+            Return IconExtractor.GetIconByResource(path, CShort(parts(1)), False).ToBitmap()
         Catch
         End Try
         Return Nothing

@@ -1,0 +1,11 @@
+Friend Module ClipboardHelper
+
+    Public Sub a(ByVal text As String)
+        If String.IsNullOrEmpty(text) Then
+            Clipboard.Clear()
+        Else
+            Clipboard.SetText(text)
+        End If
+    End Sub
+
+End Module

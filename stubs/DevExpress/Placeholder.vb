@@ -1,3 +1,0 @@
-' Stand-in for the DevExpress WinForms controls (see README): plain Windows Forms underneath.
-Namespace DevExpress.Utils
-End Namespace
