@@ -25,3 +25,17 @@ Public Class ModalDialogs
     End Function
 
 End Class
+
+''' <summary>
+''' A left mouse click, sent to a control as the window system sends it
+''' </summary>
+Public Class Mouse
+
+    Public Shared Sub Click(ByVal target As Control, Optional ByVal x As Integer = 5, Optional ByVal y As Integer = 5)
+        Dim wndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim point As New IntPtr((y << 16) Or x)
+        wndProc.Invoke(target, {Message.Create(target.Handle, &H201, New IntPtr(1), point)})
+        wndProc.Invoke(target, {Message.Create(target.Handle, &H202, IntPtr.Zero, point)})
+    End Sub
+
+End Class
