@@ -27,7 +27,7 @@ Public Class MainWindow
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
         AddDialog(Of LegendDialog)("Colour legend")
-        AddDialog(Of ItemListForm)("Processes")
+        AddDialog(Of ItemListForm)("File scope")
 
         If Sections.Items.Count > 0 Then Sections.SelectedIndex = 0
     End Sub
