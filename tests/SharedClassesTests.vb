@@ -34,6 +34,22 @@ Public Class SharedClassesTests
     End Sub
 
     <Fact>
+    Public Sub ToggleEditShowsAndWritesTheRegistryMonitorSetting()
+        Dim setting As IBooleanTweaker = New RegistryBooleanTweak()
+        setting.Value = False
+        Using toggle As New ToggleEdit With {.Tweaker = setting}
+            Assert.Equal("RegistryMonitor", toggle.Properties.Caption)
+            Assert.False(toggle.Checked)
+            toggle.Checked = True
+            Assert.True(CType(New RegistryBooleanTweak(), IBooleanTweaker).Value)
+            Using key = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(SettingsStore.KeyPath, True)
+                Assert.Equal("True", key.GetValue("ActiveErrorsMonitor"))
+                key.DeleteValue("ActiveErrorsMonitor")
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TweakerPanelShowsEachOptionAndAppliesTheClickedOne()
         Using panel As New TweakerPanel()
             Dim choice As New BooleanChoiceTweaker()
