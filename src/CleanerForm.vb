@@ -60,6 +60,7 @@ Friend Class LauncherGroup
     Public Sub Launch() Implements Interfaces.IProgramsLauncher.Launch
         Const messageKey As Integer = 15
         For Each GroupUI As LauncherButton In Me.totalgroup
+            If Not GroupUI.Enabled Then Continue For
             GroupUI.Launcher.Launch()
             Application.DoEvents()
         Next

@@ -24,6 +24,7 @@ Public Class MainWindow
         AddSection("Folder locations", "folders", CreatePage(Of FolderListForm)())
         AddSection("System information", "sysinfo", CreatePage(Of SystemInfoForm)())
         AddSection("About", "about", CreatePage(Of AboutForm3)(), CreatePage(Of AboutForm4)())
+        AddSection("Privacy cleaner", "cleaner", CreatePage(Of CleanerForm)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
         AddDialog(Of LegendDialog)("Colour legend")
