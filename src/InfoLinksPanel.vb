@@ -17,7 +17,7 @@ Partial Public Class InfoLinksPanel
         AddHandler lblProductsHome.LinkClicked, AddressOf lblProductsHome_LinkClicked
         AddHandler linkLabel1.LinkClicked, AddressOf linkLabel1_LinkClicked
         AddHandler lblLicenseKey.LinkClicked, AddressOf lblLicenseKey_LinkClicked
-        LoginManager.AddLoginSucceeded(AddressOf LoginManager_LoginSucceeded)
+        AddHandler LoginManager.LoginSucceeded, AddressOf LoginManager_LoginSucceeded
 
         RefreshStatus()
     End Sub

@@ -18,6 +18,7 @@ Public Class MainWindow
         menu.Items.Add(Dialogs)
         Controls.Add(menu)
         BusyDialog.Owner = Me
+        LoginManager.Initialize()
         Sections.DisplayMember = "Title"
         AddHandler Sections.SelectedIndexChanged, AddressOf OnSectionChanged
 
@@ -28,6 +29,7 @@ Public Class MainWindow
 
         AddDialog(Of LegendDialog)("Colour legend")
         AddDialog(Of ItemListForm)("File scope")
+        AddDialog(Of ProgramsForm)("About")
 
         If Sections.Items.Count > 0 Then Sections.SelectedIndex = 0
     End Sub
@@ -37,15 +39,17 @@ Public Class MainWindow
     End Sub
 
     Private Sub AddDialog(Of T As {Form, New})(ByVal caption As String)
-        Dialogs.DropDownItems.Add(caption, Nothing, Sub()
-                                                        Try
-                                                            Using dialog As New T()
-                                                                dialog.ShowDialog(Me)
-                                                            End Using
-                                                        Catch ex As Exception
-                                                            ErrorLogger.ReportException(ex)
-                                                        End Try
-                                                    End Sub)
+        Dialogs.DropDownItems.Add(caption, Nothing, Sub() OpenDialog(GetType(T)))
+    End Sub
+
+    Private Sub OpenDialog(ByVal dialogType As Type)
+        Try
+            Using dialog As Form = CType(Activator.CreateInstance(dialogType), Form)
+                dialog.ShowDialog(Me)
+            End Using
+        Catch ex As Exception
+            ErrorLogger.ReportException(ex)
+        End Try
     End Sub
 
     Private Shared Function CreatePage(Of T As {SlidingLabelPanel, New})() As SlidingLabelPanel
@@ -58,9 +62,13 @@ Public Class MainWindow
     End Function
 
     ''' <summary>
-    ''' Shows the section that holds a page of the given type
+    ''' Shows the section that holds a page of the given type, or opens a dialog of that type
     ''' </summary>
     Public Sub ShowPage(ByVal pageType As Type)
+        If GetType(Form).IsAssignableFrom(pageType) Then
+            OpenDialog(pageType)
+            Return
+        End If
         For Each section As ListPanel In Sections.Items
             If section.GetItems().Any(Function(p) pageType.IsInstanceOfType(p)) Then Sections.SelectedItem = section
         Next
