@@ -65,7 +65,7 @@ Partial Public Class FileListPopulator
             A_0.SubItems(7).Text = Localizator.[Shared].Translate(DecryptString("", 3), 1732, New Object() {})
             A_0.ForeColor = System.Drawing.Color.Maroon
         Else
-            sBuffer = sOpenWith.Substring(40)
+            sBuffer = sOpenWith.Substring(Math.Min(40, sOpenWith.Length))
             sOpenWith = ""
             iPos = 0
             Do While iPos < sBuffer.Length
@@ -150,6 +150,10 @@ Partial Public Class FileListPopulator
 
     Public Sub New()
         MyBase.New()
-        _hostObject = GetObject("winmgmts:\\.\root\CIMV2")
+        Try
+            _hostObject = GetObject("winmgmts:\\.\root\CIMV2")
+        Catch ex As Exception
+            ErrorLogger.LogException(ex)
+        End Try
     End Sub
 End Class

@@ -44,6 +44,23 @@ Partial Public Class FileListPopulator
         list.Items.Add(item)
     End Sub
 
+    ' The time a file was last written, or "" where there is no such file
+    Private Shared Function GetFileDate(ByVal path As String) As String
+        If Not PathResolver.FileOrDirectoryExists(path) Then Return ""
+        Return IO.File.GetLastWriteTime(path).ToString()
+    End Function
+
+    ' The service's description, kept in its key, then the company and the version of its file
+    Private Shared Sub FillServiceDetails(ByVal item As ListViewItem, ByVal service As ServiceController)
+        Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(PathSuffixes.ServicesKey & service.ServiceName)
+            item.SubItems.Add(CStr(key.GetValue("Description", "")))
+        End Using
+        Dim file As String = PathResolver.ResolveExecutablePath(item.SubItems(3).Text)
+        Dim info As FileVersionInfo = If(IO.File.Exists(file), FileVersionInfo.GetVersionInfo(file), Nothing)
+        item.SubItems.Add(If(info Is Nothing, "", info.CompanyName))
+        item.SubItems.Add(If(info Is Nothing, "", info.FileVersion))
+    End Sub
+
 #End Region
 
 #Region "PUBLIC_AREA"

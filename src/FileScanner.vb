@@ -414,9 +414,9 @@ Public Class FileScanner
             If valueName <> "" Then
                 _entry(0) = valueName
                 _entry(1) = CStr(key.GetValue(valueName))
-                _entry(5) = PathResolver2.ResolvePath(_entry(1))
+                _entry(5) = PathResolver.ResolveExecutablePath(_entry(1))
 
-                If _entry(5) = "" OrElse Not PathResolver2.PathExists(_entry(5)) Then
+                If _entry(5) = "" OrElse Not PathResolver.FileOrDirectoryExists(_entry(5)) Then
                     _entry(2) = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 9), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {})
                 Else
                     _entry(2) = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 9), 1034, New Object() {}), 1034, New Object() {}), 1034, New Object() {}), 1034, New Object() {})
@@ -468,9 +468,9 @@ Public Class FileScanner
                         _entry(1) = fileName
                     End If
                     _entry(6) = Path.GetExtension(fileName).ToLower.Remove(0, 1)
-                    _entry(5) = PathResolver2.ResolvePath(_entry(1))
+                    _entry(5) = PathResolver.ResolveExecutablePath(_entry(1))
 
-                    If _entry(5) = "" OrElse Not PathResolver2.PathExists(_entry(5)) Then
+                    If _entry(5) = "" OrElse Not PathResolver.FileOrDirectoryExists(_entry(5)) Then
                         _entry(2) = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {})
                     Else
                         _entry(2) = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1034, New Object() {}), 1034, New Object() {}), 1034, New Object() {}), 1034, New Object() {})

@@ -51,7 +51,7 @@ Module PathResolver
             Else
                 vg = Trim(Regex.Match(path, vf).ToString)
                 If vg <> "" AndAlso vg.Length > 3 Then
-                    Return vg
+                    Return path
                 End If
                 Return SearchPathVariable(path)
             End If

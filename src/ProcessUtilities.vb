@@ -71,10 +71,10 @@ Module ProcessUtilities
                 If MySysDriverName(6) IsNot Nothing Then
                     If InStr(MySysDriverName(6).ToLower, DecryptString("", 15)) > 0 Then
                         regexPattern = DecryptString("", 15)
-                        MySysDriverName(5) = ParseFilePath(MySysDriverName(6))
+                        MySysDriverName(5) = PathResolver.ResolveExecutablePath(MySysDriverName(6))
                         If MySysDriverName(5) <> "" Then
                             If Trim(Regex.Match(MySysDriverName(5), regexPattern).ToString) = "" Then
-                                MySysDriverName(5) = FindInSearchPath(MySysDriverName(5))
+                                MySysDriverName(5) = PathResolver.SearchPathVariable(MySysDriverName(5))
                             End If
                         End If
                     End If

@@ -215,7 +215,7 @@ Partial Public Class ServiceListForm
     Private Sub brbtnFilter1_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
         barbtnAct.Enabled = False
         barbtnShowHidden.Enabled = False
-        lvList.Enabled = True
+        lvList.Enabled = False
 
         bw.RunWorkerAsync()
 
