@@ -1,6 +1,7 @@
 ' Stand-in for the Windows service control manager (System.ServiceProcess), which Mono lacks: the services are
 ' the subkeys of HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services, where Windows keeps them, by name. Nothing runs:
-' Start and Stop change a status that this stand-in keeps, and an automatic service counts as started.
+' Start and Stop change a status that this stand-in keeps, and an automatic service counts as started
+' when it is first seen.
 Imports Microsoft.Win32
 
 Namespace System.ServiceProcess
@@ -49,9 +50,10 @@ Namespace System.ServiceProcess
 
         Public ReadOnly Property Status As ServiceControllerStatus
             Get
-                Dim kept As ServiceControllerStatus
-                If statuses.TryGetValue(ServiceName, kept) Then Return kept
-                Return If(StartType() = AutomaticStart, ServiceControllerStatus.Running, ServiceControllerStatus.Stopped)
+                If Not statuses.ContainsKey(ServiceName) Then
+                    statuses(ServiceName) = If(StartType() = AutomaticStart, ServiceControllerStatus.Running, ServiceControllerStatus.Stopped)
+                End If
+                Return statuses(ServiceName)
             End Get
         End Property
 
