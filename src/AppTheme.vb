@@ -49,6 +49,9 @@ Public NotInheritable Class AppTheme
     Public Shared ReadOnly ProductVersion As String = Application.ProductVersion
     Public Shared ReadOnly ar As String = ProductName
     Public Shared ReadOnly [as] As String = ProductVersion
+    ' The product and its version, as the report of the licence state names them
+    Public Shared ReadOnly al As String = ProductName
+    Public Shared ReadOnly aq As String = ProductVersion
     Public Shared ReadOnly NewVersionId As String = String.Empty
     Public Shared ReadOnly NewVersionDownloadLink As String = String.Empty
     Public Shared ReadOnly IsTrialEdition As Boolean

@@ -82,7 +82,7 @@ Public Module ExpiryMonitor
 
             Else
 
-                AppLog.b(Module1.DecryptString("", 15))
+                AppLog.Write(Module1.DecryptString("", 15))
 
             End If
 
@@ -157,7 +157,7 @@ Public Module ExpiryMonitor
             If (tmp1.AddDays(30) <= DateTime.Now) Then
                 AppLog.a(New NotificationInfo(Module1.DecryptString("", 14), NotificationKind.Reminder, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1864), 1864), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1865), 1865), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1866), 1866), AddressOf CheckNeroShowDialog))
             Else
-                AppLog.b(Module1.DecryptString("", 14))
+                AppLog.Write(Module1.DecryptString("", 14))
             End If
         Catch ex As Exception
             ErrorLogger.LogException(ex)
@@ -173,7 +173,7 @@ Public Module ExpiryMonitor
             If (tmp1.AddDays(14) <= DateTime.Now) Then
                 AppLog.a(New NotificationInfo(Module1.DecryptString("", 1), NotificationKind.Reminder, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1871), 1871), Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1872), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1873), 1873), AddressOf CheckOldShowDialog))
             Else
-                AppLog.b(Module1.DecryptString("", 1))
+                AppLog.Write(Module1.DecryptString("", 1))
             End If
         Catch ex As Exception
             ErrorLogger.LogException(ex)
@@ -201,7 +201,7 @@ Public Module ExpiryMonitor
             If (tmp1.AddDays(14) <= DateTime.Now) Then
                 AppLog.a(New NotificationInfo(Module1.DecryptString("", 2), NotificationKind.Recommendation, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1859), 1859), Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1860), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1861), 1861), AddressOf CheckOldUnusedShowDialog))
             Else
-                AppLog.b(Module1.DecryptString("", 2))
+                AppLog.Write(Module1.DecryptString("", 2))
             End If
         Catch ex As Exception
             ErrorLogger.LogException(ex)

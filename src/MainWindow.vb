@@ -7,17 +7,24 @@ Public Class MainWindow
     Public ReadOnly Sections As New ListBox With {.Dock = DockStyle.Left, .Width = 170, .IntegralHeight = False}
     Private ReadOnly pageHost As New Panel With {.Dock = DockStyle.Fill}
     Public ReadOnly Dialogs As New ToolStripMenuItem("Windows")
+    ''' <summary>The reminders and notifications, under the pages</summary>
+    Public ReadOnly Notices As New BatchStatusPanel With {.Dock = DockStyle.Bottom, .Height = 160}
+    ''' <summary>The keys of the notifications that the user has hidden</summary>
+    Public Shared ReadOnly NoticesFile As String = IO.Path.Combine(Application.UserAppDataPath, "notifications.txt")
 
     Public Sub New()
         Text = AppTheme.ProductName
         Size = New Size(980, 700)
         StartPosition = FormStartPosition.CenterScreen
         Controls.Add(pageHost)
+        Controls.Add(Notices)
         Controls.Add(Sections)
         Dim menu As New MenuStrip()
         menu.Items.Add(Dialogs)
         Controls.Add(menu)
         BusyDialog.Owner = Me
+        Notices.LoadFromFile(NoticesFile)
+        AppLog.Queue = Notices
         LoginManager.Initialize()
         Sections.DisplayMember = "Title"
         AddHandler Sections.SelectedIndexChanged, AddressOf OnSectionChanged
@@ -27,6 +34,7 @@ Public Class MainWindow
         AddSection("System information", "sysinfo", CreatePage(Of SystemInfoForm)())
         AddSection("About", "about", CreatePage(Of AboutForm3)(), CreatePage(Of AboutForm4)())
         AddSection("Privacy cleaner", "cleaner", CreatePage(Of CleanerForm)())
+        AddSection("Support", "support", CreatePage(Of StatusPanel)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
         AddDialog(Of LegendDialog)("Colour legend")
@@ -74,6 +82,11 @@ Public Class MainWindow
         For Each section As ListPanel In Sections.Items
             If section.GetItems().Any(Function(p) pageType.IsInstanceOfType(p)) Then Sections.SelectedItem = section
         Next
+    End Sub
+
+    Protected Overrides Sub OnFormClosed(ByVal e As FormClosedEventArgs)
+        Notices.SaveToFile(NoticesFile)
+        MyBase.OnFormClosed(e)
     End Sub
 
     Private Sub OnSectionChanged(ByVal sender As Object, ByVal e As EventArgs)
