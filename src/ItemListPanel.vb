@@ -283,10 +283,10 @@ Public Class ItemListPanel
                 lv.SelectedItems(0).Text = editForm.c.Text
             ElseIf lv.SelectedItems(0).SubItems(7).Text = [Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("\z{THF[ofefcm", key), 1602), 1602), 1602) Then
                 lv.SelectedItems(0).Text = editForm.c.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1603), 1603), 1603), 1603), 1603)
-                ListView1.Items(4).Text = editForm.c.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1605), 1605), 1605), 1605), 1605)
+                ListView1.Items(6).Text = editForm.c.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1605), 1605), 1605), 1605), 1605)
             ElseIf lv.SelectedItems(0).SubItems(7).Text = [Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("\z{THFtnjdHpn", key), 1604), 1604), 1604) Then
                 lv.SelectedItems(0).Text = editForm.c.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1605), 1605), 1605), 1605), 1605)
-                ListView1.Items(3).Text = editForm.c.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1603), 1603), 1603), 1603), 1603)
+                ListView1.Items(5).Text = editForm.c.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1603), 1603), 1603), 1603), 1603)
             End If
             lv.SelectedItems(0).SubItems(8).Text = Module1.DecryptString("OP", key)
         Catch

@@ -25,6 +25,7 @@ Public Class MainWindow
         AddSection("System information", "sysinfo", CreatePage(Of SystemInfoForm)())
         AddSection("About", "about", CreatePage(Of AboutForm3)(), CreatePage(Of AboutForm4)())
         AddSection("Privacy cleaner", "cleaner", CreatePage(Of CleanerForm)())
+        AddSection("Desktop items", "desktop", CreatePage(Of ItemListPanel)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
         AddDialog(Of LegendDialog)("Colour legend")

@@ -1,6 +1,9 @@
+' The tests share the open forms of the process (Application.OpenForms): they run one at a time
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Closes the modal windows (message boxes, dialogs) that a test's action opens, and tells what they said
-''' (the message of a Mono message box, or the title of another window)
+''' (the message of a Mono message box, or the title of another window); a busy dialog closes itself when its work ends
 ''' </summary>
 Public Class ModalDialogs
 
@@ -11,7 +14,7 @@ Public Class ModalDialogs
             AddHandler timer.Tick,
                 Sub()
                     For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                        If f.Modal AndAlso Not known.Contains(f) Then
+                        If f.Modal AndAlso Not known.Contains(f) AndAlso Not TypeOf f Is BusyDialog Then
                             Dim message As Reflection.FieldInfo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                             seen.Add(If(message Is Nothing, f.Text, CStr(message.GetValue(f))))
                             f.DialogResult = result
