@@ -1,4 +1,3 @@
-
 ''' <summary>
 ''' Closes the modal windows (message boxes, dialogs) that a test's action opens, and tells what they said
 ''' (the message of a Mono message box, or the title of another window); a busy dialog closes itself when its work ends
