@@ -34,6 +34,7 @@ Public Class MainWindow
         AddSection("System information", "sysinfo", CreatePage(Of SystemInfoForm)())
         AddSection("About", "about", CreatePage(Of AboutForm3)(), CreatePage(Of AboutForm4)())
         AddSection("Privacy cleaner", "cleaner", CreatePage(Of CleanerForm)())
+        AddSection("Desktop items", "desktop", CreatePage(Of ItemListPanel)())
         AddSection("Support", "support", CreatePage(Of StatusPanel)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
