@@ -243,7 +243,7 @@ Partial Public Class BatchStatusPanel
                 found = False
 
                 For Each item As NotificationInfo In Me.completedItems
-                    If item.a = itemControl.d.a Then
+                    If item Is itemControl.d Then
                         found = True
                         Exit For
                     End If
