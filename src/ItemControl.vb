@@ -14,7 +14,7 @@ Public Class ItemControl
     Private ReadOnly titleLabel As New Label With {.Location = New Point(44, 4), .AutoSize = True}
     Private ReadOnly textLabel As New Label With {.Location = New Point(44, 22), .AutoSize = True}
     Private ReadOnly actionLink As New LinkLabel With {.Location = New Point(44, 40), .AutoSize = True}
-    Private ReadOnly closeButton As New Button With {.Text = "x", .Size = New Size(20, 20), .FlatStyle = FlatStyle.Flat, .Anchor = AnchorStyles.Top Or AnchorStyles.Right}
+    Private ReadOnly closeButton As New Button With {.Text = "x", .Size = New Size(22, 22), .Anchor = AnchorStyles.Top Or AnchorStyles.Right}
 
     Public Sub New(ByVal item As NotificationInfo)
         Me.d = item
@@ -26,7 +26,7 @@ Public Class ItemControl
         Me.titleLabel.Text = item.Title
         Me.textLabel.Text = item.Text
         Me.actionLink.Text = item.ActionText
-        Me.closeButton.Location = New Point(Me.ClientSize.Width - 22, 2)
+        Me.closeButton.Location = New Point(Me.ClientSize.Width - 24, 2)
         Me.Controls.AddRange(New Control() {Me.closeButton, Me.iconBox, Me.titleLabel, Me.textLabel, Me.actionLink})
         If item.Action IsNot Nothing Then Me.Cursor = Cursors.Hand
 
