@@ -1,3 +1,5 @@
+Imports HardwareInfo
+
 Public Class ChartControl
   Private Const MaxScale As Integer = 120
   Private Const ColumnSpacing As Integer = 100 ' Px

@@ -1,3 +1,5 @@
+Imports HardwareInfo
+
 Class DataPanel
     Inherits ListPanel
 
@@ -10,6 +12,7 @@ Class DataPanel
 #Region "Constructors"
 
     Public Sub New(ByVal itemSource As DataSource, ByVal expand As Boolean)
+        MyBase.New(New SlidingLabelPanel() {})
         Expanded = expand
         Focused = True
         Title = Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1043, New Object() {})
@@ -26,7 +29,7 @@ Class DataPanel
     Private Sub InitInstallComponents(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Dim cmpArray(0) As SlidingLabelPanel
-            cmpArray(0) = New SourceItem(source)
+            cmpArray(0) = New DetailsPanel(source)
             SetItems(cmpArray)
             Focused = False
         Catch ex As Exception

@@ -1,3 +1,4 @@
+Imports HardwareInfo
 Imports DevExpress.Utils
 
 ''' <summary>

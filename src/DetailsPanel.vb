@@ -1,3 +1,5 @@
+Imports HardwareInfo
+
 Partial Public Class DetailsPanel
     Inherits SlidingLabelPanel
 
@@ -56,6 +58,8 @@ Partial Public Class DetailsPanel
                     If IsDisposed = False Then
                         If InvokeRequired = True Then
                             Invoke(New MethodInvoker(Sub() FillValues(source)))
+                        Else
+                            FillValues(source)
                         End If
                     End If
                 End If

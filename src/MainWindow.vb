@@ -7,6 +7,7 @@ Public Class MainWindow
     Public ReadOnly Sections As New ListBox With {.Dock = DockStyle.Left, .Width = 170, .IntegralHeight = False}
     Private ReadOnly pageHost As New Panel With {.Dock = DockStyle.Fill}
     Public ReadOnly Dialogs As New ToolStripMenuItem("Windows")
+    Private ReadOnly hardware As New HardwareInfo.DataSource()
 
     Public Sub New()
         Text = AppTheme.ProductName
@@ -21,11 +22,15 @@ Public Class MainWindow
         LoginManager.Initialize()
         Sections.DisplayMember = "Title"
         AddHandler Sections.SelectedIndexChanged, AddressOf OnSectionChanged
+        AddHandler Disposed, Sub() hardware.Dispose()
 
         AddSection("Folder locations", "folders", CreatePage(Of FolderListForm)())
         AddSection("System information", "sysinfo", CreatePage(Of SystemInfoForm)())
         AddSection("About", "about", CreatePage(Of AboutForm3)(), CreatePage(Of AboutForm4)())
         AddSection("Privacy cleaner", "cleaner", CreatePage(Of CleanerForm)())
+        AddSection("Processor", "processor", CreatePage(Function() New RecordDetailView(hardware, 0)))
+        AddSection("Data sheets", "datasheets", CreatePage(Function() New DetailForm(hardware, 0)))
+        Sections.Items.Add(New DataPanel(hardware, True) With {.Dock = DockStyle.Fill})
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
         AddDialog(Of LegendDialog)("Colour legend")
@@ -52,6 +57,15 @@ Public Class MainWindow
             ErrorLogger.ReportException(ex)
         End Try
     End Sub
+
+    Private Shared Function CreatePage(ByVal create As Func(Of SlidingLabelPanel)) As SlidingLabelPanel
+        Try
+            Return create()
+        Catch ex As Exception
+            ErrorLogger.LogException(ex)
+            Return Nothing
+        End Try
+    End Function
 
     Private Shared Function CreatePage(Of T As {SlidingLabelPanel, New})() As SlidingLabelPanel
         Try

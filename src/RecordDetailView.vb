@@ -1,3 +1,5 @@
+Imports HardwareInfo
+
 Partial Public Class RecordDetailView
     Inherits SlidingLabelPanel
 
@@ -97,6 +99,7 @@ Partial Public Class RecordDetailView
         Me.labl1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 2558, New Object() {})
         Me.L1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1469, New Object() {})
         Me.L1.ToolTip = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1470, New Object() {})
+        Me.L14.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1469, New Object() {})
         Me.L14.ToolTip = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1470, New Object() {})
         Me.lb1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1469, New Object() {})
         Me.lbL4.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1469, New Object() {})

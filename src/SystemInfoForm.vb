@@ -86,15 +86,10 @@ Partial Public Class SystemInfoForm
                 SerialNumberEdit.Text = Convert.ToString(objMO("Revision"))
                 BaseBoardEdit.Text = Convert.ToString(objMO("CurrentClockSpeed"))
 
-                Dim releaseDate As String = DirectCast(objMO("ReleaseDate"), String)
-                releaseDate = releaseDate.Substring(0, 4) & "/" & releaseDate.Substring(4, 2) & "/" & releaseDate.Substring(6, 2)
-                BiosVersionEdit.Text = releaseDate
-
                 SmbiosSerialEdit.Text = Convert.ToString(objMO("UpgradeMethod"))
-                PrefixSuffixEdit.Text = Convert.ToString(objMO("EnabledCore"))
+                PrefixSuffixEdit.Text = Convert.ToString(objMO("NumberOfEnabledCore"))
 
                 CommentEdit.Text = Convert.ToString(objMO("Role"))
-                RoleEdit.Text = Convert.ToString(objMO("SMBIOSMemoryType"))
                 Exit For
             Next objMO
 
@@ -104,14 +99,11 @@ Partial Public Class SystemInfoForm
 
             For Each objMO As ManagementObject In results
                 AdapterEdit.Text = Convert.ToString(objMO("Name"))
-                DisplayBusEdit.Text = Convert.ToString(objMO("AdapterRAM")) & " MB"
-                ConnectorEdit.Text = Convert.ToString(objMO("VideoMemoryType")) & " MB"
-                DisplayComEdit.Text = Convert.ToString(objMO("MaxRefreshRate"))
+                DisplayBusEdit.Text = Convert.ToString(Convert.ToUInt64(objMO("AdapterRAM")) \ 1024UL \ 1024UL) & " MB"
+                ConnectorEdit.Text = Convert.ToString(objMO("VideoMemoryType"))
+                DisplayComEdit.Text = Convert.ToString(objMO("CurrentRefreshRate"))
                 DisplayMainPortsEdit.Text = Convert.ToString(objMO("MinRefreshRate"))
                 DisplayComPortsEdit.Text = Convert.ToString(objMO("MaxRefreshRate"))
-                DisplayParallelPortsEdit.Text = Convert.ToString(objMO("GetBaseBoard"))
-                DisplayParallelEdit.Text = Convert.ToString(objMO("MasterdPperatableConnector"))
-                BiosCompatEdit.Text = Convert.ToString(objMO("VideoBiosDate"))
                 Exit For
             Next objMO
 

@@ -138,7 +138,7 @@ Namespace System.Management
         Public Function Properties(ByVal className As String) As String()
             Select Case className.ToLowerInvariant()
                 Case "win32_processor"
-                    Return Split("AddressWidth Architecture Caption CurrentClockSpeed DataWidth Description DeviceID Family L2CacheSize L3CacheSize Manufacturer MaxClockSpeed Name NumberOfCores NumberOfLogicalProcessors ProcessorId ProcessorType Revision Role SocketDesignation Status Stepping UpgradeMethod Version")
+                    Return Split("AddressWidth Architecture Caption CurrentClockSpeed DataWidth Description DeviceID Family L2CacheSize L3CacheSize Manufacturer MaxClockSpeed Name NumberOfCores NumberOfEnabledCore NumberOfLogicalProcessors ProcessorId ProcessorType Revision Role SocketDesignation Status Stepping UpgradeMethod Version")
                 Case "win32_physicalmemory"
                     Return Split("BankLabel Capacity Caption DeviceLocator FormFactor Manufacturer MemoryType PartNumber SerialNumber Speed Tag")
                 Case "win32_operatingsystem"
@@ -188,7 +188,10 @@ Namespace System.Management
                 {"DeviceID", "CPU" & If(Field(block, "physical id"), "0")}, {"Name", Field(block, "model name")},
                 {"Manufacturer", Field(block, "vendor_id")}, {"NumberOfLogicalProcessors", CUInt(Environment.ProcessorCount)},
                 {"Architecture", If(Environment.Is64BitOperatingSystem, 9US, 0US)}, {"AddressWidth", If(Environment.Is64BitOperatingSystem, 64US, 32US)}}
-            If Field(block, "cpu cores") IsNot Nothing Then values("NumberOfCores") = CUInt(Field(block, "cpu cores"))
+            If Field(block, "cpu cores") IsNot Nothing Then
+                values("NumberOfCores") = CUInt(Field(block, "cpu cores"))
+                values("NumberOfEnabledCore") = CUInt(Field(block, "cpu cores"))
+            End If
             If Field(block, "stepping") IsNot Nothing Then values("Stepping") = Field(block, "stepping")
             If Field(block, "cpu MHz") IsNot Nothing Then
                 Dim mhz As UInteger = CUInt(Math.Round(Double.Parse(Field(block, "cpu MHz"), CultureInfo.InvariantCulture)))
