@@ -25,9 +25,9 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
     Protected MustOverride Function CreateClearButton() As SimpleButton
     Protected MustOverride Function CreateRunButton() As SimpleButton
     Protected MustOverride Function IsAutoRunEnabled() As Boolean
-    Protected MustOverride Function set_DefaultTextColor(ByVal args As T) As String 'extracts path from the event args
+    Protected MustOverride Function GetItemKey(ByVal args As T) As String 'extracts path from the event args
     Protected MustOverride Function GetKeys() As String()
-    Protected MustOverride Function set_HoverTextColor(ByVal args As T) As ListViewItem 'extracts the file object from the received event args
+    Protected MustOverride Function CreateListItem(ByVal args As T) As ListViewItem 'extracts the file object from the received event args
     Protected MustOverride Function CreateListView() As EntryListView 'returns the reference to the ListView object
     Protected MustOverride Function GetResetButton() As LauncherButton
 #End Region
@@ -54,7 +54,7 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
         index = 0
 
         For Each entry In Entries
-            entry.AddFound(New EventHandler(Of T)(AddressOf OnTitleMouseDown))
+            entry.AddFound(New EventHandler(Of T)(AddressOf OnItemFound))
             entry.AddStopped(New EventHandler(AddressOf OnEntryStopped))
             entry.AddEntriesUpdated(New EventHandler(Of EntryDataEventArgs(Of T))(AddressOf OnEntriesUpdated))
             DirectCast(entry.GetToggle(), ToggleEdit).Tweaker = New BooleanTweaker(String.Format(DecryptString("", 3), GetGroupName(), index))
@@ -93,9 +93,9 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
 
 #Region "Update"
 
-    Protected Overridable Sub OnTitleMouseDown(ByVal sender As Object, ByVal e As T)
+    Protected Overridable Sub OnItemFound(ByVal sender As Object, ByVal e As T)
         If Me.InvokeRequired Then
-            Me.Invoke(New MethodInvoker(Sub() Me.OnTitleMouseDown(sender, e)))
+            Me.Invoke(New MethodInvoker(Sub() Me.OnItemFound(sender, e)))
             Exit Sub
         End If
 
@@ -104,14 +104,14 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
         Try
             SyncLock mResultsView
                 If _selectedEntry Is Nothing OrElse _selectedEntry Is sender Then
-                    filename = Me.set_DefaultTextColor(e)
+                    filename = Me.GetItemKey(e)
                     If filename Is Nothing Then
                         Exit Sub
                     End If
 
                     If e.IsNew() Then
                         If Not mResultsView.Items.ContainsKey(filename) Then
-                            newItem = Me.set_HoverTextColor(e)
+                            newItem = Me.CreateListItem(e)
                             mResultsView.Items.Add(newItem)
                         End If
                     ElseIf mResultsView.Items IsNot Nothing AndAlso mResultsView.Items.Count > 0 AndAlso mResultsView.Items.ContainsKey(filename) Then
@@ -172,6 +172,8 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
         For Each entry In Entries
             entry.Clear()
         Next
+        UpdateClearButton()
+        RebuildItems()
     End Sub
 
 #End Region
@@ -211,6 +213,8 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
             Else
                 ThreadPool.QueueUserWorkItem(AddressOf RunEntries)
             End If
+        Else
+            IsRunning = False
         End If
 
         OnLoadCompleted()
@@ -330,7 +334,7 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
         Dim itemArray(list.Count - 1) As ListViewItem
         Dim index As Integer = 0
         For Each e In list
-            itemArray(index) = Me.set_HoverTextColor(e)
+            itemArray(index) = Me.CreateListItem(e)
             index = index + 1
         Next
 

@@ -114,7 +114,7 @@ Partial Public Class DiskCleaningPage
 		Me.InitializeControls()
 
 		For Each sourceItem As CleanupItem(Of FileEntry) In Me.cleanupItems
-			sourceItem.b(New EventHandler(Of FileEntry)(AddressOf Me.OnTitleMouseDown))
+			sourceItem.AddFound(New EventHandler(Of FileEntry)(AddressOf Me.OnItemFound))
 		Next
 	End Sub
 
@@ -165,7 +165,7 @@ Partial Public Class DiskCleaningPage
 	End Function
 
 	Protected Overrides Sub BeginRun()
-		AppLog.b(Module1.DecryptString("", 18))
+		AppLog.Write(Module1.DecryptString("", 18))
 		MyBase.BeginRun()
 	End Sub
 
@@ -173,9 +173,9 @@ Partial Public Class DiskCleaningPage
 		Return True
 	End Function
 
-	Protected Overrides Sub OnTitleMouseDown(ByVal sender As Object, ByVal item As FileEntry)
+	Protected Overrides Sub OnItemFound(ByVal sender As Object, ByVal item As FileEntry)
 		If Me.InvokeRequired Then
-			Dim invoker As MethodInvoker = Sub() Me.OnTitleMouseDown(sender, item)
+			Dim invoker As MethodInvoker = Sub() Me.OnItemFound(sender, item)
 
 			Me.Invoke(invoker)
 		Else
@@ -186,25 +186,25 @@ Partial Public Class DiskCleaningPage
 
 				Dim total As Int64 = 0
 
-				For Each entry As FileEntry In sourceItem.e
+				For Each entry As FileEntry In sourceItem.Found
 					total += entry.c
 				Next
 
 				panel.FooterLabel.Text = FormatNumber((total / (1024 * 1024)), 2, TriState.True, TriState.UseDefault)
 			End SyncLock
 
-			MyBase.OnTitleMouseDown(sender, item)
+			MyBase.OnItemFound(sender, item)
 		End If
 	End Sub
 
-	Protected Overrides Function set_HoverTextColor(ByVal entry As FileEntry) As ListViewItem
-		Dim size As String = FormatNumber((entry.c \ 1024), 2, TriState.True, TriState.UseDefault)
+	Protected Overrides Function CreateListItem(ByVal entry As FileEntry) As ListViewItem
+		Dim size As String = FormatNumber((entry.c / 1024), 2, TriState.True, TriState.UseDefault)
 		Dim lvi As ListViewItem = New ListViewItem(New String() {"", entry.f(), size, entry.d, entry.a})
 
 		lvi.ToolTipText = entry.a()
 		lvi.Tag = entry
 		lvi.Checked = CType(entry, Interfaces.IBooleanTweaker).Value
-		lvi.Name = Me.set_DefaultTextColor(entry)
+		lvi.Name = Me.GetItemKey(entry)
 
 		Return lvi
 	End Function
@@ -229,7 +229,7 @@ Partial Public Class DiskCleaningPage
 		Return Me.launcherButton
 	End Function
 
-	Protected Overrides Function set_DefaultTextColor(ByVal entry As FileEntry) As String
+	Protected Overrides Function GetItemKey(ByVal entry As FileEntry) As String
 		Return entry.a
 	End Function
 
@@ -287,7 +287,7 @@ Partial Public Class DiskCleaningPage
 				Dim first As Double = Double.Parse(DirectCast(x, ListViewItem).SubItems(Me.columnIndex).Text)
 				Dim second As Double = Double.Parse(DirectCast(y, ListViewItem).SubItems(Me.columnIndex).Text)
 
-				result = direction * If(first > second, -1, 1)
+				result = direction * second.CompareTo(first)
 			Catch
 				result = direction * String.Compare(DirectCast(x, ListViewItem).SubItems(Me.columnIndex).Text, DirectCast(y, ListViewItem).SubItems(Me.columnIndex).Text, StringComparison.Ordinal)
 			End Try
