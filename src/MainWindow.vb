@@ -27,6 +27,7 @@ Public Class MainWindow
         AddSection("Folder locations", "folders", CreatePage(Of FolderListForm)())
         AddSection("Services", "services", CreatePage(Of ServiceListForm)())
         AddSection("System information", "sysinfo", CreatePage(Of SystemInfoForm)())
+        AddSection("Disk cleaning", "diskcleaning", CreatePage(Of DiskCleaningPage)())
         AddSection("About", "about", CreatePage(Of AboutForm3)(), CreatePage(Of AboutForm4)())
         AddSection("Privacy cleaner", "cleaner", CreatePage(Of CleanerForm)())
         AddSection("Desktop items", "desktop", CreatePage(Of ItemListPanel)())
