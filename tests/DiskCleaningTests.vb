@@ -17,9 +17,7 @@ Public Class DiskCleaningTests
         Directory.CreateDirectory(folder)
         ModalDialogs.CloseAll(Sub() window = New MainWindow())
         window.Show()
-        For Each section As ListPanel In window.Sections.Items
-            If TypeOf section.GetItems()(0) Is DiskCleaningPage Then window.Sections.SelectedItem = section
-        Next
+        window.ShowPage(GetType(DiskCleaningPage))
         page = DirectCast(DirectCast(window.Sections.SelectedItem, ListPanel).GetItems()(0), DiskCleaningPage)
         Application.DoEvents()
     End Sub
