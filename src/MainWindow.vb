@@ -28,6 +28,7 @@ Public Class MainWindow
         AddSection("About", "about", CreatePage(Of AboutForm3)(), CreatePage(Of AboutForm4)())
         AddSection("Privacy cleaner", "cleaner", CreatePage(Of CleanerForm)())
         AddSection("Desktop items", "desktop", CreatePage(Of ItemListPanel)())
+        AddSection("File-type icons", "filetypes", CreatePage(Of ProgramsForm2)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
         AddDialog(Of LegendDialog)("Colour legend")

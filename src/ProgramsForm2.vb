@@ -102,6 +102,7 @@ Public Class ProgramsForm2
                 System.Windows.Forms.Application.DoEvents()
                 Me.ListView1.SelectedItems(0).ImageIndex = ImageList1.Images.Count - 1
             End If
+            If Result = 0 Then Return
             RegistryHelper.SetExpandValue(ListView1.SelectedItems(0).SubItems(3).Text, ListView1.SelectedItems(0).SubItems(2).Text)
             ListView1.SelectedItems(0).ForeColor = System.Drawing.Color.Red
             Me.RefreshContextMenuSettings(Nothing, Nothing)

@@ -5,10 +5,11 @@ Friend NotInheritable Class RegistryHelper
 
         Try
             Dim al As RegistryKey = Registry.ClassesRoot.OpenSubKey(t_key + Module1.DecryptString("", 6), True)
-            al.SetValue(Module1.DecryptString("", 6), t_value, RegistryValueKind.ExpandString)
+            al.SetValue("Content Type", t_value, RegistryValueKind.ExpandString)
 
         Catch ex As Exception
             ErrorLogger.LogException(ex)
+            Return False
         End Try
         Return True
     End Function
@@ -20,7 +21,7 @@ Friend NotInheritable Class RegistryHelper
         Try
 
             Dim al As RegistryKey = Registry.ClassesRoot.OpenSubKey(t_key + Module1.DecryptString("", 12), True)
-            al.DeleteValue(Module1.DecryptString("", 12))
+            al.DeleteValue("Content Type")
 
         Catch ex As Exception
             ErrorLogger.LogException(ex)

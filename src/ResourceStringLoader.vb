@@ -20,10 +20,10 @@ Public Class ResourceStringLoader
                     Return stringBuilder.ToString
                 End If
             End If
+            FreeLibrary(result)
         Catch
         End Try
 
-        FreeLibrary(result)
         Return ""
 
     End Function
