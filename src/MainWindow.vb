@@ -34,6 +34,7 @@ Public Class MainWindow
         AddSection("Processor", "processor", CreatePage(Function() New RecordDetailView(hardware, 0)))
         AddSection("Data sheets", "datasheets", CreatePage(Function() New DetailForm(hardware, 0)))
         Sections.Items.Add(New DataPanel(hardware, True) With {.Dock = DockStyle.Fill})
+        AddSection("File-type icons", "filetypes", CreatePage(Of ProgramsForm2)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
         AddDialog(Of LegendDialog)("Colour legend")
