@@ -50,6 +50,8 @@ Public Class MainWindow
         AddDialog(Of ProgramsForm)("About")
 
         If Sections.Items.Count > 0 Then Sections.SelectedIndex = 0
+        AddHandler ExpiryMonitor.ShowRequested, AddressOf OnShowRequested
+        ExpiryMonitor.StartBackgroundCheck()
     End Sub
 
     Private Sub AddSection(ByVal caption As String, ByVal key As String, ByVal ParamArray pages As SlidingLabelPanel())
@@ -99,6 +101,20 @@ Public Class MainWindow
         For Each section As ListPanel In Sections.Items
             If section.GetItems().Any(Function(p) pageType.IsInstanceOfType(p)) Then Sections.SelectedItem = section
         Next
+    End Sub
+
+    ' A reminder asks for the page or dialog of a type, from the check's thread or from its card
+    Private Sub OnShowRequested(ByVal sender As Object, ByVal e As EventArgs)
+        If InvokeRequired Then
+            Invoke(New EventHandler(AddressOf OnShowRequested), sender, e)
+        Else
+            ShowPage(DirectCast(sender, Type))
+        End If
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then RemoveHandler ExpiryMonitor.ShowRequested, AddressOf OnShowRequested
+        MyBase.Dispose(disposing)
     End Sub
 
     Protected Overrides Sub OnFormClosed(ByVal e As FormClosedEventArgs)

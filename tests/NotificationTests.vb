@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 Imports DevExpress.XtraEditors
+Imports Microsoft.Win32
 
 Public Class NotificationTests
 
@@ -21,12 +22,109 @@ Public Class NotificationTests
         Return panel.Controls.OfType(Of SimpleButton)().Single()
     End Function
 
+    ' The cards of the start's own check: the keys of its reminders are hidden strings, which compute to ""
+    Private Shared Function Reminders(ByVal panel As BatchStatusPanel) As List(Of ItemControl)
+        Return panel.Controls.OfType(Of ItemControl)().Where(Function(c) c.d.a = "").ToList()
+    End Function
+
+    ' Opens the main window and lets the check that it starts post its first notices
     Private Shared Function NewWindow() As MainWindow
         Dim window As MainWindow = Nothing
         ModalDialogs.CloseAll(Sub() window = New MainWindow())
         window.Show()
+        Pump(Function() False, 300)
         Return window
     End Function
+
+    Private Shared Sub Pump(ByVal done As Func(Of Boolean), ByVal milliseconds As Integer)
+        Dim deadline As DateTime = DateTime.Now.AddMilliseconds(milliseconds)
+        While Not done() AndAlso DateTime.Now < deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
+    ' The settings names of the last-run dates are hidden strings too: every check reads the one value ""
+    Private Shared Sub SetLastRun(ByVal daysAgo As Integer)
+        SettingsStore.SetValue("", DateTime.Now.AddDays(-daysAgo))
+    End Sub
+
+    Private Shared Sub ForgetLastRun()
+        Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(SettingsStore.KeyPath, True)
+            If key IsNot Nothing Then key.DeleteValue("", False)
+        End Using
+    End Sub
+
+    ' Runs one step of the check on this thread, as its loop or a card runs it
+    Private Shared Sub RunMonitor(ByVal name As String)
+        GetType(ExpiryMonitor).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
+    End Sub
+
+    <Fact>
+    Public Sub TheStartRunsTheCheckAndAnOldLastRunShowsAReminderThatRunsTheReport()
+        SetLastRun(40)
+        Try
+            Dim window As MainWindow = Nothing
+            ModalDialogs.CloseAll(Sub() window = New MainWindow())
+            Using window
+                window.Show()
+                Pump(Function() Reminders(window.Notices).Count > 0, 20000)
+                Dim card As ItemControl = Reminders(window.Notices).Single()
+                Assert.Equal(NotificationKind.Recommendation, card.d.Kind)
+
+                ' the last notice of a cycle is the unused-for-14-days one: its action sends the report behind the busy dialog
+                Dim busy As Boolean
+                Using timer As New Timer With {.Interval = 1}
+                    AddHandler timer.Tick, Sub() busy = busy OrElse Application.OpenForms.OfType(Of BusyDialog)().Any()
+                    timer.Start()
+                    Mouse.Click(card)
+                End Using
+                Assert.True(busy)
+                Assert.Empty(Reminders(window.Notices))
+            End Using
+        Finally
+            ForgetLastRun()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ARunWithinFourteenDaysWithdrawsTheReminders()
+        Using window As MainWindow = NewWindow()
+            Try
+                SetLastRun(40)
+                RunMonitor("CheckAll")
+                Assert.Single(Reminders(window.Notices))
+                SetLastRun(13)
+                RunMonitor("CheckAll")
+                Assert.Empty(Reminders(window.Notices))
+            Finally
+                ForgetLastRun()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AReminderActionOpensItsDialogOrSelectsItsPageInTheMainWindow()
+        Using window As MainWindow = NewWindow()
+            Dim opened As Boolean
+            Using timer As New Timer With {.Interval = 50}
+                AddHandler timer.Tick, Sub()
+                                           For Each f As ProgramsForm In Application.OpenForms.OfType(Of ProgramsForm)().Where(Function(x) x.Modal).ToList()
+                                               opened = True
+                                               f.Close()
+                                           Next
+                                       End Sub
+                timer.Start()
+                ' the 30-day reminder's
+                RunMonitor("CheckNeroShowDialog")
+            End Using
+            Assert.True(opened)
+
+            ' the temporary files' one
+            RunMonitor("ShowDiskCleaning")
+            Assert.IsType(Of DiskCleaningPage)(DirectCast(window.Sections.SelectedItem, ListPanel).GetItems().Single())
+        End Using
+    End Sub
 
     <Fact>
     Public Sub ANoticePostedThroughAppLogShowsAsACardInTheMainWindowAndAClickActsOnIt()
