@@ -12,6 +12,7 @@ Public Class RegistryEditorForm
     Private _fileCount As Long
     Private _targetPath As String
     Private _sourcePath As String
+    Private _copyFailed As Boolean
 
     Public Sub New()
         MyBase.New()
@@ -456,7 +457,9 @@ Public Class RegistryEditorForm
         _targetPath = targetPath
         _overwrite = overwrite
         _mode = DecryptString("", 18)
+        _copyFailed = False
         Me.PerformCopy()
+        If _copyFailed Then Return
         Try
             Directory.Delete(_sourcePath, True)
         Catch
@@ -473,6 +476,7 @@ Public Class RegistryEditorForm
             CopySubfolders(_sourcePath)
         Catch ex As Exception
             ErrorLogger.LogException(ex)
+            _copyFailed = True
         End Try
     End Sub
 
@@ -513,6 +517,7 @@ Public Class RegistryEditorForm
                 CopySubfolders(subfolder)
             Catch ex As Exception
                 ErrorLogger.LogException(ex)
+                _copyFailed = True
             End Try
             Application.DoEvents()
         Next
@@ -526,6 +531,7 @@ Public Class RegistryEditorForm
                 System.IO.File.Copy(file, targetFolder & DecryptString("", 3) & Path.GetFileName(file), True)
             Catch ex As Exception
                 ErrorLogger.LogException(ex)
+                _copyFailed = True
             End Try
             Application.DoEvents()
         Next
@@ -560,6 +566,7 @@ Public Class RegistryEditorForm
         Dim index As Integer
         Dim defaultValue As String = ""
         Dim defaultPath As String = ""
+        Dim originalName As String = valueName
         If AppTheme.IsVistaOrLater Then
             basePath = Path.GetPathRoot(Environment.SystemDirectory) & DecryptString("", 4) & Environment.UserName
         Else
@@ -766,9 +773,9 @@ Public Class RegistryEditorForm
             StartCopy(sourcePath, defaultPath, True)
         End If
         If hive = DecryptString("", 4) Then
-            Registry.CurrentUser.CreateSubKey(DecryptString("", 4)).SetValue(valueName, defaultValue, RegistryValueKind.ExpandString)
+            Registry.CurrentUser.CreateSubKey(DecryptString("", 4)).SetValue(originalName, defaultValue, RegistryValueKind.ExpandString)
         ElseIf hive = DecryptString("", 4) Then
-            Registry.LocalMachine.CreateSubKey(DecryptString("", 4)).SetValue(valueName, defaultValue, RegistryValueKind.ExpandString)
+            Registry.LocalMachine.CreateSubKey(DecryptString("", 4)).SetValue(originalName, defaultValue, RegistryValueKind.ExpandString)
         End If
     End Sub
 
