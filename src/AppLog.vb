@@ -7,12 +7,30 @@ Public Module AppLog
 
     ''' <summary>Posts a notification</summary>
     Public Sub a(ByVal item As NotificationInfo)
-        If Queue IsNot Nothing Then Queue.a(item)
+        Post(Sub(target) target.a(item))
     End Sub
 
     ''' <summary>Withdraws the notification with this key (the task that it reminds of has run)</summary>
     Public Sub Write(ByVal key As String)
-        If Queue IsNot Nothing Then Queue.a(key)
+        Post(Sub(target) target.a(key))
+    End Sub
+
+    ' The checks run on their own thread: a queue that is a control is changed on the control's thread
+    Private Sub Post(ByVal work As Action(Of IWorkQueue))
+        Dim target As IWorkQueue = Queue
+        Dim control As Control = TryCast(target, Control)
+        If target Is Nothing Then Return
+        If control Is Nothing OrElse Not control.InvokeRequired Then
+            work(target)
+            Return
+        End If
+        Try
+            control.BeginInvoke(New MethodInvoker(Sub()
+                                                      If Not control.IsDisposed Then work(target)
+                                                  End Sub))
+        Catch ex As Exception
+            ErrorLogger.LogException(ex)
+        End Try
     End Sub
 
 End Module

@@ -51,7 +51,6 @@ Public Class MainWindow
 
         If Sections.Items.Count > 0 Then Sections.SelectedIndex = 0
         AddHandler ExpiryMonitor.ShowRequested, AddressOf OnShowRequested
-        ExpiryMonitor.StartBackgroundCheck()
     End Sub
 
     Private Sub AddSection(ByVal caption As String, ByVal key As String, ByVal ParamArray pages As SlidingLabelPanel())
@@ -113,8 +112,17 @@ Public Class MainWindow
     End Sub
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        If disposing Then RemoveHandler ExpiryMonitor.ShowRequested, AddressOf OnShowRequested
+        If disposing Then
+            RemoveHandler ExpiryMonitor.ShowRequested, AddressOf OnShowRequested
+            If AppLog.Queue Is Notices Then AppLog.Queue = Nothing
+        End If
         MyBase.Dispose(disposing)
+    End Sub
+
+    ' The check starts once the window and its notices are shown
+    Protected Overrides Sub OnShown(ByVal e As EventArgs)
+        MyBase.OnShown(e)
+        ExpiryMonitor.StartBackgroundCheck()
     End Sub
 
     Protected Overrides Sub OnFormClosed(ByVal e As FormClosedEventArgs)

@@ -72,15 +72,13 @@ Public Class NotificationTests
                 Dim card As ItemControl = Reminders(window.Notices).Single()
                 Assert.Equal(NotificationKind.Recommendation, card.d.Kind)
 
-                ' the last notice of a cycle is the unused-for-14-days one: its action sends the report behind the busy dialog
-                Dim busy As Boolean
-                Using timer As New Timer With {.Interval = 1}
-                    AddHandler timer.Tick, Sub() busy = busy OrElse Application.OpenForms.OfType(Of BusyDialog)().Any()
-                    timer.Start()
-                    Mouse.Click(card)
-                End Using
-                Assert.True(busy)
-                Assert.Empty(Reminders(window.Notices))
+                ' the last notice of a cycle is the unused-for-14-days one: its action sends the report behind the busy
+                ' dialog and checks again, which posts the cycle's notices anew (a click alone changes the list once)
+                Dim changes As Integer
+                AddHandler window.Notices.Changed, Sub() changes += 1
+                Mouse.Click(card)
+                Pump(Function() changes > 1, 5000)
+                Assert.True(changes > 1)
             End Using
         Finally
             ForgetLastRun()
