@@ -55,7 +55,7 @@ Public Class DosDeviceScanner
                 If (j And u) <> 0 Then
                     Dim strDriveLetter As String
 
-                    strDriveLetter = ChrW(65 + i) & "VFS: Drive found: "
+                    strDriveLetter = ChrW(65 + i) & ":"
                     AddDrive(strDriveLetter)
                 End If
                 i += 1

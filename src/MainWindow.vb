@@ -23,6 +23,7 @@ Public Class MainWindow
 
         AddSection("Folder locations", "folders", CreatePage(Of FolderListForm)())
         AddSection("System information", "sysinfo", CreatePage(Of SystemInfoForm)())
+        AddSection("Registry compaction", "regdefrag", CreatePage(Of RegistryDefragForm)())
         AddSection("About", "about", CreatePage(Of AboutForm3)(), CreatePage(Of AboutForm4)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 

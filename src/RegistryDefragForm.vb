@@ -105,14 +105,23 @@ Public Class RegistryDefragForm
 
     Private Sub ProcessStart()
         Dim anyRun As Boolean = False
+        Dim failure As Exception = Nothing
         For Each rdTask As StatusPanel2 In rdTasks
-            If rdTask.RunCheck() Then
-                anyRun = True
-            End If
+            ' A hive that fails is reported after the others are analysed
+            Try
+                If rdTask.RunCheck() Then
+                    anyRun = True
+                End If
+            Catch ex As Exception
+                ErrorLogger.LogException(ex)
+                If failure Is Nothing Then failure = ex
+            End Try
             Thread.Sleep(0)
         Next
         If anyRun Then
             btnPause.Enabled = True
         End If
+        btn_clean.Enabled = True
+        If failure IsNot Nothing Then Throw failure
     End Sub
 End Class

@@ -52,7 +52,7 @@ Public Class RegistryHiveBackup
                 stringForSubstring = Me._sourcePath.Substring(Module1.DecryptString("", key).Length, Me._sourcePath.Length - Module1.DecryptString("", key).Length)
                 Me._hiveName = Me.NormalizeToName(stringForSubstring)
             End If
-            Me._targetPath = Me._pathMapper.ResolvePath(Me._targetPath)
+            If Me._pathMapper IsNot Nothing Then Me._targetPath = Me._pathMapper.ResolvePath(Me._targetPath)
             fileInfo = New FileInfo(Me._targetPath)
             Me._fileSize = fileInfo.Length
         Catch exception As Exception

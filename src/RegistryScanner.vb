@@ -3,9 +3,14 @@ Public Class RegistryScanner
 
     Public Entries As New List(Of RegistryHiveBackup)
 
-    Private dosDevices As New DosDeviceScanner
+    Private dosDevices As DosDeviceScanner
     Public Sub New()
-
+        ' Without the system's drive map (no kernel32) the hive paths are taken as they are
+        Try
+            dosDevices = New DosDeviceScanner
+        Catch ex As Exception
+            ErrorLogger.LogException(ex)
+        End Try
     End Sub
 
     Public Sub LoadEntries()
