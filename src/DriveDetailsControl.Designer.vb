@@ -785,7 +785,7 @@ Partial Class DriveDetailsControl
         '
         'LastTestLabel
         '
-        Me.LastTestLabel.Location = New System.Drawing.Point(267, 343)
+        Me.LastTestLabel.Location = New System.Drawing.Point(267, 265)
         Me.LastTestLabel.Name = ""
         Me.LastTestLabel.Size = New System.Drawing.Size(86, 20)
         Me.LastTestLabel.TabIndex = 27
@@ -842,7 +842,7 @@ Partial Class DriveDetailsControl
         '
         'FeaturesLabel
         '
-        Me.FeaturesLabel.Location = New System.Drawing.Point(267, 265)
+        Me.FeaturesLabel.Location = New System.Drawing.Point(267, 343)
         Me.FeaturesLabel.Name = ""
         Me.FeaturesLabel.Size = New System.Drawing.Size(86, 20)
         Me.FeaturesLabel.TabIndex = 33

@@ -68,7 +68,7 @@ Partial Public Class DriveDetailsControl
         LinearScaleComponent12.Value = itsSmart.Reliability
         ReliabilityValueLabel.Text = CInt(Fix(itsSmart.Reliability)).ToString + "%"
 
-        LinearScaleComponent17.Value = CSng(itsSmart.Temperature)
+        LinearScaleComponent18.Value = CSng(itsSmart.Temperature)
         TempLabel.Text = itsSmart.Temperature.ToString + "°C"
     End Sub
 
@@ -151,7 +151,7 @@ Partial Public Class DriveDetailsControl
 
     Private Shared Function GetAttributeByID(ByVal id As Integer) As String
         For i As Integer = 0 To attributesList.Length - 1
-            If attributesList(i) = id Then
+            If attributesList(i) = id AndAlso i < attributeDesc.Length Then
                 Return attributeDesc(i)
             End If
         Next

@@ -23,6 +23,8 @@ Public Class MainWindow
 
         AddSection("Folder locations", "folders", CreatePage(Of FolderListForm)())
         AddSection("System information", "sysinfo", CreatePage(Of SystemInfoForm)())
+        Dim smart As New SmartReader()
+        AddSection("Drive health", "smart", Enumerable.Range(0, smart.DiskCount).Select(Function(disk) CreatePage(Function() New DriveDetailsControl(smart, disk))).ToArray())
         AddSection("About", "about", CreatePage(Of AboutForm3)(), CreatePage(Of AboutForm4)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
@@ -51,6 +53,15 @@ Public Class MainWindow
     Private Shared Function CreatePage(Of T As {SlidingLabelPanel, New})() As SlidingLabelPanel
         Try
             Return New T()
+        Catch ex As Exception
+            ErrorLogger.LogException(ex)
+            Return Nothing
+        End Try
+    End Function
+
+    Private Shared Function CreatePage(ByVal create As Func(Of SlidingLabelPanel)) As SlidingLabelPanel
+        Try
+            Return create()
         Catch ex As Exception
             ErrorLogger.LogException(ex)
             Return Nothing
