@@ -1,3 +1,7 @@
+' Windows Forms under Mono is not safe on several threads at once (drawing crashes, message boxes left open):
+' the test classes run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Closes the modal windows (message boxes, dialogs) that a test's action opens, and tells what they said
 ''' (the message of a Mono message box, or the title of another window)
