@@ -29,6 +29,8 @@ Public Class MainWindow
         AddSection("System information", "sysinfo", CreatePage(Of SystemInfoForm)())
         AddSection("Registry compaction", "regdefrag", CreatePage(Of RegistryDefragForm)())
         AddSection("Disk cleaning", "diskcleaning", CreatePage(Of DiskCleaningPage)())
+        Dim smart As New SmartReader()
+        AddSection("Drive health", "smart", Enumerable.Range(0, smart.DiskCount).Select(Function(disk) CreatePage(Function() New DriveDetailsControl(smart, disk))).ToArray())
         AddSection("About", "about", CreatePage(Of AboutForm3)(), CreatePage(Of AboutForm4)())
         AddSection("Privacy cleaner", "cleaner", CreatePage(Of CleanerForm)())
         AddSection("Desktop items", "desktop", CreatePage(Of ItemListPanel)())
@@ -63,18 +65,13 @@ Public Class MainWindow
         End Try
     End Sub
 
+    Private Shared Function CreatePage(Of T As {SlidingLabelPanel, New})() As SlidingLabelPanel
+        Return CreatePage(Function() New T())
+    End Function
+
     Private Shared Function CreatePage(ByVal create As Func(Of SlidingLabelPanel)) As SlidingLabelPanel
         Try
             Return create()
-        Catch ex As Exception
-            ErrorLogger.LogException(ex)
-            Return Nothing
-        End Try
-    End Function
-
-    Private Shared Function CreatePage(Of T As {SlidingLabelPanel, New})() As SlidingLabelPanel
-        Try
-            Return New T()
         Catch ex As Exception
             ErrorLogger.LogException(ex)
             Return Nothing
