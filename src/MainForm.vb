@@ -11,8 +11,9 @@ Public Class MainForm
     Private ReadOnly contextMenu As ContextMenuStrip
     Private registryService As New RegistryService  'holder for registry functions
 
-    <MethodImpl(MethodImplOptions.InternalCall), DispId(1002)>
+    <DispId(1002)>
     Public Overridable Function CreateShortcut(<[In](), MarshalAs(UnmanagedType.BStr)> ByVal pathLink As String) As <MarshalAs(UnmanagedType.IDispatch)> Object
+        Return CreateObject("WScript.Shell").CreateShortcut(pathLink)
     End Function
 #End Region
 
@@ -150,7 +151,7 @@ Public Class MainForm
             Return
         End If
 
-        If e.Node.GetValue("28") = "" AndAlso e.Node.GetValue("28") = "" AndAlso e.Node.GetValue("28") = "" Then
+        If e.Node.GetValue("Path") = "" AndAlso e.Node.GetValue("Path") = "" AndAlso e.Node.GetValue("Path") = "" Then
             setAsWallpaper.Enabled = False
             Return
         End If
@@ -166,21 +167,21 @@ Public Class MainForm
     Private Sub setAsWallpaper_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
         If tree.FocusedNode Is Nothing Then Return
 
-        If MessageBox.Show(CStr([Shared].Translate("KeyLocateOnDesktopDrivesauto", 1519) & tree.FocusedNode.GetValue("28") & [Shared].Translate("KeyLocateOnDesktopDrivesdone", 1520)), [Shared].Translate("KeyLocateOnDesktopDrivesDone", 1521), MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) <> DialogResult.Yes Then
+        If MessageBox.Show(CStr([Shared].Translate("KeyLocateOnDesktopDrivesauto", 1519) & tree.FocusedNode.GetValue("Path") & [Shared].Translate("KeyLocateOnDesktopDrivesdone", 1520)), [Shared].Translate("KeyLocateOnDesktopDrivesDone", 1521), MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) <> DialogResult.Yes Then
             Return
         End If
 
         Try
-            If tree.FocusedNode.GetValue("28") <> "" Then
-                Select Case tree.FocusedNode.GetValue("28").ToString()
+            If tree.FocusedNode.GetValue("Path") <> "" Then
+                Select Case tree.FocusedNode.GetValue("Path").ToString()
                     Case "HKEY_CLASSES_ROOT\NTA\Groups"
-                        registryService.ru(Registry.ClassesRoot, CStr(tree.FocusedNode.GetValue("28")))
+                        registryService.ru(Registry.ClassesRoot, CStr(tree.FocusedNode.GetValue("Path")))
 
                     Case "HKEY_CLASSES_ROOT\ProgTweaksNTA"
-                        registryService.ru(Registry.CurrentUser, CStr(tree.FocusedNode.GetValue("28")))
+                        registryService.ru(Registry.CurrentUser, CStr(tree.FocusedNode.GetValue("Path")))
                 End Select
             Else
-                registryService.f(CStr(tree.FocusedNode.GetValue("28")))
+                registryService.f(CStr(tree.FocusedNode.GetValue("Path")))
             End If
 
             tree.Nodes.Remove(tree.FocusedNode)

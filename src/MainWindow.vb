@@ -22,6 +22,7 @@ Public Class MainWindow
         AddHandler Sections.SelectedIndexChanged, AddressOf OnSectionChanged
 
         AddSection("Folder locations", "folders", CreatePage(Of FolderListForm)())
+        AddSection("Tasks", "tasks", CreatePage(Of MainForm)())
         AddSection("System information", "sysinfo", CreatePage(Of SystemInfoForm)())
         AddSection("About", "about", CreatePage(Of AboutForm3)(), CreatePage(Of AboutForm4)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
