@@ -219,14 +219,15 @@ Public Class RegistryService
     End Sub
 
     ' The setup chosen with the five buttons of the setup group (in the order of the buttons), kept in the
-    ' program's settings; the second one first turns the two options off.
+    ' program's settings; the second one first clears the setup chosen before.
     Public Sub c()
         SettingsStore.SetValue("SetupWallpapers", 0)
     End Sub
 
     Public Sub ru()
-        b(False)
-        ru(False)
+        Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(SettingsStore.KeyPath, True)
+            If key IsNot Nothing Then key.DeleteValue("SetupWallpapers", False)
+        End Using
     End Sub
 
     Public Sub d()
