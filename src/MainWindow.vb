@@ -26,6 +26,7 @@ Public Class MainWindow
 
         AddSection("Folder locations", "folders", CreatePage(Of FolderListForm)())
         AddSection("Services", "services", CreatePage(Of ServiceListForm)())
+        AddSection("Tasks", "tasks", CreatePage(Of MainForm)())
         AddSection("System information", "sysinfo", CreatePage(Of SystemInfoForm)())
         AddSection("Registry compaction", "regdefrag", CreatePage(Of RegistryDefragForm)())
         AddSection("Disk cleaning", "diskcleaning", CreatePage(Of DiskCleaningPage)())
