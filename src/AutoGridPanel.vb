@@ -71,31 +71,14 @@ Partial Public Class AutoGridPanel
         While posy < childControls.Length
             table.Controls.Add(childControls(posy), posy Mod _columns, posy \ _columns)
             If (posy Mod _columns) = 0 Then
-                Dim firstHeight As Integer = childControls(posy).Height
-                Dim nextheight As Integer = 0
-                If childControls.Length > (posy + 1) AndAlso childControls(posy + 1) IsNot Nothing Then
-                    nextheight = childControls(posy + 1).Height
-                End If
-                posx += If(firstHeight > nextheight, firstHeight, nextheight)
+                posx += RowHeight(childControls, posy)
             End If
             posy += 1
         End While
 
         posy = 0
         While posy < table.RowCount
-            Dim fs As Integer = childControls(posy * 2).Height
-            Dim ds As Integer = 0
-
-            If childControls.Length > ((posy * 2) + 1) Then
-                ds = childControls((posy * 2) + 1).Height
-            End If
-
-            Dim ss As Integer
-            If fs > ds Then
-                ss = fs
-            Else
-                ss = ds
-            End If
+            Dim ss As Integer = RowHeight(childControls, posy * _columns)
 
             table.RowStyles.Add(New RowStyle(SizeType.Percent, CSng(ss) / CSng(posx)))
             posy += 1
@@ -114,4 +97,9 @@ Partial Public Class AutoGridPanel
         End If
         Controls.Add(table)
     End Sub
+
+    ''' <summary>The height of the highest control of the row that begins with the given control</summary>
+    Private Function RowHeight(ByVal childControls() As Control, ByVal first As Integer) As Integer
+        Return childControls.Skip(first).Take(_columns).Where(Function(c) c IsNot Nothing).Max(Function(c) c.Height)
+    End Function
 End Class

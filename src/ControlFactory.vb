@@ -9,7 +9,7 @@ Public Module ControlFactory
     Public Function CreateBooleanTweakerWithFlag(ByVal Tweaker As Interfaces.IBooleanTweaker, ByVal Flag As Boolean) As Control
         Dim Result As ToggleEdit = New ToggleEdit()
         Result.Tweaker = Tweaker
-        Result.MustBeElevated = True
+        Result.MustBeElevated = Flag
         Return Result
     End Function
 

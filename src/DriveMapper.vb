@@ -5,14 +5,14 @@ Public Module DriveMapper
   Private Function QueryDosDevice(ByVal lpDeviceName As String, ByVal lpTargetPath As System.Text.StringBuilder, ByVal ucchMax As Integer) As UInteger
     End Function
 
-    Public Function EnumerateDrives() As DriveInfoStruct()
-        Dim Results As New System.Collections.Generic.List(Of DriveInfoStruct)
+    Public Function EnumerateDrives() As SingleStringTweaker()
+        Dim Results As New System.Collections.Generic.List(Of SingleStringTweaker)
 
         Dim drives() As String = System.Environment.GetLogicalDrives()
         For Each drive In drives
             Dim dosDrive As String = ResolvePath(drive)
             If dosDrive <> drive Then
-                Results.Add(New DriveInfoStruct(drive(0), dosDrive))
+                Results.Add(New SingleStringTweaker(drive(0), dosDrive))
             End If
         Next
 
@@ -35,7 +35,7 @@ Public Module DriveMapper
         Dim root As String = System.IO.Path.GetPathRoot(result).Replace("\", String.Empty)
         QueryDosDevice(root, driveLetters, 1024)
 
-        If driveLetters.ToString().Contains("\\.") Then
+        If driveLetters.ToString().StartsWith("\??\") Then
             Dim dosPath As String = driveLetters.ToString(4, driveLetters.Length - 4)
             result = dosPath + result.Substring(2)
         End If

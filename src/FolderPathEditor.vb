@@ -78,6 +78,7 @@ Public Class FolderPathEditor
 
     Public Sub Restore() Implements IRestorable.Restore
         m_tweaker.Value = m_defaultValue
+        FolderPath = m_defaultValue
         m_modified = False
     End Sub
 

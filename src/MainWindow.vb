@@ -35,6 +35,7 @@ Public Class MainWindow
         AddSection("Data sheets", "datasheets", CreatePage(Function() New DetailForm(hardware, 0)))
         Sections.Items.Add(New DataPanel(hardware, True) With {.Dock = DockStyle.Fill})
         AddSection("File-type icons", "filetypes", CreatePage(Of ProgramsForm2)())
+        AddSection("Settings", "settings", CreatePage(Of IeTweaksPanel)(), CreatePage(AddressOf SettingsPage.Create))
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
         AddDialog(Of LegendDialog)("Colour legend")

@@ -21,6 +21,7 @@ Friend Class PermanentDiskSelectTweaker
 
     Private ReadOnly Property Values() As Interfaces.IBooleanTweaker() Implements Interfaces.ISelectTweaker.Values
         Get
+            If TweakerList Is Nothing Then ApplySelection()
             Return TweakerList
         End Get
     End Property

@@ -87,13 +87,7 @@ Partial Public Class RegistryTweakPanel
             Get
                 Try
 
-                    Dim defaultUserPasswordValue As Integer = Convert.ToInt32(Registry.LocalMachine.CreateSubKey(Consts.Winlogon_RegKey).GetValue(Consts.DefaultPassword_RegValue, 0))
-                    Dim defaultUserNameValue As Integer = Convert.ToInt32(Registry.LocalMachine.CreateSubKey(Consts.Winlogon_RegKey).GetValue(Consts.DefaultUserName_RegValue, 0))
-
-                    If defaultUserPasswordValue <> 1 Then
-                        Return False
-                    End If
-                    Return defaultUserNameValue = 1
+                    Return Convert.ToInt32(Registry.LocalMachine.CreateSubKey(Consts.Winlogon_RegKey).GetValue(Consts.AutoAdminLogon_RegValue, 0)) = 1
                 Catch
                     Return False
                 End Try
@@ -101,8 +95,7 @@ Partial Public Class RegistryTweakPanel
             End Get
 
             Set(ByVal value As Boolean)
-                Registry.LocalMachine.CreateSubKey(Consts.Winlogon_RegKey).SetValue(Consts.DefaultUserName_RegValue, Convert.ToInt32(value))
-                Registry.LocalMachine.CreateSubKey(Consts.Winlogon_RegKey).SetValue(Consts.DefaultPassword_RegValue, Convert.ToInt32(value))
+                Registry.LocalMachine.CreateSubKey(Consts.Winlogon_RegKey).SetValue(Consts.AutoAdminLogon_RegValue, Convert.ToInt32(value).ToString())
                 If Not value Then
                     Registry.LocalMachine.CreateSubKey(Consts.Winlogon_RegKey).SetValue(Consts.DefaultUserName_RegValue, String.Empty)
                 End If

@@ -30,7 +30,6 @@ Partial Class TweakerPanel
         Me.panelTweak.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.panelTweak.Controls.Add(Me.h6)
         Me.panelTweak.Location = New System.Drawing.Point(0, 25)
         Me.panelTweak.Name = "panelTweak"
         Me.panelTweak.Size = New System.Drawing.Size(342, 68)
@@ -40,7 +39,7 @@ Partial Class TweakerPanel
         '
         Me.h6.AutoSize = True
         Me.h6.ForeColor = System.Drawing.Color.Navy
-        Me.h6.Location = New System.Drawing.Point(3, 0)
+        Me.h6.Location = New System.Drawing.Point(3, 25)
         Me.h6.Name = "h6"
         Me.h6.Size = New System.Drawing.Size(57, 13)
         Me.h6.TabIndex = 0
@@ -62,6 +61,7 @@ Partial Class TweakerPanel
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.h6)
         Me.Controls.Add(Me.panelTweak)
         Me.Controls.Add(Me.h5)
         Me.DoubleBuffered = True

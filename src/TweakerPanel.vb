@@ -225,8 +225,9 @@ Public Class TweakerPanel
     End Function
 
     Public Sub Restore() Implements Interfaces.IRestorable.Restore
-        _SelectedTweak.Value = True
+        Choose(_SelectedTweak)
         _IsModified = False
+        RefreshValue()
     End Sub
 
     Public Sub RefreshValue() Implements Interfaces.IRestorable.RefreshValue
@@ -236,6 +237,15 @@ Public Class TweakerPanel
         Watching = False
     End Sub
 
+    ''' <summary>Turns the given option on (none: all off), and each other option off, whether or not the options clear each other</summary>
+    Private Sub Choose(ByVal tweak As Interfaces.IBooleanTweaker)
+        For Each cb As CheckEdit In Checks
+            Dim other As Interfaces.IBooleanTweaker = DirectCast(cb.Tag, Interfaces.IBooleanTweaker)
+            If other IsNot tweak AndAlso other.Value Then other.Value = False
+        Next
+        If tweak IsNot Nothing Then tweak.Value = True
+    End Sub
+
     Private Sub Chk_Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
 
@@ -243,7 +253,7 @@ Public Class TweakerPanel
 
             With DirectCast(sender, CheckEdit)
 
-                DirectCast(.Tag, Interfaces.IBooleanTweaker).Value = True
+                Choose(DirectCast(.Tag, Interfaces.IBooleanTweaker))
 
             End With
 
