@@ -241,7 +241,8 @@ Namespace DevExpress.XtraBars
             MyBase.New(container)
         End Sub
 
-        ' Docks the bar dock controls on the edges of the form and shows each bar that has links as a tool strip.
+        ' Docks the bar dock controls on the edges of the form and shows each bar that has links, and the main menu
+        ' (which keeps its row even when empty), as a tool strip.
         Public Overrides Sub EndInit()
             Dim edges() As DockStyle = {DockStyle.Top, DockStyle.Bottom, DockStyle.Left, DockStyle.Right}
             For i As Integer = 0 To DockControls.Count - 1
@@ -251,7 +252,7 @@ Namespace DevExpress.XtraBars
             Dim host As BarDockControl = DockControls(0)
             ' the last added strip docks first, so the first row is added last
             For Each bar As Bar In Bars.OrderByDescending(Function(b As Bar) b.DockRow * 1000 + b.DockCol)
-                If bar.LinksPersistInfo.Count = 0 OrElse bar.Strip IsNot Nothing Then Continue For
+                If (bar.LinksPersistInfo.Count = 0 AndAlso bar IsNot MainMenu) OrElse bar.Strip IsNot Nothing Then Continue For
                 bar.Strip = New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden, .Text = bar.Text, .Visible = bar.Visible}
                 For Each link As LinkPersistInfo In bar.LinksPersistInfo
                     link.AddTo(bar.Strip.Items, False)
