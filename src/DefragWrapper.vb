@@ -8,6 +8,7 @@ Public Class DefragMonitor
 	Private defragCurrentFile As String
 	Private tempWait As Boolean
 	Private _tasks() As DefragTask
+	Private ReadOnly runLock As New Object
 
 	Public Event Completed As EventHandler
 	Public Event Message As EventHandler(Of MessageEventArgs)
@@ -55,28 +56,33 @@ Public Class DefragMonitor
 		defragCurrentFile = Nothing
 		_defragInfo = Nothing
 		_tasks = tasks
-		ThreadPool.QueueUserWorkItem(AddressOf ProcessJobs)
 		tempWait = True
+		ThreadPool.QueueUserWorkItem(AddressOf ProcessJobs, tasks)
 	End Sub
 
 	''' <summary>
 	''' Runs on a thread-pool thread, so every event raised here reaches handlers off the UI thread.
+	''' One run at a time: a replaced run ends before the run that replaced it starts, and only the latter completes.
 	''' </summary>
 	Private Sub ProcessJobs(ByVal state As Object)
-		For Each job As DefragTask In _tasks
-			RaiseEvent ItemStarting(Me, New TaskEventArgs(job))
-			MyBase.Start(job.Drive, job.Mode, job.Priority, job.Weight)
-			RaiseEvent ItemFinished(Me, New TaskEventArgs(job))
-			' A stop request is seen only after the current drive's Start returns; the remaining
-			' drives are then skipped.
-			If Not tempWait Then Exit For
-		Next
+		Dim tasks() As DefragTask = CType(state, DefragTask())
+		SyncLock runLock
+			For Each job As DefragTask In tasks
+				' A stop request is seen only after the current drive's Start returns; the remaining
+				' drives are then skipped.
+				If Not tempWait OrElse tasks IsNot _tasks Then Exit For
+				RaiseEvent ItemStarting(Me, New TaskEventArgs(job))
+				MyBase.Start(job.Drive, job.Mode, job.Priority, job.Weight)
+				RaiseEvent ItemFinished(Me, New TaskEventArgs(job))
+			Next
+			If tasks IsNot _tasks Then Return
 
-		' State is cleared before Completed, so handlers see the monitor as idle.
-		tempWait = False
-		defragCurrentFile = Nothing
-		_defragInfo = Nothing
-		RaiseEvent Completed(Me, EventArgs.Empty)
+			' State is cleared before Completed, so handlers see the monitor as idle.
+			tempWait = False
+			defragCurrentFile = Nothing
+			_defragInfo = Nothing
+			RaiseEvent Completed(Me, EventArgs.Empty)
+		End SyncLock
 	End Sub
 
 	Public Sub RequestStop(ByVal cancel As Boolean)

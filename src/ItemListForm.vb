@@ -23,7 +23,7 @@ Public Class ItemListForm
             For Each itm As TreeListNode In ProcessUtilities.ProcessEntries
 
                 lvi(0) = CStr(itm.GetValue("ENTRY_PATH"))
-                lvi(1) = CStr(itm.GetValue("ENTRY_PATH"))
+                lvi(1) = CStr(itm.GetValue("ENTRY_TYPE"))
 
                 Dim nlvi As New ListViewItem(lvi)
                 lv.Items.Add(nlvi)

@@ -38,6 +38,8 @@ Public Class MainWindow
         AddSection("Data sheets", "datasheets", CreatePage(Function() New DetailForm(hardware, 0)))
         Sections.Items.Add(New DataPanel(hardware, True) With {.Dock = DockStyle.Fill})
         AddSection("File-type icons", "filetypes", CreatePage(Of ProgramsForm2)())
+        AddSection("Processes", "processes", CreatePage(Of ProcessesPage)())
+        AddSection("Defragmentation", "defrag", CreatePage(Of DefragPage)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
         AddDialog(Of LegendDialog)("Colour legend")

@@ -191,7 +191,7 @@ Module ProcessUtilities
                     If ico IsNot Nothing Then
                         images.Images.Add(ico)
                     End If
-                    imageIndex = CShort(images.Images.Count - 1)
+                    imageIndex = CShort(If(ico IsNot Nothing, images.Images.Count - 1, 1))
                 ElseIf drvlist(1) = DecryptString("", 2) OrElse drvlist(1) = DecryptString("", 2) Then
                     imageIndex = 0
                 Else
