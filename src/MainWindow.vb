@@ -40,6 +40,8 @@ Public Class MainWindow
         Sections.Items.Add(New DataPanel(hardware, True) With {.Dock = DockStyle.Fill})
         AddSection("File-type icons", "filetypes", CreatePage(Of ProgramsForm2)())
         AddSection("Settings", "settings", CreatePage(Of IeTweaksPanel)(), CreatePage(AddressOf SettingsPage.Create))
+        AddSection("Processes", "processes", CreatePage(Of ProcessesPage)())
+        AddSection("Defragmentation", "defrag", CreatePage(Of DefragPage)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
         AddDialog(Of LegendDialog)("Colour legend")
