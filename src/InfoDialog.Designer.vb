@@ -213,7 +213,7 @@ Partial Class InfoDialog
         Me.gridColumn1.AppearanceCell.Options.UseFont = True
         Me.gridColumn1.AppearanceCell.Options.UseForeColor = True
         Me.gridColumn1.Caption = "gridColumn1"
-        Me.gridColumn1.FieldName = "gridColumn1"
+        Me.gridColumn1.FieldName = "c1"
         Me.gridColumn1.Name = "gridColumn1"
         Me.gridColumn1.OptionsColumn.AllowEdit = False
         Me.gridColumn1.OptionsColumn.ReadOnly = True

@@ -40,6 +40,7 @@ Public Class MainWindow
         Sections.Items.Add(New DataPanel(hardware, True) With {.Dock = DockStyle.Fill})
         AddSection("File-type icons", "filetypes", CreatePage(Of ProgramsForm2)())
         AddSection("Settings", "settings", CreatePage(Of IeTweaksPanel)(), CreatePage(AddressOf SettingsPage.Create))
+        AddSection("Startup programs", "startup", CreatePage(Of StartupProgramsPage)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
         AddDialog(Of LegendDialog)("Colour legend")

@@ -87,11 +87,11 @@ Partial Public Class PagedListControl : Inherits UserControl
     End Sub
 
     Public Sub RefreshText()
-        llMinFirst.Text = Localizator.[Shared].Translate(Nothing, 1182)
-        llPrev.Text = Localizator.[Shared].Translate(Nothing, 1183)
-        llNext.Text = Localizator.[Shared].Translate(Nothing, 1184)
-        llMaxLast.Text = Localizator.[Shared].Translate(Nothing, 1185)
-        llPageNum.Text = Localizator.[Shared].Translate(Nothing, 1186)
+        llMinFirst.Text = Localizator.[Shared].Translate(llMinFirst.Text, 1182)
+        llPrev.Text = Localizator.[Shared].Translate(llPrev.Text, 1183)
+        llNext.Text = Localizator.[Shared].Translate(llNext.Text, 1184)
+        llMaxLast.Text = Localizator.[Shared].Translate(llMaxLast.Text, 1185)
+        llPageNum.Text = Localizator.[Shared].Translate(llPageNum.Text, 1186)
     End Sub
 #Region "External Comands"
 
@@ -104,8 +104,8 @@ Partial Public Class PagedListControl : Inherits UserControl
         ctrls.Clear()
         If inst.Length > 0 Then
             ctrls.AddRange(inst)
-            UpdatePage()
         End If
+        UpdatePage()
         ResumeLayout()
     End Sub
 #End Region
