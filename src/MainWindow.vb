@@ -42,6 +42,7 @@ Public Class MainWindow
         AddSection("Settings", "settings", CreatePage(Of IeTweaksPanel)(), CreatePage(AddressOf SettingsPage.Create))
         AddSection("Processes", "processes", CreatePage(Of ProcessesPage)())
         AddSection("Defragmentation", "defrag", CreatePage(Of DefragPage)())
+        AddSection("Startup programs", "startup", CreatePage(Of StartupProgramsPage)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
         AddDialog(Of LegendDialog)("Colour legend")
