@@ -33,8 +33,12 @@ Public Class MainWindow
 
         AddSection("Folder locations", "folders", CreatePage(Of FolderListForm)())
         AddSection("Services", "services", CreatePage(Of ServiceListForm)())
+        AddSection("Tasks", "tasks", CreatePage(Of MainForm)())
         AddSection("System information", "sysinfo", CreatePage(Of SystemInfoForm)())
+        AddSection("Registry compaction", "regdefrag", CreatePage(Of RegistryDefragForm)())
         AddSection("Disk cleaning", "diskcleaning", CreatePage(Of DiskCleaningPage)())
+        Dim smart As New SmartReader()
+        AddSection("Drive health", "smart", Enumerable.Range(0, smart.DiskCount).Select(Function(disk) CreatePage(Function() New DriveDetailsControl(smart, disk))).ToArray())
         AddSection("About", "about", CreatePage(Of AboutForm3)(), CreatePage(Of AboutForm4)())
         AddSection("Privacy cleaner", "cleaner", CreatePage(Of CleanerForm)())
         AddSection("Desktop items", "desktop", CreatePage(Of ItemListPanel)())
@@ -42,6 +46,10 @@ Public Class MainWindow
         AddSection("Data sheets", "datasheets", CreatePage(Function() New DetailForm(hardware, 0)))
         Sections.Items.Add(New DataPanel(hardware, True) With {.Dock = DockStyle.Fill})
         AddSection("File-type icons", "filetypes", CreatePage(Of ProgramsForm2)())
+        AddSection("Settings", "settings", CreatePage(Of IeTweaksPanel)(), CreatePage(AddressOf SettingsPage.Create))
+        AddSection("Processes", "processes", CreatePage(Of ProcessesPage)())
+        AddSection("Defragmentation", "defrag", CreatePage(Of DefragPage)())
+        AddSection("Startup programs", "startup", CreatePage(Of StartupProgramsPage)())
         AddSection("Support", "support", CreatePage(Of StatusPanel)())
         AddSection("Links", "links", CreatePage(Of LinksPanel)())
 
@@ -71,18 +79,13 @@ Public Class MainWindow
         End Try
     End Sub
 
+    Private Shared Function CreatePage(Of T As {SlidingLabelPanel, New})() As SlidingLabelPanel
+        Return CreatePage(Function() New T())
+    End Function
+
     Private Shared Function CreatePage(ByVal create As Func(Of SlidingLabelPanel)) As SlidingLabelPanel
         Try
             Return create()
-        Catch ex As Exception
-            ErrorLogger.LogException(ex)
-            Return Nothing
-        End Try
-    End Function
-
-    Private Shared Function CreatePage(Of T As {SlidingLabelPanel, New})() As SlidingLabelPanel
-        Try
-            Return New T()
         Catch ex As Exception
             ErrorLogger.LogException(ex)
             Return Nothing
