@@ -98,6 +98,7 @@ Partial Public Class RegistryTweakPanel
                 Registry.LocalMachine.CreateSubKey(Consts.Winlogon_RegKey).SetValue(Consts.AutoAdminLogon_RegValue, Convert.ToInt32(value).ToString())
                 If Not value Then
                     Registry.LocalMachine.CreateSubKey(Consts.Winlogon_RegKey).SetValue(Consts.DefaultUserName_RegValue, String.Empty)
+                    Registry.LocalMachine.CreateSubKey(Consts.Winlogon_RegKey).SetValue(Consts.DefaultPassword_RegValue, String.Empty)
                 End If
             End Set
 

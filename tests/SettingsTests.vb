@@ -88,6 +88,8 @@ Public Class SettingsTests
         End Using
         switch.Checked = False
         Assert.Equal("0", winlogon.GetValue(Consts.AutoAdminLogon_RegValue))
+        Assert.Equal("", winlogon.GetValue(Consts.DefaultUserName_RegValue))
+        Assert.Equal("", winlogon.GetValue(Consts.DefaultPassword_RegValue))
     End Sub
 
     <Fact>
