@@ -60,12 +60,20 @@ Public Class RegistryService
     ''' <summary>
     ''' Adds a group with this caption for the key at keyPath when it is there. With an image list, the key's values
     ''' name files (one or several in each value): each file is an entry, shown with its icon, added to the list.
+    ''' A keyPath that names no key but a value of its parent key (such as a multi-string list of files) lists that value.
     ''' </summary>
     Public Sub ru(ByVal tree As TreeList, ByVal keyPath As String, ByVal caption As String, ByVal imageIndex As Integer, ByVal images As ImageList)
-        Using key As RegistryKey = OpenKey(keyPath)
+        Dim names() As String = Nothing
+        Dim key As RegistryKey = OpenKey(keyPath)
+        If key Is Nothing AndAlso keyPath.Contains("\") Then
+            names = New String() {keyPath.Substring(keyPath.LastIndexOf("\"c) + 1)}
+            key = OpenKey(keyPath.Substring(0, keyPath.LastIndexOf("\"c)))
+            If key IsNot Nothing AndAlso key.GetValue(names(0)) Is Nothing Then key.Close() : key = Nothing
+        End If
+        Using key
             If key Is Nothing OrElse FindGroup(tree, keyPath) IsNot Nothing Then Return
             Dim group As TreeListNode = tree.AppendNode(NodeData(tree, caption, keyPath, ""), -1, imageIndex)
-            For Each name As String In key.GetValueNames()
+            For Each name As String In If(names, key.GetValueNames())
                 Dim data As Object = key.GetValue(name)
                 For Each item As String In If(TypeOf data Is String(), DirectCast(data, String()), New String() {Convert.ToString(data)})
                     If images Is Nothing Then

@@ -151,9 +151,10 @@ Public Class TasksPageTests
     Public Sub IniValueAndFileGroupsListTheirEntries()
         Dim ini As String = Path.Combine(Path.GetTempPath(), "TasksTest.ini")
         IO.File.WriteAllLines(ini, {"[Run]", "; off", "load=tool.exe -q"})
-        Using values As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\TasksTest\Alias"), files As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\TasksTest\Mofs")
+        Using values As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\TasksTest\Alias"), files As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\TasksTest\CIMOM")
             values.SetValue("monitor", "mon.exe")
-            files.SetValue("Files", {ini, "/no/such.mof"}, RegistryValueKind.MultiString)
+            files.SetValue("Autorecover Mofs", {ini, "/no/such.mof"}, RegistryValueKind.MultiString)
+            files.SetValue("Other", "other.mof")
         End Using
         Try
             Using page As New MainForm(), images As New ImageList()
@@ -162,7 +163,8 @@ Public Class TasksPageTests
                 sources(8) = ini
                 Service(page).ru(list, "HKEY_CLASSES_ROOT\TasksTestMissing", "Configuration", "Configuration", sources, 0)
                 Service(page).ru(list, "HKEY_CURRENT_USER\Software\TasksTest\Alias", "Others", 4)
-                Service(page).ru(list, "HKEY_CURRENT_USER\Software\TasksTest\Mofs", "Mofs", 6, images)
+                Service(page).ru(list, "HKEY_CURRENT_USER\Software\TasksTest\CIMOM\Autorecover Mofs", "Mofs", 6, images)
+                Service(page).ru(list, "HKEY_CURRENT_USER\Software\TasksTest\CIMOM\Missing", "Missing", 6, images)
                 Assert.Equal({"TasksTest.ini", "Others", "Mofs"}, list.Nodes.Cast(Of Nodes.TreeListNode)().Select(Function(n) n.GetValue("Name")).ToArray())
                 Assert.Equal({"load", "tool.exe -q"}, {list.Nodes(0).Nodes(0).GetValue("Name"), list.Nodes(0).Nodes(0).GetValue("Exec")})
                 Assert.Equal({"monitor", "mon.exe"}, {list.Nodes(1).Nodes(0).GetValue("Name"), list.Nodes(1).Nodes(0).GetValue("Exec")})
