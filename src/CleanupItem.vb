@@ -124,7 +124,7 @@ Public Class CleanupItem(Of T As {EventArgs, IFound})
         RaiseEvent Stopped(Me, EventArgs.Empty)
     End Sub
 
-    ''' <summary>Removes the found files that are checked; the others, and those that can't go, stay found</summary>
+    ''' <summary>Removes the found files that are checked; the others, and those that can't go, stay found, with their size in MB</summary>
     Public Sub Clear()
         Dim kept As New List(Of T)
         For Each item As T In Found
@@ -142,6 +142,7 @@ Public Class CleanupItem(Of T As {EventArgs, IFound})
         Found.Clear()
         Found.AddRange(kept)
         _label.Text = Found.Count.ToString()
+        DirectCast(i, SummaryPanel).FooterLabel.Text = FormatNumber(Found.Sum(Function(f) CType(CObj(f), FileEntry).c) / (1024 * 1024), 2, TriState.True, TriState.UseDefault)
         _filesButton.Enabled = Found.Count > 0
     End Sub
 

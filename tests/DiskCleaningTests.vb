@@ -80,7 +80,7 @@ Public Class DiskCleaningTests
 
     <Fact>
     Public Sub StartListsTheJunkFilesWithSizesAndCleanRemovesOnlyTheCheckedOnes()
-        Dim junk As String = MakeFile("junk.tmp", 3000)
+        Dim junk As String = MakeFile("junk.tmp", 600000)
         Dim kept As String = MakeFile("kept.tmp", 512)
         CheckOnly("UserTemp")
         Dim before As DateTime = DateTime.Now.AddSeconds(-1)
@@ -88,7 +88,7 @@ Public Class DiskCleaningTests
         StartAndWait()
 
         Assert.Equal({"junk.tmp", "kept.tmp"}, Listed().Select(Function(item) item.SubItems(1).Text).OrderBy(Function(n) n).ToArray())
-        Assert.Equal("2.93", Listed().First(Function(item) item.Name = junk).SubItems(2).Text)
+        Assert.Equal("585.94", Listed().First(Function(item) item.Name = junk).SubItems(2).Text)
         Assert.InRange(SettingsStore.GetValue(Of DateTime)("", DateTime.MinValue), before, DateTime.Now)
 
         ' every file but the test's junk is unchecked: it stays
@@ -102,6 +102,9 @@ Public Class DiskCleaningTests
         Assert.False(IO.File.Exists(junk))
         Assert.True(IO.File.Exists(kept))
         Assert.Equal({kept}, Listed().Select(Function(item) item.Name).ToArray())
+        ' the size shown is that of the files left
+        Dim left As Long = FileList.Items.Cast(Of ListViewItem)().Sum(Function(item) DirectCast(item.Tag, FileEntry).c)
+        Assert.Equal(FormatNumber(left / (1024 * 1024), 2, TriState.True, TriState.UseDefault), RowControls(Of Label)(0).Last().Text)
     End Sub
 
     <Fact>
