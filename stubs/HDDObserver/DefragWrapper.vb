@@ -1,6 +1,6 @@
 ' Stand-in for the HDDObserver defragmentation engine (HDDObserver.Implementation.DF), a driver layer that reads a
 ' volume's cluster map and moves the clusters of each file together. There is no such driver here: Start walks the
-' files under the folder that it is given as the drive (unreadable folders and linked folders are skipped), reports
+' files under the folder that it is given as the drive (missing, malformed, unreadable and linked folders are skipped), reports
 ' each file as found and then as processed (its entry read again; a file gone since is reported with the error), with
 ' the progress in bytes, and moves nothing. Mode, priority and weight steer the cluster moves, so they change
 ' nothing here. Stop ends the run after the file at hand, whether or not it cancels.
@@ -137,8 +137,9 @@ Namespace HDDObserver.Implementation.DF
             Dim folders As New Stack(Of String)
             folders.Push(drive)
             While folders.Count > 0 AndAlso Not _stopping
-                Dim folder As New DirectoryInfo(folders.Pop())
+                Dim location As String = folders.Pop()
                 Try
+                    Dim folder As New DirectoryInfo(location)
                     For Each child As DirectoryInfo In folder.GetDirectories()
                         If (child.Attributes And FileAttributes.ReparsePoint) = 0 Then folders.Push(child.FullName)
                     Next
@@ -150,8 +151,8 @@ Namespace HDDObserver.Implementation.DF
                         data.TotalSize += item.Size
                         RaiseItemFound(data, item)
                     Next
-                Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
-                    RaiseMessage(ex.Message, New Object() {folder.FullName})
+                Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException OrElse TypeOf ex Is ArgumentException OrElse TypeOf ex Is NotSupportedException
+                    RaiseMessage(ex.Message, New Object() {location})
                 End Try
             End While
             RaiseDataReady(data)
