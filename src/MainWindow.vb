@@ -15,8 +15,9 @@ Public Class MainWindow
 
     Public Sub New()
         Text = AppTheme.ProductName
-        Size = New Size(980, 700)
-        StartPosition = FormStartPosition.CenterScreen
+        ' The window fills the screen's working area (a maximize request does nothing where no window manager runs)
+        StartPosition = FormStartPosition.Manual
+        Bounds = Screen.PrimaryScreen.WorkingArea
         Controls.Add(pageHost)
         Controls.Add(Notices)
         Controls.Add(Sections)
@@ -61,8 +62,11 @@ Public Class MainWindow
         AddHandler ExpiryMonitor.ShowRequested, AddressOf OnShowRequested
     End Sub
 
+    ' A section keeps the size that its largest page was made with, and scrolls where the room left is smaller
     Private Sub AddSection(ByVal caption As String, ByVal key As String, ByVal ParamArray pages As SlidingLabelPanel())
-        Sections.Items.Add(New ListPanel(caption, key, pages.Where(Function(p) p IsNot Nothing).ToArray()) With {.Dock = DockStyle.Fill})
+        pages = pages.Where(Function(p) p IsNot Nothing).ToArray()
+        Dim made As Size = pages.Aggregate(Size.Empty, Function(s, p) New Size(Math.Max(s.Width, p.Width), Math.Max(s.Height, p.Height)))
+        Sections.Items.Add(New ListPanel(caption, key, pages) With {.Dock = DockStyle.Fill, .AutoScrollMinSize = made})
     End Sub
 
     Private Sub AddDialog(Of T As {Form, New})(ByVal caption As String)

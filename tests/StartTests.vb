@@ -11,6 +11,12 @@ Public Class StartTests
             Assert.Contains(section.GetItems(), Function(p) TypeOf p Is LinksPanel)
             Assert.Same(window, section.FindForm())
             Assert.True(section.Active)
+            ' the window fills the working area, and a page wider than the room left (the processor page is made
+            ' 914 px wide) keeps its width in a section that scrolls
+            Assert.Equal(Screen.PrimaryScreen.WorkingArea, window.Bounds)
+            window.ShowPage(GetType(RecordDetailView))
+            section = DirectCast(window.Sections.SelectedItem, ListPanel)
+            Assert.True(section.GetItems()(0).Width >= 914 AndAlso section.HorizontalScroll.Visible = (section.ClientSize.Width < 914))
         End Using
     End Sub
 
