@@ -291,6 +291,7 @@ Module ProcessUtilities
             ElseIf priorityName = [Shared].Translate([Shared].Translate(DecryptString("", 4), 1715), 1715) Then
                 PD.PriorityClass = ProcessPriorityClass.Idle
             End If
+            PD.Dispose()
             Return True
         Catch ex As Exception
             ErrorLogger.ReportException(ex)
