@@ -166,7 +166,12 @@ Public Class ChartControl
         barX = locE.X + Me.m_panelWidth \ 2 + 4
         g.DrawLine(New Pen(Color.Red, 2), barX, locE.Y + Me.m_panelHeight, barX, currentPoint)
       End If
+      brushFG.Dispose()
+      brushGrFG.Dispose()
+      brushGrFG2.Dispose()
+      valueFont.Dispose()
     Next n
+    screenFont.Dispose()
   End Sub
 
   ' From Celsiys to Fahrenheit
