@@ -56,9 +56,9 @@ Partial Public Class RecordDetailView
                 Render(data, 3, L1, tbLevel4Col1, tbLevel4Col2, tbLevel4Col3, tbLevel4Col4)
             End If
             gcInfo.SetData(data.a(cpuid))
+            RenderGroups(data)
 
         End SyncLock
-        RenderGroups(data)
         data.a(New EventHandler(AddressOf Data_Refresh))
     End Sub
 
