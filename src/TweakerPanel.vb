@@ -55,6 +55,9 @@ Public Class TweakerPanel
 
                 h5.Text = Nothing
                 _Tweaker = value
+                For Each old As CheckEdit In Checks
+                    old.Dispose()
+                Next
                 Checks.Clear()
                 If _Tweaker Is Nothing Then
 

@@ -157,10 +157,14 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub AChoiceWithNoOptionsSaysSo()
+    Public Sub AChoiceWithNoOptionsOrNoChoiceSaysSoAndShowsNoOldOptions()
         Using form As New Form(), panel As New TweakerPanel With {.Tweaker = New Choice With {.Values = {}}}
             form.Controls.Add(panel)
             form.Show()
+            Assert.True(panel.Controls.Find("h6", True).Single().Visible)
+            panel.Tweaker = New Choice With {.Values = {New BooleanTweaker("first", "", False), New BooleanTweaker("second", "", True)}}
+            panel.Tweaker = Nothing
+            Assert.Empty(Options(panel))
             Assert.True(panel.Controls.Find("h6", True).Single().Visible)
         End Using
     End Sub
