@@ -128,6 +128,7 @@ Public Class TweakerPanel
 
     Public ReadOnly Property SelectedBoolTweak() As Interfaces.IBooleanTweaker
         Get
+            If _Tweaker Is Nothing Then Return Nothing
 
             For Each tw As Interfaces.IBooleanTweaker In Tweaker.Values
 

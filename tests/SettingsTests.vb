@@ -165,6 +165,7 @@ Public Class SettingsTests
             panel.Tweaker = New Choice With {.Values = {New BooleanTweaker("first", "", False), New BooleanTweaker("second", "", True)}}
             panel.Tweaker = Nothing
             Assert.Empty(Options(panel))
+            Assert.Null(panel.SelectedBoolTweak)
             Assert.True(panel.Controls.Find("h6", True).Single().Visible)
         End Using
     End Sub
