@@ -15,7 +15,7 @@ Partial Public Class ListPanel
 #Region "Fields"
 
     Private Shared ReadOnly ComponentBackgroundImage As Image
-    Private items As List(Of SlidingLabelPanel)
+    Private items As New List(Of SlidingLabelPanel)
     Public Key As String
     Private Shared ReadOnly BackgroundImageHeight As Integer
     Private Shared ReadOnly BackgroundImageWidth As Integer

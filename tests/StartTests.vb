@@ -20,4 +20,14 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ListPanelMadeEmptyActivatesAndRefreshesWithNoPages()
+        Using section As New ListPanel()
+            Assert.Empty(section.GetItems())
+            section.ActivateItems()
+            section.RefreshAll()
+            Assert.True(section.Active)
+        End Using
+    End Sub
+
 End Class
