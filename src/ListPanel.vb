@@ -144,6 +144,13 @@ Partial Public Class ListPanel
     ''' Replaces the components of the group
     ''' </summary>
     Public Sub SetItems(ByVal ParamArray panels As SlidingLabelPanel())
+        For Each old As SlidingLabelPanel In items
+            Me.Controls.Remove(old)
+            RemoveHandler old.Expanding, AddressOf OnItemExpanding
+            RemoveHandler old.Collapsing, AddressOf OnItemCollapsing
+            RemoveHandler old.Settled, AddressOf OnItemSettled
+            RemoveHandler old.Expanded, AddressOf OnItemExpanded
+        Next
         items = New List(Of SlidingLabelPanel)
         For Each it As SlidingLabelPanel In panels
             items.Add(it)

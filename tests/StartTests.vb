@@ -30,4 +30,18 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ListPanelSetItemsTakesTheOldPagesOffScreenAndOutOfItsEvents()
+        Dim old As New SlidingLabelPanel(), replacement As New SlidingLabelPanel()
+        Using section As New ListPanel("Section", old)
+            Dim selected As New List(Of Object)
+            AddHandler section.ItemSelected, Sub(s, e) selected.Add(s)
+            section.SetItems(replacement)
+            Assert.Equal({replacement}, section.Controls.OfType(Of SlidingLabelPanel)())
+            GetType(SlidingLabelPanel).GetMethod("RefreshUntilSettled", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(old, Nothing)
+            Assert.Empty(selected)
+        End Using
+        old.Dispose()
+    End Sub
+
 End Class
