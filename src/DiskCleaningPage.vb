@@ -99,7 +99,10 @@ Partial Public Class DiskCleaningPage
 		Dim row As Int32 = 0
 
 		For Each panel As SummaryPanel In Me.summaryPanels
-			If panel.Model Is Nothing Then Continue For
+			If panel.Model Is Nothing Then
+				row += 1
+				Continue For
+			End If
 
 			Dim sourceItem As CleanupItem(Of FileEntry) = New CleanupItem(Of FileEntry)(panel.OptionToggle, panel.SecondaryButton, panel.DetailLabel, New ItemListSource(panel.Model.d()), panel.PrimaryButton, AppTheme.c())
 
