@@ -84,9 +84,10 @@ Partial Public Class DiskCleaningPage
 #End Region
 
 	Private Shared Sub optionsButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim optionsForm As CleanupOptionsForm = New CleanupOptionsForm()
+		Using optionsForm As CleanupOptionsForm = New CleanupOptionsForm()
 
-		optionsForm.ShowDialog()
+			optionsForm.ShowDialog()
+		End Using
 	End Sub
 
 	Private Sub DiskCleaningPage_HandleCreated(ByVal sender As Object, ByVal e As System.EventArgs)
