@@ -84,9 +84,10 @@ Partial Public Class DiskCleaningPage
 #End Region
 
 	Private Shared Sub optionsButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim optionsForm As CleanupOptionsForm = New CleanupOptionsForm()
+		Using optionsForm As CleanupOptionsForm = New CleanupOptionsForm()
 
-		optionsForm.ShowDialog()
+			optionsForm.ShowDialog()
+		End Using
 	End Sub
 
 	Private Sub DiskCleaningPage_HandleCreated(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -99,7 +100,10 @@ Partial Public Class DiskCleaningPage
 		Dim row As Int32 = 0
 
 		For Each panel As SummaryPanel In Me.summaryPanels
-			If panel.Model Is Nothing Then Continue For
+			If panel.Model Is Nothing Then
+				row += 1
+				Continue For
+			End If
 
 			Dim sourceItem As CleanupItem(Of FileEntry) = New CleanupItem(Of FileEntry)(panel.OptionToggle, panel.SecondaryButton, panel.DetailLabel, New ItemListSource(panel.Model.d()), panel.PrimaryButton, AppTheme.c())
 
