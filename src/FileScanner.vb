@@ -180,8 +180,8 @@ Public Class FileScanner
     Public Sub MoveItemFile(ByVal item As ListViewItem, ByVal enabled As Boolean)
         Try
             If item.SubItems.Item(6).Text = Module1.DecryptString("", 9) Then
-                CallByName(ResolveLocation(item.SubItems.Item(3).Text, enabled), Module1.DecryptString("", 9), CallType.Method, item.SubItems.Item(0).Text, False)
                 InvokeLateCall(ResolveLocation(item.SubItems.Item(3).Text, Not enabled), item.SubItems.Item(0).Text, item.SubItems.Item(1).Text)
+                CallByName(ResolveLocation(item.SubItems.Item(3).Text, enabled), Module1.DecryptString("", 9), CallType.Method, item.SubItems.Item(0).Text, False)
             Else
                 Dim srcPath As String = CStr(ResolveLocation(item.SubItems.Item(3).Text, enabled) & Path.DirectorySeparatorChar & item.SubItems.Item(0).Text & Module1.DecryptString("", 9) & item.SubItems.Item(6).Text)
                 Dim dstFolderPath As String = CStr(ResolveLocation(item.SubItems.Item(3).Text, Not enabled))
