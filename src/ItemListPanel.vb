@@ -52,6 +52,7 @@ Public Class ItemListPanel
     End Sub
     Private Sub LoadItems()
         Dim key As Integer = 19
+        ListView1.Items.Clear()
         AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("CwpfpC", key), 1153), "", Module1.DecryptString("", key), Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
         AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("]{VF", key), 1569), Module1.DecryptString("xb`p`", key), "", Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
         AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("_q_fx{p", key), 1115), Module1.DecryptString("", key), "", Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
