@@ -105,6 +105,7 @@ Partial Public Class PagedListControl : Inherits UserControl
         If inst.Length > 0 Then
             ctrls.AddRange(inst)
         End If
+        If _pageIndex > PageCount() - 1 Then _pageIndex = Math.Max(PageCount() - 1, 0)
         UpdatePage()
         ResumeLayout()
     End Sub

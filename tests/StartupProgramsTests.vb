@@ -84,10 +84,17 @@ Public Class StartupProgramsTests
         Assert.NotEmpty(ShownRows())
         Assert.Empty(ShownRows().Intersect(first))
 
-        ' an entry that is gone leaves the list on the next scan, even when no row is left
+        ' an entry that is gone leaves the list on the next scan; from the last page, a shorter list shows its own last page
+        page.List.PageIndex = page.List.PageCount() - 1
+        Using root As RegistryKey = Registry.CurrentUser.OpenSubKey("", True)
+            root.DeleteValue(Zeta)
+        End Using
+        page.RefreshList()
+        Assert.Equal(page.List.PageCount() - 1, page.List.PageIndex)
+        Assert.NotEmpty(ShownRows())
+        ' and so even when no row is left
         Using root As RegistryKey = Registry.CurrentUser.OpenSubKey("", True)
             root.DeleteValue(Alpha)
-            root.DeleteValue(Zeta)
         End Using
         page.RefreshList()
         Assert.DoesNotContain(ShownRows().Concat(AllRows()), Function(r) r.ItemName = Alpha OrElse r.ItemName = Zeta)
