@@ -21,6 +21,7 @@ Public Class PrefixedValue
         Dim lowered As String = path.ToLower()
         If lowered.Length >= _key.Length Then
             If _key = lowered.Substring(0, _key.Length) Then
+                If lowered.Length = _key.Length Then Return Value
                 Return Value + Module1.DecryptString("", 17) + path.Substring(_key.Length + 1, path.Length - (_key.Length + 1))
             End If
         End If

@@ -144,4 +144,10 @@ Public Class RegistryCompactionTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DevicePathOfAVolumeItselfNamesItsDrive()
+        ' DosDeviceScanner maps a hive's device path to a drive this way (its volume list needs kernel32, missing here)
+        Assert.Equal("C:", New PrefixedValue("C:", "\Device\HarddiskVolume1").Expand("\Device\HarddiskVolume1"))
+    End Sub
+
 End Class
