@@ -354,6 +354,7 @@ Public Class FileScanner
             For Each valueName As String In key.GetValueNames
                 AddRegistryEntry(key, valueName, enabled, location, suppressCount)
             Next
+            key.Close()
         Catch ex As Exception
             ErrorLogger.LogException(ex)
         End Try
@@ -382,6 +383,7 @@ Public Class FileScanner
                 ErrorLogger.LogException(listEx)
                 Return
             End Try
+            key.Close()
         End If
     End Sub
 
