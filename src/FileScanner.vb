@@ -565,6 +565,9 @@ Public Class FileScanner
                         Next
                     End If
                 Next
+                For Each key As RegistryKey In keys
+                    If key IsNot Nothing Then key.Close()
+                Next
 
                 Dim folders As String() = {
                     Environment.GetFolderPath(Environment.SpecialFolder.Startup).Replace(Environment.UserName, Module1.DecryptString("", 5)),
