@@ -23,6 +23,7 @@ Friend Module StartupRegistry
             Dim separators() As Char = New Char() {","c}
             Dim path As String = str.Split(separators)(0)
             Dim value As Object = registryKey.GetValue(String.Empty, String.Empty)
+            registryKey.Close()
             Dim parts As Object = CallByName(value, Module1.DecryptString("", k), CallType.Get, Module1.DecryptString("", k))
             Return IconExtractor.GetIconByResource(path, CShort(parts(1)), False).ToBitmap()
         Catch
