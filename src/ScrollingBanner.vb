@@ -157,7 +157,7 @@ Public Class ScrollingBanner
                     If del Is Nothing Then
                         del = New Windows.Forms.MethodInvoker(AddressOf Me.RefreshBanner)
                     End If
-                    Me.Invoke(del)
+                    Me.BeginInvoke(del)
                 End If
             Catch
                 Exit Sub

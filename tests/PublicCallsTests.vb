@@ -112,6 +112,24 @@ Public Class PublicCallsTests
     End Sub
 
     <Fact>
+    Public Sub ScrollingBannerStopsOnItsWindowsThreadWhileAFrameWaitsForThatThread()
+        Using form As New Form(), banner As New ScrollingBanner()
+            form.Controls.Add(banner)
+            form.Show()
+            banner.StartAnimation()
+            ' the window's thread is busy a moment, so the next frame waits for it
+            Threading.Thread.Sleep(200)
+            Dim animation As Threading.Thread = DirectCast(GetType(ScrollingBanner).GetField("monitoringThread", Flags).GetValue(banner), Threading.Thread)
+            Dim watch As Stopwatch = Stopwatch.StartNew()
+            Using watchdog As New Threading.Timer(Sub(state) animation.Abort(), Nothing, 3000, Threading.Timeout.Infinite)
+                banner.StopAnimation()
+            End Using
+            Assert.InRange(watch.ElapsedMilliseconds, 0, 2000)
+            Assert.False(animation.IsAlive)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PluginInfoRefreshMakesItsFeatureStateOnceAndClearStateDropsIt()
         Dim info As New PluginInfo()
         Dim state As FeatureState = DirectCast(GetType(PluginInfo).GetField("_state", Flags).GetValue(info), FeatureState)
