@@ -23,7 +23,7 @@ Public Class BlinkingNoticePanel
     End Property
     Private isBlinking As Boolean
     Public Sub StartBlinking()
-        Dim blinkThread As New Threading.Thread(AddressOf BlinkEffect)
+        Dim blinkThread As New Threading.Thread(AddressOf BlinkEffect) With {.IsBackground = True}
         isBlinking = True
         blinkThread.Start()
     End Sub
@@ -37,7 +37,7 @@ Public Class BlinkingNoticePanel
         LinkLabel1.Enabled = val
     End Sub
     Private Sub BlinkEffect()
-        While isBlinking
+        While isBlinking AndAlso Not Me.IsDisposed
             RedControl()
             Threading.Thread.Sleep(500)
             NormalControl()
@@ -45,10 +45,10 @@ Public Class BlinkingNoticePanel
         End While
     End Sub
     Private Sub NormalControl()
-        Me.Invoke(New MethodInvoker(AddressOf NormalControlRaw))
+        If Me.IsHandleCreated Then Me.Invoke(New MethodInvoker(AddressOf NormalControlRaw))
     End Sub
     Private Sub RedControl()
-        Me.Invoke(New MethodInvoker(AddressOf RedControlRaw))
+        If Me.IsHandleCreated Then Me.Invoke(New MethodInvoker(AddressOf RedControlRaw))
     End Sub
     Public Event LinkActivated As EventHandler
 

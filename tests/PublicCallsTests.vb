@@ -112,6 +112,32 @@ Public Class PublicCallsTests
     End Sub
 
     <Fact>
+    Public Sub BlinkingNoticePanelStopsBlinkingQuietlyWhenItsFormClosesWhileItBlinks()
+        Dim panel As New BlinkingNoticePanel()
+        Dim failure As Exception = Nothing
+        ' the blinking thread's loop, on a thread that keeps what it throws
+        Dim blinking As New Threading.Thread(Sub()
+                                                 Try
+                                                     GetType(BlinkingNoticePanel).GetMethod("BlinkEffect", Flags).Invoke(panel, Nothing)
+                                                 Catch ex As Exception
+                                                     failure = ex
+                                                 End Try
+                                             End Sub)
+        Using form As New Form()
+            form.Controls.Add(panel)
+            form.Show()
+            GetType(BlinkingNoticePanel).GetField("isBlinking", Flags).SetValue(panel, True)
+            blinking.Start()
+            Dim watch As Stopwatch = Stopwatch.StartNew()
+            While watch.ElapsedMilliseconds < 300
+                Application.DoEvents()
+            End While
+        End Using
+        Assert.True(blinking.Join(3000))
+        Assert.Null(failure)
+    End Sub
+
+    <Fact>
     Public Sub ScrollingBannerStopsOnItsWindowsThreadWhileAFrameWaitsForThatThread()
         Using form As New Form(), banner As New ScrollingBanner()
             form.Controls.Add(banner)
