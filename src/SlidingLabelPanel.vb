@@ -283,8 +283,8 @@ Public Class SlidingLabelPanel
         Dim remain As Integer
 
         If m_busy Then Return
-        m_busy = True
         If Not Hovered Then Return
+        m_busy = True
         Hovered = False
 
         Do

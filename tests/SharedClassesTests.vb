@@ -70,6 +70,21 @@ Public Class SharedClassesTests
     End Sub
 
     <Fact>
+    Public Sub APageThatIsNotShrunkIgnoresCollapseAndStillShrinksAndGrowsBack()
+        Using form As New Form(), page As New SlidingLabelPanel("Page") With {.Height = 200}
+            form.Controls.Add(page)
+            form.Show()
+            page.Collapse()
+            page.Expand()
+            Assert.True(page.Hovered)
+            Assert.Equal(page.TotalHeight, page.Height)
+            page.Collapse()
+            Assert.False(page.Hovered)
+            Assert.Equal(200, page.Height)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ListPanelRefreshAllRereadsTheFolderEditorsOfItsPages()
         Dim setting As New FolderSetting()
         Dim editor As New FolderPathEditor With {.Tweaker = setting}
