@@ -50,7 +50,9 @@ Partial Public Class BatchStatusPanel
     End Sub
 
     Public Sub EnqueueItem(ByVal item As NotificationInfo)
-        Me.pendingItems.Add(item)
+        SyncLock Me.pendingItems
+            Me.pendingItems.Add(item)
+        End SyncLock
 
         If Me.IsHandleCreated Then
             Try
@@ -180,7 +182,9 @@ Partial Public Class BatchStatusPanel
                     Me.completedItems.Add(item)
                     Me.RefreshItems(True)
                 End If
-                Me.pendingItems.Remove(item)
+                SyncLock Me.pendingItems
+                    Me.pendingItems.Remove(item)
+                End SyncLock
             End While
         Catch exc As Exception
             ErrorLogger.ReportException(exc)

@@ -177,6 +177,31 @@ Public Class NotificationTests
     End Sub
 
     <Fact>
+    Public Sub NoticesEnqueuedFromTwoThreadsAtOnceAreAllKept()
+        Using panel As New BatchStatusPanel()
+            Dim item As New NotificationInfo("test-many", NotificationKind.Reminder, "", "")
+            Dim failures As Integer
+            Dim go As New Threading.ManualResetEvent(False)
+            Dim enqueue As Threading.ThreadStart = Sub()
+                                                       go.WaitOne()
+                                                       Try
+                                                           For i As Integer = 1 To 1000000
+                                                               panel.EnqueueItem(item)
+                                                           Next
+                                                       Catch
+                                                           Threading.Interlocked.Increment(failures)
+                                                       End Try
+                                                   End Sub
+            Dim threads As Threading.Thread() = {New Threading.Thread(enqueue), New Threading.Thread(enqueue)}
+            Array.ForEach(threads, Sub(t) t.Start())
+            go.Set()
+            Array.ForEach(threads, Sub(t) t.Join())
+            Assert.Equal(0, failures)
+            Assert.Equal(2000000, DirectCast(GetType(BatchStatusPanel).GetField("pendingItems", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(panel), List(Of NotificationInfo)).Count)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DismissedKeysAreSavedWhenTheWindowClosesAndStayHiddenAtTheNextStart()
         File.Delete(MainWindow.NoticesFile)
         Try
