@@ -134,6 +134,11 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
 
 #Region "Counters"
     Private Sub UpdateClearButton()
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf Me.UpdateClearButton))
+            Return
+        End If
+
         Dim count As Integer = 0
         For Each entry In Me.Entries
             count += entry.Count()
@@ -223,7 +228,7 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
     Private Sub RunEntries(ByVal state As Object)
         If Not IsAutoRunEnabled() Then
             For Each entry In Entries
-                entry.GetToggle().Enabled = False
+                Me.Invoke(New MethodInvoker(Sub() entry.GetToggle().Enabled = False))
             Next
         End If
 
@@ -244,7 +249,7 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
 
         If Not IsAutoRunEnabled() Then
             For Each entry In Entries
-                entry.GetToggle().Enabled = True
+                Me.Invoke(New MethodInvoker(Sub() entry.GetToggle().Enabled = True))
             Next
         End If
 

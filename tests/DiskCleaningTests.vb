@@ -61,8 +61,8 @@ Public Class DiskCleaningTests
         Next
     End Sub
 
-    Private Function IsRunning() As Boolean
-        Return CBool(GetType(CheckableListBase(Of FileEntry)).GetField("IsRunning", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(page))
+    Private Function IsRunning(Optional ByVal other As DiskCleaningPage = Nothing) As Boolean
+        Return CBool(GetType(CheckableListBase(Of FileEntry)).GetField("IsRunning", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(If(other, page)))
     End Function
 
     Private Sub StartAndWait()
@@ -137,6 +137,40 @@ Public Class DiskCleaningTests
         CheckOnly("UserTemp")
         StartAndWait()
         Assert.Single(Listed())
+    End Sub
+
+    Private Class PoolThreadCleaningPage
+        Inherits DiskCleaningPage
+        Protected Overrides Function IsAutoRunEnabled() As Boolean
+            Return False
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub WithoutAutoRunTheRunIsOnAPoolThreadAndChangesTheTogglesOnThePagesThread()
+        MakeFile("junk.tmp", 10)
+        Using form As New Form(), pooled As New PoolThreadCleaningPage With {.Dock = DockStyle.Fill}
+            form.Controls.Add(pooled)
+            form.Show()
+            Dim pageThread As Threading.Thread = Threading.Thread.CurrentThread
+            Dim elsewhere As Integer
+            For Each toggle As ToggleEdit In pooled.Controls.OfType(Of EntryListView)().First(Function(v) Not v.CheckBoxes).Controls.OfType(Of ToggleEdit)()
+                toggle.Checked = True
+                AddHandler toggle.EnabledChanged, Sub() If Threading.Thread.CurrentThread IsNot pageThread Then elsewhere += 1
+            Next
+            pooled.RunButton.PerformClick()
+            Dim until As DateTime = DateTime.Now.AddSeconds(60)
+            Do While IsRunning(pooled) AndAlso DateTime.Now < until
+                Application.DoEvents()
+            Loop
+            ' the pool thread's last steps after the run wait for this thread too
+            until = DateTime.Now.AddMilliseconds(500)
+            Do While DateTime.Now < until
+                Application.DoEvents()
+            Loop
+            Assert.True(pooled.ClearButton.Enabled)
+            Assert.Equal(0, elsewhere)
+        End Using
     End Sub
 
     <Fact>
