@@ -255,6 +255,7 @@ Partial Public Class BatchStatusPanel
 
                 If Not found Then
                     Me.Controls.Remove(control)
+                    control.Dispose()
                 End If
             End If
         Next control
