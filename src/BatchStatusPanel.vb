@@ -37,7 +37,7 @@ Partial Public Class BatchStatusPanel
     End Sub
 
     Public Shadows Sub RecreateHandle()
-        MyBase.CreateHandle()
+        If Me.IsHandleCreated Then MyBase.RecreateHandle() Else MyBase.CreateHandle()
     End Sub
 
     Public Sub UpdateButtonState()
