@@ -111,6 +111,8 @@ Public Class ScrollingBanner
             If Me.currentProgressWidth > 0 Then
                 graphics.DrawString((Me.currentProgressWidth * 100 \ Me.Width).ToString() & "%", Me.Font, progressPen, CSng(Me.Width \ 2 - 10), 1.0F)
             End If
+            backPen.Dispose()
+            borderPen.Dispose()
         End SyncLock
     End Sub
 
