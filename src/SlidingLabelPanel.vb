@@ -252,7 +252,7 @@ Public Class SlidingLabelPanel
                 If Me.Visible Then
                     Application.DoEvents()
                     Dim timeEnd As DateTime = DateTime.Now
-                    remain = FrameDelay - timeEnd.Subtract(timeStart).Milliseconds
+                    remain = FrameDelay - CInt(timeEnd.Subtract(timeStart).TotalMilliseconds)
 
                     If remain > 0 Then
                         System.Threading.Thread.Sleep(remain)
@@ -304,7 +304,7 @@ Public Class SlidingLabelPanel
                     Me.Refresh()
                     Application.DoEvents()
                     Dim timeEnd As DateTime = DateTime.Now
-                    remain = FrameDelay - timeEnd.Subtract(timeStart).Milliseconds
+                    remain = FrameDelay - CInt(timeEnd.Subtract(timeStart).TotalMilliseconds)
 
                     If remain > 0 Then
                         System.Threading.Thread.Sleep(remain)
