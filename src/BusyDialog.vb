@@ -40,6 +40,7 @@ Partial Public Class BusyDialog
                 .mOwnerForm = ownerForm
                 .Label1.Text = description
                 .ShowDialog()
+                .Dispose()
             End With
 
         Catch ex As Exception
