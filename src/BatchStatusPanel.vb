@@ -37,7 +37,7 @@ Partial Public Class BatchStatusPanel
     End Sub
 
     Public Shadows Sub RecreateHandle()
-        MyBase.CreateHandle()
+        If Me.IsHandleCreated Then MyBase.RecreateHandle() Else MyBase.CreateHandle()
     End Sub
 
     Public Sub UpdateButtonState()
@@ -50,7 +50,9 @@ Partial Public Class BatchStatusPanel
     End Sub
 
     Public Sub EnqueueItem(ByVal item As NotificationInfo)
-        Me.pendingItems.Add(item)
+        SyncLock Me.pendingItems
+            Me.pendingItems.Add(item)
+        End SyncLock
 
         If Me.IsHandleCreated Then
             Try
@@ -180,7 +182,9 @@ Partial Public Class BatchStatusPanel
                     Me.completedItems.Add(item)
                     Me.RefreshItems(True)
                 End If
-                Me.pendingItems.Remove(item)
+                SyncLock Me.pendingItems
+                    Me.pendingItems.Remove(item)
+                End SyncLock
             End While
         Catch exc As Exception
             ErrorLogger.ReportException(exc)
@@ -251,6 +255,7 @@ Partial Public Class BatchStatusPanel
 
                 If Not found Then
                     Me.Controls.Remove(control)
+                    control.Dispose()
                 End If
             End If
         Next control

@@ -111,6 +111,8 @@ Public Class ScrollingBanner
             If Me.currentProgressWidth > 0 Then
                 graphics.DrawString((Me.currentProgressWidth * 100 \ Me.Width).ToString() & "%", Me.Font, progressPen, CSng(Me.Width \ 2 - 10), 1.0F)
             End If
+            backPen.Dispose()
+            borderPen.Dispose()
         End SyncLock
     End Sub
 
@@ -157,7 +159,7 @@ Public Class ScrollingBanner
                     If del Is Nothing Then
                         del = New Windows.Forms.MethodInvoker(AddressOf Me.RefreshBanner)
                     End If
-                    Me.Invoke(del)
+                    Me.BeginInvoke(del)
                 End If
             Catch
                 Exit Sub

@@ -252,7 +252,7 @@ Public Class SlidingLabelPanel
                 If Me.Visible Then
                     Application.DoEvents()
                     Dim timeEnd As DateTime = DateTime.Now
-                    remain = FrameDelay - timeEnd.Subtract(timeStart).Milliseconds
+                    remain = FrameDelay - CInt(timeEnd.Subtract(timeStart).TotalMilliseconds)
 
                     If remain > 0 Then
                         System.Threading.Thread.Sleep(remain)
@@ -283,8 +283,8 @@ Public Class SlidingLabelPanel
         Dim remain As Integer
 
         If m_busy Then Return
-        m_busy = True
         If Not Hovered Then Return
+        m_busy = True
         Hovered = False
 
         Do
@@ -304,7 +304,7 @@ Public Class SlidingLabelPanel
                     Me.Refresh()
                     Application.DoEvents()
                     Dim timeEnd As DateTime = DateTime.Now
-                    remain = FrameDelay - timeEnd.Subtract(timeStart).Milliseconds
+                    remain = FrameDelay - CInt(timeEnd.Subtract(timeStart).TotalMilliseconds)
 
                     If remain > 0 Then
                         System.Threading.Thread.Sleep(remain)

@@ -112,6 +112,50 @@ Public Class PublicCallsTests
     End Sub
 
     <Fact>
+    Public Sub BlinkingNoticePanelStopsBlinkingQuietlyWhenItsFormClosesWhileItBlinks()
+        Dim panel As New BlinkingNoticePanel()
+        Dim failure As Exception = Nothing
+        ' the blinking thread's loop, on a thread that keeps what it throws
+        Dim blinking As New Threading.Thread(Sub()
+                                                 Try
+                                                     GetType(BlinkingNoticePanel).GetMethod("BlinkEffect", Flags).Invoke(panel, Nothing)
+                                                 Catch ex As Exception
+                                                     failure = ex
+                                                 End Try
+                                             End Sub)
+        Using form As New Form()
+            form.Controls.Add(panel)
+            form.Show()
+            GetType(BlinkingNoticePanel).GetField("isBlinking", Flags).SetValue(panel, True)
+            blinking.Start()
+            Dim watch As Stopwatch = Stopwatch.StartNew()
+            While watch.ElapsedMilliseconds < 300
+                Application.DoEvents()
+            End While
+        End Using
+        Assert.True(blinking.Join(3000))
+        Assert.Null(failure)
+    End Sub
+
+    <Fact>
+    Public Sub ScrollingBannerStopsOnItsWindowsThreadWhileAFrameWaitsForThatThread()
+        Using form As New Form(), banner As New ScrollingBanner()
+            form.Controls.Add(banner)
+            form.Show()
+            banner.StartAnimation()
+            ' the window's thread is busy a moment, so the next frame waits for it
+            Threading.Thread.Sleep(200)
+            Dim animation As Threading.Thread = DirectCast(GetType(ScrollingBanner).GetField("monitoringThread", Flags).GetValue(banner), Threading.Thread)
+            Dim watch As Stopwatch = Stopwatch.StartNew()
+            Using watchdog As New Threading.Timer(Sub(state) animation.Abort(), Nothing, 3000, Threading.Timeout.Infinite)
+                banner.StopAnimation()
+            End Using
+            Assert.InRange(watch.ElapsedMilliseconds, 0, 2000)
+            Assert.False(animation.IsAlive)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PluginInfoRefreshMakesItsFeatureStateOnceAndClearStateDropsIt()
         Dim info As New PluginInfo()
         Dim state As FeatureState = DirectCast(GetType(PluginInfo).GetField("_state", Flags).GetValue(info), FeatureState)
