@@ -139,6 +139,8 @@ Public Class RegistryEditorForm
         Catch ex As Exception
             ErrorLogger.LogException(ex)
         End Try
+        ' after a failed copy the value stays at the folder that still holds the files
+        If _copyFailed AndAlso Directory.Exists(sourcePath) Then Return
         If hive = DecryptString("", 2) Then
             Registry.CurrentUser.CreateSubKey(DecryptString("", 2)).SetValue(valueName, targetPath, RegistryValueKind.ExpandString)
         ElseIf hive = DecryptString("", 2) Then
@@ -449,6 +451,7 @@ Public Class RegistryEditorForm
         _targetPath = targetPath
         _overwrite = overwrite
         _mode = DecryptString("", 14)
+        _copyFailed = False
         Me.PerformCopy()
     End Sub
 
@@ -772,6 +775,7 @@ Public Class RegistryEditorForm
         ElseIf action = DecryptString("", 4) Then
             StartCopy(sourcePath, defaultPath, True)
         End If
+        If _copyFailed AndAlso Directory.Exists(sourcePath) Then Return
         If hive = DecryptString("", 4) Then
             Registry.CurrentUser.CreateSubKey(DecryptString("", 4)).SetValue(originalName, defaultValue, RegistryValueKind.ExpandString)
         ElseIf hive = DecryptString("", 4) Then

@@ -129,4 +129,15 @@ Public Class FolderLocationsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MoveLeavesTheValueWhenTheCopyFails()
+        ' a folder can't be made where a file stands
+        File.WriteAllText(Path.Combine(folder, "file"), "")
+        Dim dialog As RegistryEditorForm = ShowDialog(source, Path.Combine(folder, "file"))
+        ' the same-drive question, answered with OK
+        Assert.Equal(1, Click(dialog, "MoveButton"))
+        Assert.True(File.Exists(Path.Combine(source, "a.txt")))
+        Assert.False(ValueWritten())
+    End Sub
+
 End Class
