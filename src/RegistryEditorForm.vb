@@ -770,6 +770,7 @@ Public Class RegistryEditorForm
             defaultValue = DecryptString("", 4)
             defaultPath = Directory.GetParent(Environment.SystemDirectory).ToString() & DecryptString("", 4)
         End If
+        If defaultPath = "" Then Return
         If action = DecryptString("", 4) Then
             Me.StartDelete(sourcePath, defaultPath, True)
         ElseIf action = DecryptString("", 4) Then
