@@ -158,6 +158,9 @@ Public Class RegistryHiveBackup
         File.Delete(Me._backupFile)
         If RegSaveKey(tempHandle, Me._backupFile, 0) = 0 Then
             Me.isPopulated = True
+        Else
+            Me._partialSize = 0
+            Return
         End If
         Me._partialSize = New FileInfo(Me._backupFile).Length
         If Me._partialSize < 1024L Then
