@@ -60,8 +60,9 @@ Public Class FolderListForm
         Try
             If _fileList.SelectedItems.Count = 0 Then Exit Sub
             RegistryEditorForm.ListOwner = Me
-            Dim osFolderForm As New RegistryEditorForm
-            osFolderForm.ShowDialog()
+            Using osFolderForm As New RegistryEditorForm
+                osFolderForm.ShowDialog()
+            End Using
         Catch ex As Exception
             ErrorLogger.ReportException(ex)
         End Try
