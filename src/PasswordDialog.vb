@@ -19,7 +19,9 @@ Partial Public Class PasswordDialog
   End Sub
 
   Public Shared Function ShowPasswordDialog() As DialogResult
-    Return (New PasswordDialog).ShowDialog()
+    Using dialog As New PasswordDialog
+      Return dialog.ShowDialog()
+    End Using
   End Function
 
   Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
