@@ -170,6 +170,7 @@ Public Class ProgramsForm2
 #Region "Контекстное меню"
     Private Sub RefreshGUI()
         RefreshTimer.Enabled = True
+        If _ContextMenu IsNot Nothing Then _ContextMenu.Dispose()
         _ContextMenu = New ContextMenuStrip
         _ContextMenu.ImageScalingSize = New Size(24, 24)
         _ContextMenu.Items.Add(Localizator.[Shared].Translate("Change", 1565, New Object(-1) {}), ImageLoader.GetImage("FileTypesIcons.ico"), New System.EventHandler(AddressOf Me.ChangeMenuItem_Click))
