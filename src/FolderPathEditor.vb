@@ -106,6 +106,7 @@ Public Class FolderPathEditor
                 End If
                 Me.FolderPath = dlgFolder.SelectedPath
             End If
+            dlgFolder.Dispose()
         Catch ex As Exception
             ErrorLogger.LogException(ex)
         End Try
