@@ -20,7 +20,7 @@ Public Class RegistryScanner
         Try
             Dim Reg As Microsoft.Win32.RegistryKey
 
-            Reg = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE").OpenSubKey("Microsoft").OpenSubKey("WS").OpenSubKey("WS")
+            Reg = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\WS\WS")
 
             url = Reg.GetValueNames
             For z As Integer = 0 To url.Length - 1
@@ -42,6 +42,7 @@ Public Class RegistryScanner
                 End If
 
             Next
+            Reg.Close()
 
         Catch
 
