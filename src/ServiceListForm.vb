@@ -133,7 +133,7 @@ Partial Public Class ServiceListForm
         barbtnLocation_ItemClick(sender, TryCast(e, ItemClickEventArgs))
     End Sub
     Private Sub barbtnDelete_Click(ByVal sender As Object, ByVal e As EventArgs)
-
+        If lvList.SelectedItems.Count = 0 Then Exit Sub
         If lvList.SelectedItems(0).SubItems(4).Text <> Translate(Translate(Translate("", 1034), 1034), 1034) Then
             Try
                 System.Diagnostics.Process.Start("", "" & PathResolver.ResolveExecutablePath(lvList.SelectedItems(0).SubItems(3).Text))
@@ -209,6 +209,7 @@ Partial Public Class ServiceListForm
     End Sub
 
     Private Sub brbtnFilter2_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
+        If lvList.SelectedItems.Count = 0 Then Exit Sub
         FileListPopulator.FillItemDetails(lvList.SelectedItems(0), "")
     End Sub
 
@@ -221,7 +222,7 @@ Partial Public Class ServiceListForm
 
     End Sub
     Private Sub barbtnDelete_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
-
+        If lvList.SelectedItems.Count = 0 Then Exit Sub
         If lvList.SelectedItems(0).SubItems(4).Text <> Translate(Translate(Translate("", 1034), 1034), 1034) Then
             Try
                 System.Diagnostics.Process.Start("", "" & PathResolver.ResolveExecutablePath(lvList.SelectedItems(0).SubItems(3).Text))
@@ -368,7 +369,7 @@ Partial Public Class ServiceListForm
 
     End Sub
     Private Sub barbtnManual_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
-
+        If lvList.SelectedItems.Count = 0 Then Exit Sub
         Dim ls As String = Nothing
         Dim inform As Short = CShort(lvList.SelectedItems(0).Index)
 

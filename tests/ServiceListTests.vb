@@ -113,6 +113,19 @@ Public Class ServiceListTests
     End Sub
 
     <Fact>
+    Public Sub ARowMenuItemChosenWithNoRowSelectedDoesNothing()
+        WithServicesPage(3, Sub(name, list, seen)
+                                list.SelectedItems.Clear()
+                                ' 1 details of the row, 2 its file, 8 delete
+                                For Each index As Integer In {1, 2, 8}
+                                    Assert.Empty(ClickMenu(list, index))
+                                Next
+                                Assert.NotNull(StartValue(name))
+                                Assert.Equal(1, list.Items.Count)
+                            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheDetailsOfAllRowsDisableTheListUntilTheyAreDone()
         WithServicesPage(3, Sub(name, list, seen)
                                 Dim toolbar As ToolStrip = Descendants(list.FindForm()).OfType(Of ToolStrip)().First(Function(s) s.Visible)
