@@ -178,7 +178,7 @@ Public Class MainForm
                         registryService.ru(Registry.ClassesRoot, CStr(tree.FocusedNode.GetValue("Path")))
 
                     Case "HKEY_CLASSES_ROOT\ProgTweaksNTA"
-                        registryService.ru(Registry.CurrentUser, CStr(tree.FocusedNode.GetValue("Path")))
+                        registryService.ru(Registry.ClassesRoot, CStr(tree.FocusedNode.GetValue("Path")))
                 End Select
             Else
                 registryService.f(CStr(tree.FocusedNode.GetValue("Path")))

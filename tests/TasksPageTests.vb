@@ -31,7 +31,7 @@ Public Class TasksPageTests
             entry.SetValue("", "Nightly backup")
             command.SetValue("", "backup.exe /all")
         End Using
-        Registry.CurrentUser.CreateSubKey("Software\Classes\ProgTweaksNTA\Configuration\Tweak").Close()
+        Registry.ClassesRoot.CreateSubKey("ProgTweaksNTA\Configuration\Tweak").Close()
         Try
             Using page As New MainForm()
                 Dim list As TreeList = Tree(page)
@@ -56,15 +56,15 @@ Public Class TasksPageTests
                 Assert.Null(Registry.ClassesRoot.OpenSubKey("NTA\Groups"))
                 Assert.Equal(1, list.Nodes.Count)
 
-                ' the second case deletes the current user's own class key, through the context menu
+                ' the second group's key is under the classes root too, deleted through the context menu
                 list.Items(0).Selected = True
                 ModalDialogs.CloseAll(Sub() list.ContextMenuStrip.Items(1).PerformClick(), DialogResult.Yes)
-                Assert.Null(Registry.CurrentUser.OpenSubKey("Software\Classes\ProgTweaksNTA"))
+                Assert.Null(Registry.ClassesRoot.OpenSubKey("ProgTweaksNTA"))
                 Assert.Equal(0, list.Nodes.Count)
             End Using
         Finally
             Registry.ClassesRoot.DeleteSubKeyTree("NTA", False)
-            Registry.CurrentUser.DeleteSubKeyTree("Software\Classes\ProgTweaksNTA", False)
+            Registry.ClassesRoot.DeleteSubKeyTree("ProgTweaksNTA", False)
         End Try
     End Sub
 
