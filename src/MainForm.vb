@@ -181,7 +181,7 @@ Public Class MainForm
                         registryService.ru(Registry.ClassesRoot, CStr(tree.FocusedNode.GetValue("Path")))
                 End Select
             Else
-                registryService.f(CStr(tree.FocusedNode.GetValue("Path")))
+                registryService.f(CStr(tree.FocusedNode.GetValue("Exec")))
             End If
 
             tree.Nodes.Remove(tree.FocusedNode)

@@ -169,6 +169,13 @@ Public Class TasksPageTests
                 Assert.Equal({"load", "tool.exe -q"}, {list.Nodes(0).Nodes(0).GetValue("Name"), list.Nodes(0).Nodes(0).GetValue("Exec")})
                 Assert.Equal({"monitor", "mon.exe"}, {list.Nodes(1).Nodes(0).GetValue("Name"), list.Nodes(1).Nodes(0).GetValue("Exec")})
                 Assert.Equal({"TasksTest.ini", "such.mof"}, list.Nodes(2).Nodes.Cast(Of Nodes.TreeListNode)().Select(Function(n) n.GetValue("Name")).ToArray())
+
+                ' a file entry (no location of its own) is deleted through the context menu: its file goes
+                Assert.NotEqual(IntPtr.Zero, list.Handle)
+                list.Items(5).Selected = True
+                ModalDialogs.CloseAll(Sub() list.ContextMenuStrip.Items(1).PerformClick(), DialogResult.Yes)
+                Assert.False(IO.File.Exists(ini))
+                Assert.Equal(1, list.Nodes(2).Nodes.Count)
             End Using
         Finally
             IO.File.Delete(ini)
