@@ -168,7 +168,7 @@ Public Class ListViewSorter
     Select Case Me.DataType
       Case ListViewSorter.ColumnDataType.Text
         If Me.AscendingEnabled Then
-          Throw New Exception(DecryptString("", 6))
+          Return -Me.DirectionSign * Me.CompareStrings(value, value2, Me.Culture, Me.CompareKind)
         End If
         Return -Me.DirectionSign * String.Compare(value, value2, Me.CompareKind = CompareMethod.Text, Me.Culture)
       Case ListViewSorter.ColumnDataType.Number

@@ -141,6 +141,17 @@ Public Class ServiceListTests
     End Sub
 
     <Fact>
+    Public Sub ASorterLeftAtItsDefaultsSortsATextColumn()
+        Using list As New ListView()
+            list.Items.AddRange({New ListViewItem("b"), New ListViewItem("c"), New ListViewItem("a")})
+            list.ListViewItemSorter = New ListViewSorter() With {.SortColumn = 0}
+            Assert.NotEqual(IntPtr.Zero, list.Handle)
+            list.Sort()
+            Assert.Equal("cba", String.Concat(list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AColumnClickSortsTheListOneWayThenTheOther()
         WithServicesPage(3, Sub(name, list, seen)
                                 list.Items.Clear()
