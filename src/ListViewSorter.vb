@@ -99,7 +99,7 @@ Public Class ListViewSorter
 
   ' Compare the values.
   Protected Overridable Function CompareStrings(ByVal first As String, ByVal second As String, ByVal compareCulture As CultureInfo, ByVal method As CompareMethod) As ListViewSorter.CompareResult
-    Dim ignoreCase As Boolean = (CompareKind = CompareMethod.Text)
+    Dim ignoreCase As Boolean = (method = CompareMethod.Text)
 
     Dim length As Integer = Len(first)
     Dim index As Integer = 1
