@@ -107,7 +107,7 @@ Partial Public Class FileListPopulator
                     sItems(2) = _currentItem.Caption.ToString()
                     sItems(3) = _currentItem.Command.ToString()
                     If InStr(sItems(3).ToLower(), "regsvr32.exe") > 0 Then
-                        If InStr(sItems(3).ToLower(), "rundll32.exe") = 0 Then
+                        If InStr(sItems(3).ToLower(), "rundll32.exe") > 0 Then
                             sItems(3) = sItems(3).Replace("rundll32.exe ", "")
                         End If
                     End If
