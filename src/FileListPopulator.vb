@@ -82,12 +82,14 @@ Partial Public Class FileListPopulator
                 Dim i As ListViewItem = list.Items.Add(service.DisplayName, 0)
                 i.SubItems.Add(GetStatusText(service.Status))
                 Dim startValue As String = CStr(Registry.GetValue("" & service.ServiceName, "", [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Defragmentor", 1237), 1237), 1237), 1237), 1237), 1237)))
-                If Math.Abs(CDbl(startValue) - 2) < 0.01 Then
+                If Math.Abs(Val(startValue) - 2) < 0.01 Then
                     i.SubItems.Add([Shared].Translate("Defragmentor", 1777))
-                ElseIf Math.Abs(CDbl(startValue) - 4) < 0.01 Then
+                ElseIf Math.Abs(Val(startValue) - 4) < 0.01 Then
                     i.SubItems.Add([Shared].Translate("Defragmentor", 1779))
-                ElseIf Math.Abs(CDbl(startValue) - 3) < 0.01 Then
+                ElseIf Math.Abs(Val(startValue) - 3) < 0.01 Then
                     i.SubItems.Add([Shared].Translate("Defragmentor", 1778))
+                Else
+                    i.SubItems.Add("")
                 End If
                 Dim mys As String = CStr(Registry.GetValue("" & service.ServiceName, "", [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Defragmentor", 1237), 1237), 1237), 1237), 1237), 1237)))
                 i.SubItems.Add(mys)
