@@ -101,6 +101,9 @@ Partial Public Class FileListPopulator
         Catch ex As Exception
             MessageBox.Show([Shared].Translate("Defragmentor", 1791))
         End Try
+        For Each service As ServiceController In services
+            service.Dispose()
+        Next
         list.EndUpdate()
     End Sub
 

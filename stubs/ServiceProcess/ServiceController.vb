@@ -75,6 +75,10 @@ Namespace System.ServiceProcess
             Return CInt(Registry.GetValue("HKEY_LOCAL_MACHINE\" & ServicesKey & "\" & ServiceName, "Start", AutomaticStart + 1))
         End Function
 
+        ' Windows releases the controller's service manager handle here; this stand-in holds none
+        Public Sub Dispose()
+        End Sub
+
     End Class
 
 End Namespace
