@@ -142,6 +142,7 @@ Public Class MainForm
 
             tree.EndUpdate()
         Catch ex As Exception
+            tree.EndUpdate()
             ErrorLogger.ReportException(ex)
         End Try
     End Sub
