@@ -99,7 +99,7 @@ Public Class ListViewSorter
 
   ' Compare the values.
   Protected Overridable Function CompareStrings(ByVal first As String, ByVal second As String, ByVal compareCulture As CultureInfo, ByVal method As CompareMethod) As ListViewSorter.CompareResult
-    Dim ignoreCase As Boolean = (CompareKind = CompareMethod.Text)
+    Dim ignoreCase As Boolean = (method = CompareMethod.Text)
 
     Dim length As Integer = Len(first)
     Dim index As Integer = 1
@@ -168,12 +168,11 @@ Public Class ListViewSorter
     Select Case Me.DataType
       Case ListViewSorter.ColumnDataType.Text
         If Me.AscendingEnabled Then
-          Throw New Exception(DecryptString("", 6))
+          Return -Me.DirectionSign * Me.CompareStrings(value, value2, Me.Culture, Me.CompareKind)
         End If
         Return -Me.DirectionSign * String.Compare(value, value2, Me.CompareKind = CompareMethod.Text, Me.Culture)
       Case ListViewSorter.ColumnDataType.Number
         Try
-          Dim check As Double = CDbl(value)
           num = Double.Parse(value, Me.Culture.NumberFormat)
         Catch ex As Exception
           Return 0

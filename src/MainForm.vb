@@ -142,6 +142,7 @@ Public Class MainForm
 
             tree.EndUpdate()
         Catch ex As Exception
+            tree.EndUpdate()
             ErrorLogger.ReportException(ex)
         End Try
     End Sub
@@ -178,10 +179,10 @@ Public Class MainForm
                         registryService.ru(Registry.ClassesRoot, CStr(tree.FocusedNode.GetValue("Path")))
 
                     Case "HKEY_CLASSES_ROOT\ProgTweaksNTA"
-                        registryService.ru(Registry.CurrentUser, CStr(tree.FocusedNode.GetValue("Path")))
+                        registryService.ru(Registry.ClassesRoot, CStr(tree.FocusedNode.GetValue("Path")))
                 End Select
             Else
-                registryService.f(CStr(tree.FocusedNode.GetValue("Path")))
+                registryService.f(CStr(tree.FocusedNode.GetValue("Exec")))
             End If
 
             tree.Nodes.Remove(tree.FocusedNode)
