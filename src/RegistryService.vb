@@ -116,13 +116,11 @@ Public Class RegistryService
 
 #Region "Deleting"
     ''' <summary>
-    ''' Deletes the key at this location (a full key name) with its subkeys from root; under the current user,
-    ''' a class key is the user's own registration of it
+    ''' Deletes the key at this location (a full key name) with its subkeys from root
     ''' </summary>
     Public Sub ru(ByVal root As RegistryKey, ByVal location As String)
         Dim subPath As String = Nothing
-        Dim hive As RegistryKey = SplitHive(location, subPath)
-        If root Is Registry.CurrentUser AndAlso hive Is Registry.ClassesRoot Then subPath = UserClasses & subPath
+        SplitHive(location, subPath)
         root.DeleteSubKeyTree(subPath, False)
     End Sub
 
