@@ -61,8 +61,8 @@ Public Class DiskCleaningTests
         Next
     End Sub
 
-    Private Function IsRunning(Optional ByVal other As DiskCleaningPage = Nothing) As Boolean
-        Return CBool(GetType(CheckableListBase(Of FileEntry)).GetField("IsRunning", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(If(other, page)))
+    Private Function IsRunning() As Boolean
+        Return CBool(GetType(CheckableListBase(Of FileEntry)).GetField("IsRunning", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(page))
     End Function
 
     Private Sub StartAndWait()
@@ -153,17 +153,22 @@ Public Class DiskCleaningTests
             form.Controls.Add(pooled)
             form.Show()
             Dim pageThread As Threading.Thread = Threading.Thread.CurrentThread
-            Dim elsewhere As Integer
-            For Each toggle As ToggleEdit In pooled.Controls.OfType(Of EntryListView)().First(Function(v) Not v.CheckBoxes).Controls.OfType(Of ToggleEdit)()
+            Dim elsewhere, changes As Integer
+            Dim toggles As List(Of ToggleEdit) = pooled.Controls.OfType(Of EntryListView)().First(Function(v) Not v.CheckBoxes).Controls.OfType(Of ToggleEdit)().ToList()
+            For Each toggle As ToggleEdit In toggles
                 toggle.Checked = True
-                AddHandler toggle.EnabledChanged, Sub() If Threading.Thread.CurrentThread IsNot pageThread Then elsewhere += 1
+                AddHandler toggle.EnabledChanged, Sub()
+                                                      changes += 1
+                                                      If Threading.Thread.CurrentThread IsNot pageThread Then elsewhere += 1
+                                                  End Sub
             Next
             pooled.RunButton.PerformClick()
+            ' the run switches each toggle off and on again
             Dim until As DateTime = DateTime.Now.AddSeconds(60)
-            Do While IsRunning(pooled) AndAlso DateTime.Now < until
+            Do While changes < 2 * toggles.Count AndAlso DateTime.Now < until
                 Application.DoEvents()
             Loop
-            ' the pool thread's last steps after the run wait for this thread too
+            ' the pool thread's last step, the clear button, waits for this thread too
             until = DateTime.Now.AddMilliseconds(500)
             Do While DateTime.Now < until
                 Application.DoEvents()
