@@ -173,6 +173,7 @@ Public Class ListViewSorter
         Return -Me.DirectionSign * String.Compare(value, value2, Me.CompareKind = CompareMethod.Text, Me.Culture)
       Case ListViewSorter.ColumnDataType.Number
         Try
+          Dim check As Double = CDbl(value)
           num = Double.Parse(value, Me.Culture.NumberFormat)
         Catch ex As Exception
           Return 0
