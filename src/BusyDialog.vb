@@ -17,7 +17,7 @@ Partial Public Class BusyDialog
         Me.InitializeComponent()
 
         Me.GroupControl1.LookAndFeel.SkinName = AppTheme.CurrentSkinName
-        Me.GroupControl1.BackColor = AppTheme.af
+        Me.GroupControl1.BackColor = AppTheme.WindowBackColor
         Me.ApplyLocalization()
     End Sub
 

@@ -50,14 +50,14 @@ Public Class ColorMapper
     ''' </summary>
     Public Shared Function ToColor(ByVal target As Category) As System.Drawing.Color
         Select Case target
-            Case Category.First : Return AppTheme.af
+            Case Category.First : Return AppTheme.WindowBackColor
             Case Category.Second : Return Drawing.Color.Green
             Case Category.Third : Return Drawing.Color.Blue
             Case Category.Fourth : Return Drawing.Color.Gray
             Case Category.Fifth : Return Drawing.Color.Red
             Case Category.Sixth : Return Drawing.Color.YellowGreen
             Case Category.Seventh : Return Drawing.Color.Yellow
-            Case Category.Eighth : Return AppTheme.af
+            Case Category.Eighth : Return AppTheme.WindowBackColor
 
             Case Else : Throw New Exception(Localizator.[Shared].Translate("unkn optimization status: ", 1261))
         End Select

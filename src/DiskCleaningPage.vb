@@ -74,11 +74,11 @@ Partial Public Class DiskCleaningPage
 	Private Sub ApplyTheme()
 		Me.clearButton.Appearance.Options.UseForeColor = True
 		Me.clearButton.LookAndFeel.UseDefaultLookAndFeel = False
-		Me.clearButton.Appearance.ForeColor = AppTheme.aj
+		Me.clearButton.Appearance.ForeColor = AppTheme.WindowTextColor
 
 		Me.startButton.Appearance.Options.UseForeColor = True
 		Me.startButton.LookAndFeel.UseDefaultLookAndFeel = False
-		Me.startButton.Appearance.ForeColor = AppTheme.aj
+		Me.startButton.Appearance.ForeColor = AppTheme.WindowTextColor
 	End Sub
 
 #End Region
@@ -123,8 +123,8 @@ Partial Public Class DiskCleaningPage
 	End Sub
 
 	Private Sub FillSourceList()
-		Me.sourceListView.BackColor = AppTheme.af
-		Me.sourceListView.ForeColor = AppTheme.aj
+		Me.sourceListView.BackColor = AppTheme.WindowBackColor
+		Me.sourceListView.ForeColor = AppTheme.WindowTextColor
 
 		Me.sourceListView.Items.Clear()
 		Dim rows(Me.sources.Length - 1) As ListViewItem

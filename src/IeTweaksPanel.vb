@@ -4,8 +4,8 @@ Public Class IeTweaksPanel
 
 		InitializeComponent()
 
-    Me.AutoCheckSiteString.BackColor = AppTheme.af
-    Me.PhishingFilter.BackColor = AppTheme.af
+    Me.AutoCheckSiteString.BackColor = AppTheme.WindowBackColor
+    Me.PhishingFilter.BackColor = AppTheme.WindowBackColor
     AddHandler PhishingFilter.CheckedChanged, AddressOf OnCheckedChagned
 
     Me.AutoCheckSiteString.Tweaker = New InternetExplorerTweaks.AutomateSiteCheck

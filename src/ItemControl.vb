@@ -20,7 +20,7 @@ Public Class ItemControl
         Me.d = item
         Me.Size = New Size(400, 60)
         Me.BorderStyle = BorderStyle.FixedSingle
-        Me.BackColor = AppTheme.an
+        Me.BackColor = AppTheme.SecondaryBackColor
         Me.iconBox.Image = If(item.Kind = NotificationKind.Warning, SystemIcons.Warning, SystemIcons.Information).ToBitmap()
         Me.titleLabel.Font = New Font(Me.Font, FontStyle.Bold)
         Me.titleLabel.Text = item.Title

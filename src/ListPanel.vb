@@ -59,8 +59,8 @@ Partial Public Class ListPanel
     Public Sub New()
         InitializeComponent()
 
-        TitleLabel.BackColor = AppTheme.ag
-        TitleLabel.ForeColor = AppTheme.ah
+        TitleLabel.BackColor = AppTheme.SectionTitleBackColor
+        TitleLabel.ForeColor = AppTheme.SectionTitleTextColor
 
         AddHandler Me.Paint, AddressOf FillComponents
 

@@ -17,10 +17,10 @@ Public Class SlidingLabelPanel
 
     Protected HeaderHeight As Integer = 18
 
-    Private UTME As Color = AppTheme.am
-    Private UTDE As Color = AppTheme.an
-    Private UTME_Font As Color = AppTheme.ao
-    Private UTDE_Font As Color = AppTheme.ap
+    Private UTME As Color = AppTheme.TitleBackColor
+    Private UTDE As Color = AppTheme.SecondaryBackColor
+    Private UTME_Font As Color = AppTheme.TitleTextColor
+    Private UTDE_Font As Color = AppTheme.TitleHoverTextColor
 
     Protected RefreshThreshold As Integer = 5
     Protected LabelPadding As Integer = 16
@@ -44,9 +44,9 @@ Public Class SlidingLabelPanel
     Public Sub New()
         InitializeComponent()
 
-        BackgroundColor = AppTheme.am
-        DefaultTextColor = AppTheme.ao
-        BackColor = AppTheme.af
+        BackgroundColor = AppTheme.TitleBackColor
+        DefaultTextColor = AppTheme.TitleTextColor
+        BackColor = AppTheme.WindowBackColor
         DoubleBuffered = True
         Locked = True
 

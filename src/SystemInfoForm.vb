@@ -6,12 +6,12 @@ Partial Public Class SystemInfoForm
         InitializeComponent()
         InitConfiguration()
 
-        Dim groupBackColor As Color = AppTheme.af
+        Dim groupBackColor As Color = AppTheme.WindowBackColor
         ComputerGroup.Appearance.BackColor = groupBackColor
         DisplayGroup.Appearance.BackColor = groupBackColor
         PortsGroup.Appearance.BackColor = groupBackColor
 
-        Dim groupForeColor As Color = AppTheme.aj
+        Dim groupForeColor As Color = AppTheme.WindowTextColor
         ComputerGroup.Appearance.ForeColor = groupForeColor
         DisplayGroup.Appearance.ForeColor = groupForeColor
         PortsGroup.Appearance.ForeColor = groupForeColor
