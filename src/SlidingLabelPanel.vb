@@ -17,10 +17,10 @@ Public Class SlidingLabelPanel
 
     Protected HeaderHeight As Integer = 18
 
-    Private UTME As Color = AppTheme.TitleBackColor
-    Private UTDE As Color = AppTheme.SecondaryBackColor
-    Private UTME_Font As Color = AppTheme.TitleTextColor
-    Private UTDE_Font As Color = AppTheme.TitleHoverTextColor
+    Private m_backgroundColor As Color = AppTheme.TitleBackColor
+    Private m_secondaryColor As Color = AppTheme.SecondaryBackColor
+    Private m_defaultTextColor As Color = AppTheme.TitleTextColor
+    Private m_hoverTextColor As Color = AppTheme.TitleHoverTextColor
 
     Protected RefreshThreshold As Integer = 5
     Protected LabelPadding As Integer = 16
@@ -145,39 +145,39 @@ Public Class SlidingLabelPanel
 
     Public Property SecondaryColor() As System.Drawing.Color
         Get
-            Return UTDE
+            Return m_secondaryColor
         End Get
         Set(ByVal value As System.Drawing.Color)
-            UTDE = value
+            m_secondaryColor = value
         End Set
     End Property
 
     Public Property BackgroundColor() As System.Drawing.Color
         Get
-            Return UTME
+            Return m_backgroundColor
         End Get
         Set(ByVal value As System.Drawing.Color)
-            UTME = value
+            m_backgroundColor = value
             TitleLabel.BackColor = value
         End Set
     End Property
 
     Public Property HoverTextColor() As System.Drawing.Color
         Get
-            Return UTDE_Font
+            Return m_hoverTextColor
         End Get
         Set(ByVal value As System.Drawing.Color)
-            UTDE_Font = value
+            m_hoverTextColor = value
             TitleLabel.ForeColor = value
         End Set
     End Property
 
     Public Property DefaultTextColor() As System.Drawing.Color
         Get
-            Return UTME_Font
+            Return m_defaultTextColor
         End Get
         Set(ByVal value As System.Drawing.Color)
-            UTME_Font = value
+            m_defaultTextColor = value
             TitleLabel.ForeColor = value
         End Set
     End Property
