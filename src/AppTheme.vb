@@ -33,16 +33,11 @@ Public NotInheritable Class AppTheme
     Public Shared ReadOnly DegColorForeground As Color = Color.Lime
     Public Shared ReadOnly ActivePipeColor1 As Color = Color.FromArgb(70, 130, 200)
 
-    ''' <summary>Colour of a progress bar</summary>
-    Public Shared Function c() As Color
-        Return ActivePipeColor1
-    End Function
-
     Public Shared ReadOnly IsVistaOrLater As Boolean = Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso Environment.OSVersion.Version.Major >= 6
     ''' <summary>Windows 7 or later</summary>
-    Public Shared ReadOnly v As Boolean = IsVistaOrLater AndAlso Environment.OSVersion.Version >= New Version(6, 1)
+    Public Shared ReadOnly IsWin7OrLater As Boolean = IsVistaOrLater AndAlso Environment.OSVersion.Version >= New Version(6, 1)
     ''' <summary>Windows before 7</summary>
-    Public Shared ReadOnly w As Boolean = Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso Not v
+    Public Shared ReadOnly IsBeforeWin7 As Boolean = Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso Not IsWin7OrLater
     Public Shared ReadOnly u As Boolean
     Public Shared ReadOnly x As Boolean
     Public Shared ReadOnly IsCompact As Boolean

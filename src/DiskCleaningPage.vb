@@ -105,7 +105,7 @@ Partial Public Class DiskCleaningPage
 				Continue For
 			End If
 
-			Dim sourceItem As CleanupItem(Of FileEntry) = New CleanupItem(Of FileEntry)(panel.OptionToggle, panel.SecondaryButton, panel.DetailLabel, New ItemListSource(panel.Model.d()), panel.PrimaryButton, AppTheme.c())
+			Dim sourceItem As CleanupItem(Of FileEntry) = New CleanupItem(Of FileEntry)(panel.OptionToggle, panel.SecondaryButton, panel.DetailLabel, New ItemListSource(panel.Model.d()), panel.PrimaryButton, AppTheme.ActivePipeColor1)
 
 			sourceItem.i = panel
 

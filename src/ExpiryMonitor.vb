@@ -115,7 +115,7 @@ Public Module ExpiryMonitor
     Private Sub CheckVista()
         Dim tmp1 As Boolean, result As Boolean
 
-        If (AppTheme.w) Then
+        If (AppTheme.IsBeforeWin7) Then
 
             tmp1 = SystemState.d() OrElse SystemState.c()
             Interfaces.VistaOnlyAttribute.IsOnVista = SystemState.e()
@@ -133,7 +133,7 @@ Public Module ExpiryMonitor
             AppLog.a(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), 1009), 1009), String.Format(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1857), 1857), SystemState.a(), Module1.DecryptString("", 18))))
             SettingsStore.SetValue(Module1.DecryptString("", 18), True)
 
-        ElseIf (AppTheme.v) Then
+        ElseIf (AppTheme.IsWin7OrLater) Then
 
             result = SystemState.e() OrElse SystemState.b()
             Interfaces.VistaOnlyAttribute.IsOnVista = result

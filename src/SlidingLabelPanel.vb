@@ -54,7 +54,7 @@ Public Class SlidingLabelPanel
         AddHandler TitleLabel.MouseLeave, AddressOf TitleLabel_MouseLeave
         AddHandler Me.Load, AddressOf SlidingLabelPanel_Load
 
-        If AppTheme.v Then
+        If AppTheme.IsWin7OrLater Then
             If Attribute.IsDefined(Me.GetType(), GetType(Interfaces.NoWin7Support)) Then
                 Enabled = False
             End If
@@ -64,7 +64,7 @@ Public Class SlidingLabelPanel
     Private Sub SlidingLabelPanel_Load(ByVal sender As Object, ByVal e As EventArgs)
 
         If Not DesignMode Then
-            TitleLabel.Image = ImageLoader.GetImage(If(AppTheme.v, "expander_open.bmp", "o_.bmp"))
+            TitleLabel.Image = ImageLoader.GetImage(If(AppTheme.IsWin7OrLater, "expander_open.bmp", "o_.bmp"))
         End If
 
     End Sub
@@ -72,7 +72,7 @@ Public Class SlidingLabelPanel
     Private Sub TitleLabel_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
 
         If Not DesignMode Then
-            TitleLabel.Image = ImageLoader.GetImage(If(AppTheme.v, "expander_close.bmp", "c_.bmp"))
+            TitleLabel.Image = ImageLoader.GetImage(If(AppTheme.IsWin7OrLater, "expander_close.bmp", "c_.bmp"))
         End If
 
     End Sub
