@@ -21,7 +21,7 @@ Public Class AboutForm4
 
   Private Sub InfoLink_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
     Try
-      Process.Start(String.Format(DecryptString("", 18), DecryptString("", 18), DecryptString("", 18), AppTheme.ar, AppTheme.[as], DecryptString("", 18), DecryptString("", 18), Environment.OSVersion))
+      Process.Start(String.Format(DecryptString("", 18), DecryptString("", 18), DecryptString("", 18), AppTheme.ProductName, AppTheme.ProductVersion, DecryptString("", 18), DecryptString("", 18), Environment.OSVersion))
     Catch ex As Exception
       ErrorLogger.ReportException(ex)
     End Try

@@ -47,8 +47,6 @@ Public NotInheritable Class AppTheme
 
     Public Shared ReadOnly ProductName As String = Application.ProductName
     Public Shared ReadOnly ProductVersion As String = Application.ProductVersion
-    Public Shared ReadOnly ar As String = ProductName
-    Public Shared ReadOnly [as] As String = ProductVersion
     ' The product and its version, as the report of the licence state names them
     Public Shared ReadOnly al As String = ProductName
     Public Shared ReadOnly aq As String = ProductVersion
