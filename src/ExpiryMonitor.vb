@@ -117,12 +117,12 @@ Public Module ExpiryMonitor
 
         If (AppTheme.IsBeforeWin7) Then
 
-            tmp1 = SystemState.d() OrElse SystemState.c()
-            Interfaces.VistaOnlyAttribute.IsOnVista = SystemState.e()
+            tmp1 = SystemState.IsServer2003OrXP64() OrElse SystemState.IsXP()
+            Interfaces.VistaOnlyAttribute.IsOnVista = SystemState.IsVista()
 
             If (tmp1) Then Exit Sub
 
-            If (SystemState.e()) Then
+            If (SystemState.IsVista()) Then
                 If (SettingsStore.GetValue(Module1.DecryptString("", 18), False)) Then Exit Sub
                 AppLog.a(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), 1009), 1009), String.Format(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1858), Module1.DecryptString("", 18), Module1.DecryptString("", 18))))
                 SettingsStore.SetValue(Module1.DecryptString("", 18), True)
@@ -130,18 +130,18 @@ Public Module ExpiryMonitor
             End If
 
             If (SettingsStore.GetValue(Module1.DecryptString("", 18), False)) Then Exit Sub
-            AppLog.a(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), 1009), 1009), String.Format(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1857), 1857), SystemState.a(), Module1.DecryptString("", 18))))
+            AppLog.a(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), 1009), 1009), String.Format(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1857), 1857), SystemState.GetVersionName(), Module1.DecryptString("", 18))))
             SettingsStore.SetValue(Module1.DecryptString("", 18), True)
 
         ElseIf (AppTheme.IsWin7OrLater) Then
 
-            result = SystemState.e() OrElse SystemState.b()
+            result = SystemState.IsVista() OrElse SystemState.IsWin7OrLater()
             Interfaces.VistaOnlyAttribute.IsOnVista = result
 
             If (Not result) Then
 
                 If (SettingsStore.GetValue(Module1.DecryptString("", 18), False)) Then Exit Sub
-                AppLog.a(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), 1009), 1009), String.Format(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1857), 1857), SystemState.a(), Module1.DecryptString("", 18))))
+                AppLog.a(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), 1009), 1009), String.Format(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1857), 1857), SystemState.GetVersionName(), Module1.DecryptString("", 18))))
                 SettingsStore.SetValue(Module1.DecryptString("", 18), True)
 
             End If

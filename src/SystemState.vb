@@ -7,27 +7,27 @@ Public NotInheritable Class SystemState
     Private Shared ReadOnly Version As Version = Environment.OSVersion.Version
 
     ''' <summary>The name of the system</summary>
-    Public Shared Function a() As String
+    Public Shared Function GetVersionName() As String
         Return Environment.OSVersion.VersionString
     End Function
 
     ''' <summary>Windows 7 or later</summary>
-    Public Shared Function b() As Boolean
+    Public Shared Function IsWin7OrLater() As Boolean
         Return OnWindows AndAlso Version >= New Version(6, 1)
     End Function
 
     ''' <summary>Windows XP</summary>
-    Public Shared Function c() As Boolean
+    Public Shared Function IsXP() As Boolean
         Return OnWindows AndAlso Version.Major = 5 AndAlso Version.Minor = 1
     End Function
 
     ''' <summary>Windows Server 2003 or XP x64</summary>
-    Public Shared Function d() As Boolean
+    Public Shared Function IsServer2003OrXP64() As Boolean
         Return OnWindows AndAlso Version.Major = 5 AndAlso Version.Minor = 2
     End Function
 
     ''' <summary>Windows Vista</summary>
-    Public Shared Function e() As Boolean
+    Public Shared Function IsVista() As Boolean
         Return OnWindows AndAlso Version.Major = 6 AndAlso Version.Minor = 0
     End Function
 
