@@ -101,7 +101,7 @@ Partial Public Class BatchStatusPanel
         Dim i As Integer = 0
 
         While i < Me.completedItems.Count
-            If Me.completedItems(i).a = key Then
+            If Me.completedItems(i).Key = key Then
                 Me.completedItems.RemoveAt(i)
             Else
                 i += 1
@@ -111,7 +111,7 @@ Partial Public Class BatchStatusPanel
         i = 0
 
         While i < Me.failureItems.Count
-            If Me.failureItems(i).a = key Then
+            If Me.failureItems(i).Key = key Then
                 Me.failureItems.RemoveAt(i)
             Else
                 i += 1
@@ -177,7 +177,7 @@ Partial Public Class BatchStatusPanel
 
             While (Me.pendingItems.Count > 0)
                 Dim item As NotificationInfo = Me.pendingItems(0)
-                Me.RemoveMatching(item.a, False)
+                Me.RemoveMatching(item.Key, False)
                 If Not Me.ContainsCompleted(item) Then
                     Me.completedItems.Add(item)
                     Me.RefreshItems(True)
@@ -247,7 +247,7 @@ Partial Public Class BatchStatusPanel
                 found = False
 
                 For Each item As NotificationInfo In Me.completedItems
-                    If item Is itemControl.d Then
+                    If item Is itemControl.Notification Then
                         found = True
                         Exit For
                     End If
@@ -280,11 +280,11 @@ Partial Public Class BatchStatusPanel
     End Sub
 
     Private Sub ItemControl_Acknowledged(ByVal sender As Object, ByVal e As EventArgs)
-        Me.RemoveByKey(DirectCast(sender, ItemControl).d.a)
+        Me.RemoveByKey(DirectCast(sender, ItemControl).Notification.Key)
     End Sub
 
     Private Sub ItemControl_Closed(ByVal sender As Object, ByVal e As EventArgs)
-        Me.AddFailure(DirectCast(sender, ItemControl).d.a)
+        Me.AddFailure(DirectCast(sender, ItemControl).Notification.Key)
     End Sub
 
     Private Sub ArrangeItemControls()
@@ -310,7 +310,7 @@ Partial Public Class BatchStatusPanel
         For Each ctrl As Control In Me.Controls
             acontrol = TryCast(ctrl, ItemControl)
 
-            If Not (acontrol Is Nothing) AndAlso acontrol.d.a = item.a Then
+            If Not (acontrol Is Nothing) AndAlso acontrol.Notification.Key = item.Key Then
                 Return True
             End If
         Next
@@ -322,7 +322,7 @@ Partial Public Class BatchStatusPanel
         Dim found As Boolean
 
         For Each it As NotificationInfo In Me.completedItems
-            If it.a = item.a Then
+            If it.Key = item.Key Then
                 found = True
                 Exit For
             End If
@@ -342,7 +342,7 @@ Partial Public Class BatchStatusPanel
 
         pos = 0
         While pos < Me.completedItems.Count
-            If Me.completedItems(pos).i < DateTime.Now Then
+            If Me.completedItems(pos).ExpiryTime < DateTime.Now Then
                 Me.completedItems.RemoveAt(pos)
             Else
                 pos += 1
@@ -350,7 +350,7 @@ Partial Public Class BatchStatusPanel
         End While
 
         For Each item As NotificationInfo In Me.completedItems
-            If Me.failureKeys.Contains(item.a) AndAlso item.h Then
+            If Me.failureKeys.Contains(item.Key) AndAlso item.CanHide Then
                 Me.failureItems.Add(item)
             End If
         Next

@@ -8,7 +8,7 @@ Public Class ItemControl
     Public Event AlertClosed As EventHandler
     Public Event AlertAcknowledged As EventHandler
 
-    Public ReadOnly d As NotificationInfo
+    Public ReadOnly Notification As NotificationInfo
 
     Private ReadOnly iconBox As New PictureBox With {.Location = New Point(6, 6), .Size = New Size(32, 32), .SizeMode = PictureBoxSizeMode.CenterImage}
     Private ReadOnly titleLabel As New Label With {.Location = New Point(44, 4), .AutoSize = True}
@@ -17,7 +17,7 @@ Public Class ItemControl
     Private ReadOnly closeButton As New Button With {.Text = "x", .Size = New Size(22, 22), .Anchor = AnchorStyles.Top Or AnchorStyles.Right}
 
     Public Sub New(ByVal item As NotificationInfo)
-        Me.d = item
+        Me.Notification = item
         Me.Size = New Size(400, 60)
         Me.BorderStyle = BorderStyle.FixedSingle
         Me.BackColor = AppTheme.SecondaryBackColor
@@ -39,7 +39,7 @@ Public Class ItemControl
 
     Private Sub Act(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            If Me.d.Action IsNot Nothing Then Me.d.Action.Invoke()
+            If Me.Notification.Action IsNot Nothing Then Me.Notification.Action.Invoke()
         Catch ex As Exception
             ErrorLogger.ReportException(ex)
         End Try

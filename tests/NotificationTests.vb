@@ -7,15 +7,15 @@ Public Class NotificationTests
 
     ' The cards of the notices that a test posts (the start's own check posts notices whose hidden key is "")
     Private Shared Function Cards(ByVal panel As BatchStatusPanel) As List(Of ItemControl)
-        Return panel.Controls.OfType(Of ItemControl)().Where(Function(c) c.d.a <> "").ToList()
+        Return panel.Controls.OfType(Of ItemControl)().Where(Function(c) c.Notification.Key <> "").ToList()
     End Function
 
     Private Shared Function Keys(ByVal panel As BatchStatusPanel) As String()
-        Return Cards(panel).Select(Function(c) c.d.a).OrderBy(Function(k) k).ToArray()
+        Return Cards(panel).Select(Function(c) c.Notification.Key).OrderBy(Function(k) k).ToArray()
     End Function
 
     Private Shared Sub Dismiss(ByVal panel As BatchStatusPanel, ByVal key As String)
-        Cards(panel).Single(Function(c) c.d.a = key).Controls.OfType(Of Button)().Single().PerformClick()
+        Cards(panel).Single(Function(c) c.Notification.Key = key).Controls.OfType(Of Button)().Single().PerformClick()
     End Sub
 
     Private Shared Function ClearAll(ByVal panel As BatchStatusPanel) As SimpleButton
@@ -24,7 +24,7 @@ Public Class NotificationTests
 
     ' The cards of the start's own check: the keys of its reminders are hidden strings, which compute to ""
     Private Shared Function Reminders(ByVal panel As BatchStatusPanel) As List(Of ItemControl)
-        Return panel.Controls.OfType(Of ItemControl)().Where(Function(c) c.d.a = "").ToList()
+        Return panel.Controls.OfType(Of ItemControl)().Where(Function(c) c.Notification.Key = "").ToList()
     End Function
 
     ' Opens the main window and lets the check that it starts post its first notices
@@ -70,7 +70,7 @@ Public Class NotificationTests
                 window.Show()
                 Pump(Function() Reminders(window.Notices).Count > 0, 20000)
                 Dim card As ItemControl = Reminders(window.Notices).Single()
-                Assert.Equal(NotificationKind.Recommendation, card.d.Kind)
+                Assert.Equal(NotificationKind.Recommendation, card.Notification.Kind)
 
                 ' the last notice of a cycle is the unused-for-14-days one: its action sends the report behind the busy
                 ' dialog and checks again, which posts the cycle's notices anew (a click alone changes the list once)
@@ -146,7 +146,7 @@ Public Class NotificationTests
             AppLog.a(New NotificationInfo("test-size", NotificationKind.Recommendation, "120 MB", "", "", Sub() acted = "old"))
             AppLog.a(New NotificationInfo("test-size", NotificationKind.Recommendation, "150 MB", "", "", Sub() acted = "new"))
             Dim card As ItemControl = Cards(window.Notices).Single()
-            Assert.Equal("150 MB", card.d.Title)
+            Assert.Equal("150 MB", card.Notification.Title)
             Mouse.Click(card)
             Assert.Equal("new", acted)
             AppLog.a(New NotificationInfo("test-size", NotificationKind.Recommendation, "150 MB", ""))
