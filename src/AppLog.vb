@@ -6,13 +6,13 @@ Public Module AppLog
     Public Queue As IWorkQueue
 
     ''' <summary>Posts a notification</summary>
-    Public Sub a(ByVal item As NotificationInfo)
-        Post(Sub(target) target.a(item))
+    Public Sub Notify(ByVal item As NotificationInfo)
+        Post(Sub(target) target.Post(item))
     End Sub
 
     ''' <summary>Withdraws the notification with this key (the task that it reminds of has run)</summary>
-    Public Sub Write(ByVal key As String)
-        Post(Sub(target) target.a(key))
+    Public Sub Withdraw(ByVal key As String)
+        Post(Sub(target) target.Withdraw(key))
     End Sub
 
     ' The checks run on their own thread: a queue that is a control is changed on the control's thread

@@ -63,7 +63,7 @@ Partial Public Class BatchStatusPanel
         End If
     End Sub
 
-    Private Sub IWorkQueue_EnqueueItem(ByVal item As NotificationInfo) Implements IWorkQueue.a
+    Private Sub IWorkQueue_Post(ByVal item As NotificationInfo) Implements IWorkQueue.Post
         Me.EnqueueItem(item)
     End Sub
 
@@ -71,15 +71,15 @@ Partial Public Class BatchStatusPanel
         Me.RemoveMatching(key, True)
     End Sub
 
-    Private Sub IWorkQueue_RemoveByKey(ByVal key As String) Implements IWorkQueue.a
+    Private Sub IWorkQueue_Withdraw(ByVal key As String) Implements IWorkQueue.Withdraw
         Me.RemoveByKey(key)
     End Sub
 
-    Private Sub IWorkQueue_ClearCompleted() Implements IWorkQueue.a
+    Private Sub IWorkQueue_WithdrawAll() Implements IWorkQueue.WithdrawAll
         Me.ClearCompleted()
     End Sub
 
-    Private Sub IWorkQueue_AddFailure(ByVal key As String) Implements IWorkQueue.b
+    Private Sub IWorkQueue_Hide(ByVal key As String) Implements IWorkQueue.Hide
         Me.AddFailure(key)
     End Sub
 

@@ -208,7 +208,7 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
         If HasCheckedEntries() Then
             For Each key In Me.GetKeys()
                 SettingsStore.SetValue(Of DateTime)(key, DateTime.Now)
-                AppLog.Write(key)
+                AppLog.Withdraw(key)
             Next
 
             RunButton.Text = Localizator.[Shared].Translate(DecryptString("", 16), 1359, New Object() {})

@@ -169,7 +169,7 @@ Partial Public Class DiskCleaningPage
 	End Function
 
 	Protected Overrides Sub BeginRun()
-		AppLog.Write(Module1.DecryptString("", 18))
+		AppLog.Withdraw(Module1.DecryptString("", 18))
 		MyBase.BeginRun()
 	End Sub
 

@@ -3,11 +3,11 @@
 ''' </summary>
 Public Interface IWorkQueue
     ''' <summary>Posts a notification</summary>
-    Sub a(ByVal item As NotificationInfo)
+    Sub Post(ByVal item As NotificationInfo)
     ''' <summary>Withdraws the notifications with this key</summary>
-    Sub a(ByVal key As String)
+    Sub Withdraw(ByVal key As String)
     ''' <summary>Withdraws every notification shown</summary>
-    Sub a()
+    Sub WithdrawAll()
     ''' <summary>Hides the notifications with this key</summary>
-    Sub b(ByVal key As String)
+    Sub Hide(ByVal key As String)
 End Interface

@@ -69,7 +69,7 @@ Public Class RegistryDefragForm
 
     Private Sub UpdateControls()
         SettingsStore.SetValue(Of DateTime)("", DateTime.Now)
-        AppLog.Write("")
+        AppLog.Withdraw("")
         Me.btn_clean.Enabled = False
         Dim t As New Thread(AddressOf ProcessStartThread)
         t.Start()

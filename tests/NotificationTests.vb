@@ -128,7 +128,7 @@ Public Class NotificationTests
     Public Sub ANoticePostedThroughAppLogShowsAsACardInTheMainWindowAndAClickActsOnIt()
         Using window As MainWindow = NewWindow()
             Dim acted As Integer
-            AppLog.a(New NotificationInfo("test-notice", NotificationKind.Reminder, "Title", "Text", "Act", Sub() acted += 1))
+            AppLog.Notify(New NotificationInfo("test-notice", NotificationKind.Reminder, "Title", "Text", "Act", Sub() acted += 1))
             Dim card As ItemControl = Cards(window.Notices).Single()
             Assert.Same(window, card.FindForm())
             Assert.Equal("Title", card.Controls.OfType(Of Label)().First(Function(l) Not TypeOf l Is LinkLabel).Text)
@@ -143,14 +143,14 @@ Public Class NotificationTests
     Public Sub ANewerNoticeReplacesTheCardWithItsKeyAndWriteWithdrawsIt()
         Using window As MainWindow = NewWindow()
             Dim acted As String = Nothing
-            AppLog.a(New NotificationInfo("test-size", NotificationKind.Recommendation, "120 MB", "", "", Sub() acted = "old"))
-            AppLog.a(New NotificationInfo("test-size", NotificationKind.Recommendation, "150 MB", "", "", Sub() acted = "new"))
+            AppLog.Notify(New NotificationInfo("test-size", NotificationKind.Recommendation, "120 MB", "", "", Sub() acted = "old"))
+            AppLog.Notify(New NotificationInfo("test-size", NotificationKind.Recommendation, "150 MB", "", "", Sub() acted = "new"))
             Dim card As ItemControl = Cards(window.Notices).Single()
             Assert.Equal("150 MB", card.Notification.Title)
             Mouse.Click(card)
             Assert.Equal("new", acted)
-            AppLog.a(New NotificationInfo("test-size", NotificationKind.Recommendation, "150 MB", ""))
-            AppLog.Write("test-size")
+            AppLog.Notify(New NotificationInfo("test-size", NotificationKind.Recommendation, "150 MB", ""))
+            AppLog.Withdraw("test-size")
             Assert.Empty(Cards(window.Notices))
         End Using
     End Sub
@@ -207,13 +207,13 @@ Public Class NotificationTests
         Try
             ' no file yet: the load fails, is logged, and nothing is hidden
             Dim first As MainWindow = NewWindow()
-            AppLog.a(New NotificationInfo("test-hidden", NotificationKind.Reminder, "", ""))
+            AppLog.Notify(New NotificationInfo("test-hidden", NotificationKind.Reminder, "", ""))
             Dismiss(first.Notices, "test-hidden")
             first.Close()
             Assert.Equal({"test-hidden"}, File.ReadAllLines(MainWindow.NoticesFile))
 
             Using second As MainWindow = NewWindow()
-                AppLog.a(New NotificationInfo("test-hidden", NotificationKind.Reminder, "", ""))
+                AppLog.Notify(New NotificationInfo("test-hidden", NotificationKind.Reminder, "", ""))
                 Assert.Empty(Cards(second.Notices))
                 Assert.True(ClearAll(second.Notices).Enabled)
             End Using
