@@ -11,8 +11,8 @@ Public Interface IStatusNotifier
 End Interface
 
 Public Interface IToggleable
-    Function a() As Boolean
-    Sub a(ByVal value As Boolean)
+    Function IsActive() As Boolean
+    Sub SetActive(ByVal value As Boolean)
     Sub Apply()
 End Interface
 

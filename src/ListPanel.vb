@@ -267,11 +267,11 @@ Partial Public Class ListPanel
         End If
     End Sub
 
-    Private Function IToggleable_GetActive() As Boolean Implements IToggleable.a
+    Private Function IToggleable_GetActive() As Boolean Implements IToggleable.IsActive
         Return Active
     End Function
 
-    Private Sub IToggleable_SetActive(ByVal value As Boolean) Implements IToggleable.a
+    Private Sub IToggleable_SetActive(ByVal value As Boolean) Implements IToggleable.SetActive
         Active = value
     End Sub
 
@@ -286,9 +286,9 @@ Partial Public Class ListPanel
         For Each comp As SlidingLabelPanel In items
             Dim groupComponent As IToggleable = TryCast(comp, IToggleable)
             If groupComponent IsNot Nothing Then
-                If Not groupComponent.a() Then
+                If Not groupComponent.IsActive() Then
                     groupComponent.Apply()
-                    groupComponent.a(True)
+                    groupComponent.SetActive(True)
                 End If
             End If
         Next

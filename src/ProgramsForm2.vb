@@ -59,7 +59,7 @@ Public Class ProgramsForm2
         Return _GUI_Busy
     End Function
 
-    Private Function IsBusy() As Boolean Implements IToggleable.a
+    Private Function IsBusy() As Boolean Implements IToggleable.IsActive
         Return Me.GetBusyState()
     End Function
 
@@ -67,7 +67,7 @@ Public Class ProgramsForm2
         _GUI_Busy = Value
     End Sub
 
-    Private Sub SetBusy(ByVal Value As Boolean) Implements IToggleable.a
+    Private Sub SetBusy(ByVal Value As Boolean) Implements IToggleable.SetActive
         Me.SetBusyState(Value)
     End Sub
 

@@ -66,10 +66,10 @@ Partial Public Class ServiceListForm
             m_Actime = Value
         End Set
     End Property
-    Private Function GetActivTab() As Boolean Implements IToggleable.a
+    Private Function GetActivTab() As Boolean Implements IToggleable.IsActive
         Return ActivTab
     End Function
-    Private Sub SetActivTab(ByVal Value As Boolean) Implements IToggleable.a
+    Private Sub SetActivTab(ByVal Value As Boolean) Implements IToggleable.SetActive
         ActivTab = Value
     End Sub
     Public Sub UpdateLanguageState()

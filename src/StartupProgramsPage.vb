@@ -48,11 +48,11 @@ Public Class StartupProgramsPage
         End Try
     End Sub
 
-    Private Function IsActive() As Boolean Implements IToggleable.a
+    Private Function IsActive() As Boolean Implements IToggleable.IsActive
         Return _active
     End Function
 
-    Private Sub SetActive(ByVal value As Boolean) Implements IToggleable.a
+    Private Sub SetActive(ByVal value As Boolean) Implements IToggleable.SetActive
         _active = value
     End Sub
 
