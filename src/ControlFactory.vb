@@ -21,20 +21,20 @@ Public Module ControlFactory
 
     Public Function CreateIntervalSelecter(ByVal Selecter As Interfaces.IIntervalSelecter) As Control
         Dim Result As IntervalSelecterPanel = New IntervalSelecterPanel()
-        Result.b(Selecter)
+        Result.SetSelecter(Selecter)
         Return Result
     End Function
 
     Public Function CreateIntervalSelecterWithHeight(ByVal Selecter As Interfaces.IIntervalSelecter, ByVal Height As Integer) As Control
         Dim Result As IntervalSelecterPanel = New IntervalSelecterPanel()
-        Result.b(Selecter)
+        Result.SetSelecter(Selecter)
         Result.Height = Height
         Return Result
     End Function
 
     Public Function CreateIntervalSelecterWithSize(ByVal Selecter As Interfaces.IIntervalSelecter, ByVal Height As Integer, ByVal Width As Integer) As Control
         Dim Result As IntervalSelecterPanel = New IntervalSelecterPanel()
-        Result.b(Selecter)
+        Result.SetSelecter(Selecter)
         Result.Height = Height
         Result.Width = Width
         Return Result

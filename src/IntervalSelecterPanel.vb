@@ -6,7 +6,7 @@ Public Class IntervalSelecterPanel
 
     Private _selecter As Interfaces.IIntervalSelecter
 
-    Public Sub b(ByVal selecter As Interfaces.IIntervalSelecter)
+    Public Sub SetSelecter(ByVal selecter As Interfaces.IIntervalSelecter)
         _selecter = selecter
     End Sub
 
