@@ -15,10 +15,10 @@ Friend Class PluginInfo
   End Property
 
   Public Sub Refresh() Implements IDisplayItem.Refresh
-    CType(_state, StateHolder(Of ToggleFeature)).a(True)
+    _state.GetState(True)
   End Sub
 
   Public Sub ClearState()
-    CType(_state, StateHolder(Of ToggleFeature)).m()
+    _state.DropState()
   End Sub
 End Class

@@ -7,15 +7,15 @@ Public Class StateHolder(Of T As {Class, New})
     ''' <summary>
     ''' Returns the state held; with create True it first makes one when none is held
     ''' </summary>
-    Public Function a(ByVal create As Boolean) As T
+    Public Function GetState(ByVal create As Boolean) As T
         If _state Is Nothing AndAlso create Then _state = New T()
         Return _state
     End Function
 
     ''' <summary>
-    ''' Drops the state held, so that the next a(True) makes a new one
+    ''' Drops the state held, so that the next GetState(True) makes a new one
     ''' </summary>
-    Public Sub m()
+    Public Sub DropState()
         _state = Nothing
     End Sub
 End Class

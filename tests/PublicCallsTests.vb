@@ -159,14 +159,14 @@ Public Class PublicCallsTests
     Public Sub PluginInfoRefreshMakesItsFeatureStateOnceAndClearStateDropsIt()
         Dim info As New PluginInfo()
         Dim state As FeatureState = DirectCast(GetType(PluginInfo).GetField("_state", Flags).GetValue(info), FeatureState)
-        Assert.Null(state.a(False))
+        Assert.Null(state.GetState(False))
         info.Refresh()
-        Dim feature As ToggleFeature = state.a(False)
+        Dim feature As ToggleFeature = state.GetState(False)
         Assert.NotNull(feature)
         info.Refresh()
-        Assert.Same(feature, state.a(False))
+        Assert.Same(feature, state.GetState(False))
         info.ClearState()
-        Assert.Null(state.a(False))
+        Assert.Null(state.GetState(False))
     End Sub
 
     ' The flags' key and the special name are hidden strings: the code computes "", so the flags are values of HKCU itself
