@@ -1,6 +1,6 @@
 Friend Module ClipboardHelper
 
-    Public Sub a(ByVal text As String)
+    Public Sub CopyText(ByVal text As String)
         If String.IsNullOrEmpty(text) Then
             Clipboard.Clear()
         Else

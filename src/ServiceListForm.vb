@@ -237,7 +237,7 @@ Partial Public Class ServiceListForm
 
     Private Sub brbtnProperties_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
         Try
-            ClipboardHelper.a(PathResolver.ResolveExecutablePath(lvList.SelectedItems(0).SubItems(3).Text))
+            ClipboardHelper.CopyText(PathResolver.ResolveExecutablePath(lvList.SelectedItems(0).SubItems(3).Text))
         Catch ex As Exception
             ErrorLogger.ReportException(ex)
         End Try
@@ -392,7 +392,7 @@ Partial Public Class ServiceListForm
             If ls <> Translate("", 1752) Then
                 MessageBox.Show(ls & ".", Translate("", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
-                ListViewHelper.a(lvList)
+                ListViewHelper.RemoveSelectedItem(lvList)
             End If
         Catch e1 As Exception
         End Try
