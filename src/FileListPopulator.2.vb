@@ -132,7 +132,7 @@ Partial Public Class FileListPopulator
                     If sItems(4) = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate("No data", 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}) Then
                         lvItm.ForeColor = System.Drawing.Color.Maroon
                     End If
-                    Ico = IconExtractor.a(sItems(7), IconExtractor.IconSize.Small, "")
+                    Ico = IconExtractor.GetFileIcon(sItems(7), IconExtractor.IconSize.Small, "")
                     If Ico IsNot Nothing Then
                         If A_1.Images IsNot Nothing Then
                             A_1.Images.Add(Ico)

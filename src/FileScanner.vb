@@ -437,7 +437,7 @@ Public Class FileScanner
                     _icons.Add(Nothing)
                     item.ImageIndex = 0
                 Else
-                    entryIcon = IconExtractor.a(_entry(5), IconExtractor.IconSize.Small, "")
+                    entryIcon = IconExtractor.GetFileIcon(_entry(5), IconExtractor.IconSize.Small, "")
                     _icons.Add(entryIcon)
                 End If
 
@@ -489,7 +489,7 @@ Public Class FileScanner
                     If _entry(5) = "" Then
                         _icons.Add(Nothing)
                     Else
-                        entryIcon = IconExtractor.a(_entry(5), IconExtractor.IconSize.Small, "")
+                        entryIcon = IconExtractor.GetFileIcon(_entry(5), IconExtractor.IconSize.Small, "")
                         _icons.Add(entryIcon)
                     End If
 

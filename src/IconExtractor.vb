@@ -22,7 +22,7 @@ Friend Module IconExtractor
     End Function
 
     ' The icon the shell shows for a file (the last argument is always "" in the callers).
-    Public Function a(ByVal path As String, ByVal size As IconSize, ByVal A_2 As String) As Icon
+    Public Function GetFileIcon(ByVal path As String, ByVal size As IconSize, ByVal unused As String) As Icon
         Try
             If Not IO.File.Exists(path) Then
                 Return Nothing
@@ -53,7 +53,7 @@ Friend Module IconExtractor
         Catch ex As Exception
             ErrorLogger.LogException(ex)
         End Try
-        Return a(file, If(large, IconSize.Large, IconSize.Small), "")
+        Return GetFileIcon(file, If(large, IconSize.Large, IconSize.Small), "")
     End Function
 
     ' Splits "file,index" into {file, index}; the index is "0" when there is none.
@@ -66,7 +66,7 @@ Friend Module IconExtractor
     End Function
 
     ' The shell's icon picker: returns non-zero when the user chose an icon (file and index come back).
-    Public Function a(ByVal owner As IntPtr, ByVal file As StringBuilder, ByVal capacity As Integer, ByRef index As Integer) As Integer
+    Public Function PickIcon(ByVal owner As IntPtr, ByVal file As StringBuilder, ByVal capacity As Integer, ByRef index As Integer) As Integer
         Try
             Return PickIconDlg(owner, file, capacity, index)
         Catch ex As Exception

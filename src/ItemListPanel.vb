@@ -178,7 +178,7 @@ Public Class ItemListPanel
             End If
             pt = Convert.ToInt32(path)
             sbDisplayName = New StringBuilder(s1, 500)
-            success = IconExtractor.a(Me.Handle, sbDisplayName, sbDisplayName.Capacity, pt)
+            success = IconExtractor.PickIcon(Me.Handle, sbDisplayName, sbDisplayName.Capacity, pt)
             name = sbDisplayName.ToString()
             s1 = sbDisplayName.ToString()
             target = lv

@@ -187,7 +187,7 @@ Module ProcessUtilities
         For Each drvlist In entries
             Try
                 If drvlist(5) IsNot Nothing Then
-                    ico = IconExtractor.a(drvlist(5), IconExtractor.IconSize.Small, "")
+                    ico = IconExtractor.GetFileIcon(drvlist(5), IconExtractor.IconSize.Small, "")
                     If ico IsNot Nothing Then
                         images.Images.Add(ico)
                     End If
@@ -223,7 +223,7 @@ Module ProcessUtilities
 
     Public Sub LoadImageInto(ByVal picture As Windows.Forms.PictureBox, ByVal filePath As String)
         Try
-            picture.Image = IconExtractor.a(filePath, IconExtractor.IconSize.Large, "").ToBitmap
+            picture.Image = IconExtractor.GetFileIcon(filePath, IconExtractor.IconSize.Large, "").ToBitmap
         Catch
             picture.Image = Nothing
         End Try

@@ -89,7 +89,7 @@ Public Class ProgramsForm2
             Dim File As String = IconExtractor.ParseShortcutString(ApplicationFullPath)(0)
             Dim Index As Integer = CInt(IconExtractor.ParseShortcutString(ApplicationFullPath)(1))
             Dim Buf As New System.Text.StringBuilder(File, 500)
-            Dim Result As Integer = IconExtractor.a(Me.Handle, Buf, Buf.Capacity, Index)
+            Dim Result As Integer = IconExtractor.PickIcon(Me.Handle, Buf, Buf.Capacity, Index)
             File = Buf.ToString
             If Result <> 0 Then
                 Dim ShellInfoIcon As System.Drawing.Icon = IconExtractor.GetIconByResource(File, Index)

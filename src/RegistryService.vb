@@ -80,7 +80,7 @@ Public Class RegistryService
                         tree.AppendNode(NodeData(tree, name, "", item), group, imageIndex)
                         Continue For
                     End If
-                    Dim icon As Icon = IconExtractor.a(Environment.ExpandEnvironmentVariables(item), IconExtractor.IconSize.Small, "")
+                    Dim icon As Icon = IconExtractor.GetFileIcon(Environment.ExpandEnvironmentVariables(item), IconExtractor.IconSize.Small, "")
                     If icon IsNot Nothing AndAlso Not images.Images.ContainsKey(item) Then images.Images.Add(item, icon)
                     tree.AppendNode(NodeData(tree, Path.GetFileName(item), "", item), group, If(icon Is Nothing, imageIndex, images.Images.IndexOfKey(item)))
                 Next
