@@ -24,7 +24,7 @@ Public Class ErrorReporter
     End Property
 
     Public Sub Launch() Implements IProgramsLauncher.Launch
-        a()
+        Send()
     End Sub
 
 End Class

@@ -236,7 +236,7 @@ Public Module ExpiryMonitor
 
     Private Sub RunReport()
 
-        Call New ErrorReporter(String.Format(Module1.DecryptString("", 1), Module1.DecryptString("", 1), AppTheme.ProductName, AppTheme.ProductVersion)).a()
+        Call New ErrorReporter(String.Format(Module1.DecryptString("", 1), Module1.DecryptString("", 1), AppTheme.ProductName, AppTheme.ProductVersion)).Send()
 
         CheckAll()
 

@@ -8,7 +8,7 @@ Namespace Reporting
         End Sub
 
         ' Sends the report: there is no server here, so nothing is sent
-        Public Sub a()
+        Public Sub Send()
         End Sub
 
     End Class
