@@ -10,8 +10,8 @@ Public Module ExpiryMonitor
 #Region " Public methods "
 
     Public Sub StartBackgroundCheck()
-        Dim tmp1 As New Thread(AddressOf Task) With {.IsBackground = True, .Priority = ThreadPriority.Lowest}
-        tmp1.Start()
+        Dim checkThread As New Thread(AddressOf Task) With {.IsBackground = True, .Priority = ThreadPriority.Lowest}
+        checkThread.Start()
     End Sub
 
 #End Region
@@ -59,26 +59,26 @@ Public Module ExpiryMonitor
 
     Private Sub CheckXPRAM()
 
-        Dim tmp1 As String, result As Long
+        Dim folder As String, result As Long
 
         Try
 
             If (Not BooleanTweaker.a(Module1.DecryptString("", 15))) Then Exit Sub
 
-            tmp1 = DirectCast(Microsoft.Win32.Registry.GetValue(Module1.DecryptString("", 15), Module1.DecryptString("", 15), Module1.DecryptString("", 15)), String)
-            result = GetDirectorySize(New IO.DirectoryInfo(tmp1))
+            folder = DirectCast(Microsoft.Win32.Registry.GetValue(Module1.DecryptString("", 15), Module1.DecryptString("", 15), Module1.DecryptString("", 15)), String)
+            result = GetDirectorySize(New IO.DirectoryInfo(folder))
 
-            tmp1 = Environment.GetEnvironmentVariable(Module1.DecryptString("", 15)) + Module1.DecryptString("", 15)
-            result += GetDirectorySize(New IO.DirectoryInfo(tmp1))
+            folder = Environment.GetEnvironmentVariable(Module1.DecryptString("", 15)) + Module1.DecryptString("", 15)
+            result += GetDirectorySize(New IO.DirectoryInfo(folder))
 
-            tmp1 = DirectCast(Microsoft.Win32.Registry.GetValue(Module1.DecryptString("", 15), Module1.DecryptString("", 15), Module1.DecryptString("", 15)), String)
-            result += GetDirectorySize(New IO.DirectoryInfo(tmp1))
+            folder = DirectCast(Microsoft.Win32.Registry.GetValue(Module1.DecryptString("", 15), Module1.DecryptString("", 15), Module1.DecryptString("", 15)), String)
+            result += GetDirectorySize(New IO.DirectoryInfo(folder))
 
             result \= 1048576 'Compute result in MB
 
             If (result > 100) Then
 
-                AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 15), NotificationKind.Recommendation, String.Format(Localizator.[Shared].Translate(Module1.DecryptString("", 15), 1854), CObj(result)), Localizator.[Shared].Translate(Module1.DecryptString("", 15), 1855), Localizator.[Shared].Translate(Module1.DecryptString("", 15), 1856), AddressOf ShowDiskCleaning))
+                AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 15), NotificationKind.Recommendation, String.Format(Localizator.[Shared].Translate(Module1.DecryptString("", 15), 1854), result), Localizator.[Shared].Translate(Module1.DecryptString("", 15), 1855), Localizator.[Shared].Translate(Module1.DecryptString("", 15), 1856), AddressOf ShowDiskCleaning))
 
             Else
 
@@ -113,14 +113,14 @@ Public Module ExpiryMonitor
     End Function
 
     Private Sub CheckVista()
-        Dim tmp1 As Boolean, result As Boolean
+        Dim isXPOrServer2003 As Boolean, result As Boolean
 
         If (AppTheme.IsBeforeWin7) Then
 
-            tmp1 = SystemState.IsServer2003OrXP64() OrElse SystemState.IsXP()
+            isXPOrServer2003 = SystemState.IsServer2003OrXP64() OrElse SystemState.IsXP()
             Interfaces.VistaOnlyAttribute.IsOnVista = SystemState.IsVista()
 
-            If (tmp1) Then Exit Sub
+            If (isXPOrServer2003) Then Exit Sub
 
             If (SystemState.IsVista()) Then
                 If (SettingsStore.GetValue(Module1.DecryptString("", 18), False)) Then Exit Sub
@@ -150,11 +150,11 @@ Public Module ExpiryMonitor
     End Sub
 
     Private Sub CheckNero()
-        Dim tmp1 As Date
+        Dim lastRun As Date
 
         Try
-            tmp1 = SettingsStore.GetValue(Module1.DecryptString("", 14), DateTime.MinValue)
-            If (tmp1.AddDays(30) <= DateTime.Now) Then
+            lastRun = SettingsStore.GetValue(Module1.DecryptString("", 14), DateTime.MinValue)
+            If (lastRun.AddDays(30) <= DateTime.Now) Then
                 AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 14), NotificationKind.Reminder, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1864), 1864), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1865), 1865), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1866), 1866), AddressOf CheckNeroShowDialog))
             Else
                 AppLog.Withdraw(Module1.DecryptString("", 14))
@@ -166,11 +166,11 @@ Public Module ExpiryMonitor
     End Sub
 
     Private Sub CheckOld()
-        Dim tmp1 As Date
+        Dim lastRun As Date
 
         Try
-            tmp1 = SettingsStore.GetValue(Module1.DecryptString("", 1), DateTime.MinValue)
-            If (tmp1.AddDays(14) <= DateTime.Now) Then
+            lastRun = SettingsStore.GetValue(Module1.DecryptString("", 1), DateTime.MinValue)
+            If (lastRun.AddDays(14) <= DateTime.Now) Then
                 AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 1), NotificationKind.Reminder, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1871), 1871), Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1872), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1873), 1873), AddressOf CheckOldShowDialog))
             Else
                 AppLog.Withdraw(Module1.DecryptString("", 1))
@@ -194,11 +194,11 @@ Public Module ExpiryMonitor
     End Sub
 
     Private Sub CheckOldUnused()
-        Dim tmp1 As Date
+        Dim lastRun As Date
 
         Try
-            tmp1 = SettingsStore.GetValue(Module1.DecryptString("", 2), DateTime.MinValue)
-            If (tmp1.AddDays(14) <= DateTime.Now) Then
+            lastRun = SettingsStore.GetValue(Module1.DecryptString("", 2), DateTime.MinValue)
+            If (lastRun.AddDays(14) <= DateTime.Now) Then
                 AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 2), NotificationKind.Recommendation, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1859), 1859), Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1860), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1861), 1861), AddressOf CheckOldUnusedShowDialog))
             Else
                 AppLog.Withdraw(Module1.DecryptString("", 2))
@@ -214,16 +214,16 @@ Public Module ExpiryMonitor
 
     Private Sub CheckOldUnusedShowDialog()
 
-        Dim tmp1 As Date = SettingsStore.GetValue(Module1.DecryptString("", 4), DateTime.MinValue)
+        Dim lastRun As Date = SettingsStore.GetValue(Module1.DecryptString("", 4), DateTime.MinValue)
 
-        If (tmp1.AddDays(14) <= DateTime.Now) Then
-            Dim tmp2 As String = Localizator.[Shared].Translate(Module1.DecryptString("", 4), 1863)
+        If (lastRun.AddDays(14) <= DateTime.Now) Then
+            Dim message As String = Localizator.[Shared].Translate(Module1.DecryptString("", 4), 1863)
 
             If (_reportInvoker Is Nothing) Then
                 _reportInvoker = New MethodInvoker(AddressOf RunReport)
             End If
 
-            BusyDialog.Show(Nothing, tmp2, _reportInvoker)
+            BusyDialog.Show(Nothing, message, _reportInvoker)
         End If
 
     End Sub
