@@ -115,11 +115,11 @@ Public Class SlidingLabelPanel
 
     Public ReadOnly Property TotalHeight() As Integer
         Get
-            Return TitleLabel.Size.Height + rl_Pnl_Vert * 2
+            Return TitleLabel.Size.Height + TitleMargin * 2
         End Get
     End Property
 
-    Private Shared ReadOnly Property rl_Pnl_Vert() As Integer
+    Private Shared ReadOnly Property TitleMargin() As Integer
         Get
             Return 0
         End Get
@@ -251,8 +251,7 @@ Public Class SlidingLabelPanel
 
                 If Me.Visible Then
                     Application.DoEvents()
-                    Dim timeEnd As DateTime = DateTime.Now
-                    remain = FrameDelay - CInt(timeEnd.Subtract(timeStart).TotalMilliseconds)
+                    remain = FrameDelay - CInt(DateTime.Now.Subtract(timeStart).TotalMilliseconds)
 
                     If remain > 0 Then
                         System.Threading.Thread.Sleep(remain)
@@ -303,8 +302,7 @@ Public Class SlidingLabelPanel
                 If Me.Visible Then
                     Me.Refresh()
                     Application.DoEvents()
-                    Dim timeEnd As DateTime = DateTime.Now
-                    remain = FrameDelay - CInt(timeEnd.Subtract(timeStart).TotalMilliseconds)
+                    remain = FrameDelay - CInt(DateTime.Now.Subtract(timeStart).TotalMilliseconds)
 
                     If remain > 0 Then
                         System.Threading.Thread.Sleep(remain)
@@ -357,8 +355,8 @@ Public Class SlidingLabelPanel
     End Sub
 
     Private Sub SlidingLabelPanel_SizeChanged(ByVal sender As Object, ByVal e As EventArgs)
-        TitleLabel.Location = New Point(rl_Pnl_Vert, rl_Pnl_Vert)
-        TitleLabel.Size = New Size(Me.Width - rl_Pnl_Vert * 2, TitleLabel.Height)
+        TitleLabel.Location = New Point(TitleMargin, TitleMargin)
+        TitleLabel.Size = New Size(Me.Width - TitleMargin * 2, TitleLabel.Height)
         If m_pnlFull.Width <> Me.Size.Width Then
             m_pnlFull = New Size(Me.Size.Width, m_pnlFull.Height)
         End If
@@ -381,8 +379,7 @@ Public Class SlidingLabelPanel
     Private Sub TitleLabel_Paint(ByVal sender As Object, ByVal e As PaintEventArgs)
         If m_hovered Then
             Dim blackColor As Color = Color.Black
-            Dim area As Rectangle = New Rectangle(Me.TitleLabel.ClientRectangle.X, Me.TitleLabel.ClientRectangle.Y, Me.TitleLabel.ClientRectangle.Width, Me.TitleLabel.ClientRectangle.Height)
-            ControlPaint.DrawBorder(e.Graphics, area, blackColor, 1, ButtonBorderStyle.Solid, blackColor, 1, ButtonBorderStyle.Solid, blackColor, 1, ButtonBorderStyle.Solid, blackColor, 1, ButtonBorderStyle.Solid)
+            ControlPaint.DrawBorder(e.Graphics, Me.TitleLabel.ClientRectangle, blackColor, 1, ButtonBorderStyle.Solid, blackColor, 1, ButtonBorderStyle.Solid, blackColor, 1, ButtonBorderStyle.Solid, blackColor, 1, ButtonBorderStyle.Solid)
         End If
 
     End Sub
