@@ -207,11 +207,9 @@ Partial Public Class ListPanel
     Private Sub FocusComponent(ByVal panel As SlidingLabelPanel)
         For Each cr As SlidingLabelPanel In items
             If items.IndexOf(cr) > items.IndexOf(panel) Then
-                Dim crLoc As Point = cr.Location
-                Dim X As Integer = crLoc.X
+                Dim X As Integer = cr.Location.X
                 Dim prevComponent As SlidingLabelPanel = items(items.IndexOf(cr) - 1)
-                Dim prevLoc As Point = prevComponent.Location
-                Dim Y As Integer = prevLoc.Y + prevComponent.Size.Height
+                Dim Y As Integer = prevComponent.Location.Y + prevComponent.Size.Height
                 cr.Location = New Point(X, Y + 2)
             End If
         Next
