@@ -222,8 +222,8 @@ Public Class SlidingLabelPanel
 #Region "Методы Раскрыть/скрыть"
     Public Overridable Sub Expand()
         Dim timeStart As DateTime
-        Dim m_pnlGrow As Size
-        Dim MinusTT As Integer
+        Dim nextSize As Size
+        Dim heightChange As Integer
         Dim remain As Integer
 
         If m_busy Then Return
@@ -239,13 +239,13 @@ Public Class SlidingLabelPanel
         Do
             If Me.Size.Height > TotalHeight Then
                 timeStart = DateTime.Now
-                m_pnlGrow = New Size(Me.Size.Width, CInt(Fix(Me.Size.Height * (1.0 - GrowthFactor))))
-                If m_pnlGrow.Height < TotalHeight Then Exit Do
+                nextSize = New Size(Me.Size.Width, CInt(Fix(Me.Size.Height * (1.0 - GrowthFactor))))
+                If nextSize.Height < TotalHeight Then Exit Do
 
-                MinusTT = Me.Size.Height - m_pnlGrow.Height
-                Me.Size = m_pnlGrow
+                heightChange = Me.Size.Height - nextSize.Height
+                Me.Size = nextSize
                 If m_isExpanded Then
-                    Me.Top += MinusTT
+                    Me.Top += heightChange
                 End If
                 RaiseExpanding()
 
@@ -277,8 +277,8 @@ Public Class SlidingLabelPanel
 
     Public Overridable Sub Collapse()
         Dim timeStart As DateTime
-        Dim m_pnlGrow As Size
-        Dim MinusHei As Integer
+        Dim nextSize As Size
+        Dim heightChange As Integer
         Dim remain As Integer
 
         If m_busy Then Return
@@ -289,14 +289,14 @@ Public Class SlidingLabelPanel
         Do
             If Me.Size.Height < m_pnlFull.Height Then
                 timeStart = DateTime.Now
-                m_pnlGrow = New Size(Me.Size.Width, CInt(Fix(Me.Size.Height * (1.0 + GrowthFactor))))
-                If m_pnlGrow.Height > m_pnlFull.Height Then Exit Do
+                nextSize = New Size(Me.Size.Width, CInt(Fix(Me.Size.Height * (1.0 + GrowthFactor))))
+                If nextSize.Height > m_pnlFull.Height Then Exit Do
 
-                MinusHei = Me.Size.Height - m_pnlGrow.Height
+                heightChange = Me.Size.Height - nextSize.Height
                 If m_isExpanded Then
-                    Me.Top += MinusHei
+                    Me.Top += heightChange
                 End If
-                Me.Size = m_pnlGrow
+                Me.Size = nextSize
                 RaiseCollapsing()
 
                 If Me.Visible Then
