@@ -130,14 +130,14 @@ Public Class MainForm
                                        "HKEY_CLASSES_ROOT\MenuNTA"}
 
             'Register
-            registryService.ru(tree, "HKEY_CLASSES_ROOT\NTA\Groups", "Configuration", "Configuration", resourceKeys, 0)
-            registryService.ru(tree, "HKEY_CLASSES_ROOT\ProgTweaksNTA", "Configuration", "Configuration", resourceKeys, 10)
-            registryService.ru(tree, "HKEY_CLASSES_ROOT\NTA\Groups\Configuration\Archives\ShellNewNTA", "Configuration", "Configuration", resourceKeys, 2)
-            registryService.ru(tree, "HKEY_CLASSES_ROOT\ProgTweaksNTA", "Configuration", "Configuration", resourceKeys, 2)
-            registryService.ru(tree, "HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Tasks", "Configuration", "Configuration", resourceKeys, 1)
-            registryService.ru(tree, "HKEY_CLASSES_ROOT\NTA\ActivityMonitorNTA\Alias", [Shared].Translate("Others", 1516), 4)
-            registryService.ru(tree, [Shared].Translate("KeyDeterminationOriginalProgramName", 1517), 5, smallImageList)
-            registryService.ru(tree, "HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\WBEM\CIMOM\Autorecover Mofs", [Shared].Translate("ItemTypeInstalledMofs", 1518), 6, smallImageList)
+            registryService.AddGroups(tree, "HKEY_CLASSES_ROOT\NTA\Groups", "Configuration", "Configuration", resourceKeys, 0)
+            registryService.AddGroups(tree, "HKEY_CLASSES_ROOT\ProgTweaksNTA", "Configuration", "Configuration", resourceKeys, 10)
+            registryService.AddGroups(tree, "HKEY_CLASSES_ROOT\NTA\Groups\Configuration\Archives\ShellNewNTA", "Configuration", "Configuration", resourceKeys, 2)
+            registryService.AddGroups(tree, "HKEY_CLASSES_ROOT\ProgTweaksNTA", "Configuration", "Configuration", resourceKeys, 2)
+            registryService.AddGroups(tree, "HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Tasks", "Configuration", "Configuration", resourceKeys, 1)
+            registryService.AddValueGroup(tree, "HKEY_CLASSES_ROOT\NTA\ActivityMonitorNTA\Alias", [Shared].Translate("Others", 1516), 4)
+            registryService.AddEmptyGroup(tree, [Shared].Translate("KeyDeterminationOriginalProgramName", 1517), 5, smallImageList)
+            registryService.AddValueGroup(tree, "HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\WBEM\CIMOM\Autorecover Mofs", [Shared].Translate("ItemTypeInstalledMofs", 1518), 6, smallImageList)
             tree.ExpandAll()
 
             tree.EndUpdate()
@@ -176,13 +176,13 @@ Public Class MainForm
             If tree.FocusedNode.GetValue("Path") <> "" Then
                 Select Case tree.FocusedNode.GetValue("Path").ToString()
                     Case "HKEY_CLASSES_ROOT\NTA\Groups"
-                        registryService.ru(Registry.ClassesRoot, CStr(tree.FocusedNode.GetValue("Path")))
+                        registryService.DeleteKey(Registry.ClassesRoot, CStr(tree.FocusedNode.GetValue("Path")))
 
                     Case "HKEY_CLASSES_ROOT\ProgTweaksNTA"
-                        registryService.ru(Registry.ClassesRoot, CStr(tree.FocusedNode.GetValue("Path")))
+                        registryService.DeleteKey(Registry.ClassesRoot, CStr(tree.FocusedNode.GetValue("Path")))
                 End Select
             Else
-                registryService.f(CStr(tree.FocusedNode.GetValue("Exec")))
+                registryService.DeleteFile(CStr(tree.FocusedNode.GetValue("Exec")))
             End If
 
             tree.Nodes.Remove(tree.FocusedNode)
@@ -203,19 +203,19 @@ Public Class MainForm
             tree.Enabled = False
 
             removeGroupsButton.Enabled = Not IsItemPresent("")
-            installGroupsButton.Enabled = Not registryService.g()
+            installGroupsButton.Enabled = Not registryService.AreGroupsInstalled()
             replaceQuickLaunchButton.Enabled = Not IsItemPresent("")
             addQuickLaunchButton.Enabled = Not IsItemPresent("")
-            sendToFolderButton.Enabled = Not registryService.e("")
-            currentUserFolderButton.Enabled = Not registryService.e("")
+            sendToFolderButton.Enabled = Not registryService.FolderExists("")
+            currentUserFolderButton.Enabled = Not registryService.FolderExists("")
 
-            If registryService.i() Then
+            If registryService.GetPulsateWallpapers() Then
                 pulsateWallpapersButton.Text = [Shared].Translate([Shared].Translate("Unpulsate Wallpapers", 1522), 1522)
             Else
                 pulsateWallpapersButton.Text = [Shared].Translate([Shared].Translate([Shared].Translate("Pulsate Wallpapers", 1523), 1523), 1523)
             End If
 
-            If registryService.b() Then
+            If registryService.GetNoWallpaper() Then
                 noWallpaperButton.Text = [Shared].Translate([Shared].Translate("", 1524), 1524)
             Else
                 noWallpaperButton.Text = [Shared].Translate([Shared].Translate([Shared].Translate("Set No Wallpaper", 1525), 1525), 1525)
@@ -239,35 +239,35 @@ Public Class MainForm
 
 #Region "Setup Wallpapers"
     Private Sub setupButton0_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        registryService.c()
+        registryService.ChooseSetup0()
         MessageBox.Show([Shared].Translate("", 1526), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub setupButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        registryService.ru()
-        registryService.d()
+        registryService.ClearSetup()
+        registryService.ChooseSetup1()
         MessageBox.Show([Shared].Translate("", 1528), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub setupButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        registryService.j()
+        registryService.ChooseSetup2()
         MessageBox.Show([Shared].Translate("", 1529), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub setupButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        registryService.e()
+        registryService.ChooseSetup3()
         MessageBox.Show([Shared].Translate("", 1530), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub setupButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        registryService.h()
+        registryService.ChooseSetup4()
         MessageBox.Show([Shared].Translate("", 1531), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 #End Region
 
 #Region "Handlers on Tasks' Setup Page"
     Private Sub removeGroupsButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If registryService.ru("", [Shared].Translate("", 1532), "", "") Then
+        If registryService.ToggleEntry("", [Shared].Translate("", 1532), "", "") Then
             RefreshList()
             MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             sender.Enabled = False
@@ -275,7 +275,7 @@ Public Class MainForm
     End Sub
 
     Private Sub installGroupsButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If registryService.f() Then
+        If registryService.InstallGroups() Then
             RefreshList()
             MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             sender.Enabled = False
@@ -283,7 +283,7 @@ Public Class MainForm
     End Sub
 
     Private Sub replaceQuickLaunchButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If registryService.ru("", [Shared].Translate("", 1534), "", "") Then
+        If registryService.ToggleEntry("", [Shared].Translate("", 1534), "", "") Then
             RefreshList()
             MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             sender.Enabled = False
@@ -291,7 +291,7 @@ Public Class MainForm
     End Sub
 
     Private Sub addQuickLaunchButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If registryService.ru("", [Shared].Translate("", 1535), "", "") Then
+        If registryService.ToggleEntry("", [Shared].Translate("", 1535), "", "") Then
             RefreshList()
             MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             sender.Enabled = False
@@ -299,7 +299,7 @@ Public Class MainForm
     End Sub
 
     Private Sub sendToFolderButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If registryService.g("") Then
+        If registryService.MakeFolder("") Then
             RefreshList()
             MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             sender.Enabled = False
@@ -307,7 +307,7 @@ Public Class MainForm
     End Sub
 
     Private Sub currentUserFolderButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If registryService.g("") Then
+        If registryService.MakeFolder("") Then
             RefreshList()
             MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             sender.Enabled = False
@@ -341,11 +341,11 @@ Public Class MainForm
 
     Private Sub pulsateWallpapersButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         If pulsateWallpapersButton.Text = [Shared].Translate([Shared].Translate([Shared].Translate("Pulsate Wallpapers", 1523), 1523), 1523) Then
-            registryService.b(True)
+            registryService.SetPulsateWallpapers(True)
             pulsateWallpapersButton.Text = [Shared].Translate([Shared].Translate("Unpulsate Wallpapers", 1522), 1522)
             MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            registryService.b(False)
+            registryService.SetPulsateWallpapers(False)
             pulsateWallpapersButton.Text = [Shared].Translate([Shared].Translate([Shared].Translate("Pulsate Wallpapers", 1523), 1523), 1523)
             MessageBox.Show([Shared].Translate([Shared].Translate("In office in January 2000", 1538), 1538), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
@@ -353,11 +353,11 @@ Public Class MainForm
 
     Private Sub noWallpaperButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If noWallpaperButton.Text = [Shared].Translate([Shared].Translate([Shared].Translate("Set No Wallpaper", 1525), 1525), 1525) Then
-            registryService.ru(True)
+            registryService.SetNoWallpaper(True)
             noWallpaperButton.Text = [Shared].Translate([Shared].Translate("", 1524), 1524)
             MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            registryService.ru(False)
+            registryService.SetNoWallpaper(False)
             noWallpaperButton.Text = [Shared].Translate([Shared].Translate([Shared].Translate("Set No Wallpaper", 1525), 1525), 1525)
             MessageBox.Show([Shared].Translate([Shared].Translate("In office in January 2000", 1538), 1538), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If

@@ -23,7 +23,7 @@ Public Class RegistryService
     ''' subkey's default value, with the command kept under the entry's command key. The table holds the keys of the
     ''' tree's images in the order of their indexes; the locations in it (keys, ini files) are listed as groups too.
     ''' </summary>
-    Public Sub ru(ByVal tree As TreeList, ByVal keyPath As String, ByVal entriesKey As String, ByVal commandKey As String, ByVal table() As String, ByVal imageIndex As Integer)
+    Public Sub AddGroups(ByVal tree As TreeList, ByVal keyPath As String, ByVal entriesKey As String, ByVal commandKey As String, ByVal table() As String, ByVal imageIndex As Integer)
         If tree.SelectImageList IsNot Nothing AndAlso tree.SelectImageList.Images.Count = 0 Then
             For Each imageKey As String In table
                 tree.SelectImageList.Images.Add(imageKey, ImageLoader.GetImage(imageKey))
@@ -46,14 +46,14 @@ Public Class RegistryService
     ''' <summary>
     ''' Adds a group with this caption for the key at keyPath when it is there: one entry per value, with its data.
     ''' </summary>
-    Public Sub ru(ByVal tree As TreeList, ByVal keyPath As String, ByVal caption As String, ByVal imageIndex As Integer)
-        ru(tree, keyPath, caption, imageIndex, Nothing)
+    Public Sub AddValueGroup(ByVal tree As TreeList, ByVal keyPath As String, ByVal caption As String, ByVal imageIndex As Integer)
+        AddValueGroup(tree, keyPath, caption, imageIndex, Nothing)
     End Sub
 
     ''' <summary>
     ''' Adds a group with this caption that has no location of its own
     ''' </summary>
-    Public Sub ru(ByVal tree As TreeList, ByVal caption As String, ByVal imageIndex As Integer, ByVal images As ImageList)
+    Public Sub AddEmptyGroup(ByVal tree As TreeList, ByVal caption As String, ByVal imageIndex As Integer, ByVal images As ImageList)
         tree.AppendNode(NodeData(tree, caption, "", ""), -1, imageIndex)
     End Sub
 
@@ -62,7 +62,7 @@ Public Class RegistryService
     ''' name files (one or several in each value): each file is an entry, shown with its icon, added to the list.
     ''' A keyPath that names no key but a value of its parent key (such as a multi-string list of files) lists that value.
     ''' </summary>
-    Public Sub ru(ByVal tree As TreeList, ByVal keyPath As String, ByVal caption As String, ByVal imageIndex As Integer, ByVal images As ImageList)
+    Public Sub AddValueGroup(ByVal tree As TreeList, ByVal keyPath As String, ByVal caption As String, ByVal imageIndex As Integer, ByVal images As ImageList)
         Dim names() As String = Nothing
         Dim key As RegistryKey = OpenKey(keyPath)
         If key Is Nothing AndAlso keyPath.Contains("\") Then
@@ -118,7 +118,7 @@ Public Class RegistryService
     ''' <summary>
     ''' Deletes the key at this location (a full key name) with its subkeys from root
     ''' </summary>
-    Public Sub ru(ByVal root As RegistryKey, ByVal location As String)
+    Public Sub DeleteKey(ByVal root As RegistryKey, ByVal location As String)
         Dim subPath As String = Nothing
         SplitHive(location, subPath)
         root.DeleteSubKeyTree(subPath, False)
@@ -127,7 +127,7 @@ Public Class RegistryService
     ''' <summary>
     ''' Deletes a file-based entry: the file at this path
     ''' </summary>
-    Public Sub f(ByVal path As String)
+    Public Sub DeleteFile(ByVal path As String)
         If File.Exists(path) Then File.Delete(path)
     End Sub
 #End Region
@@ -137,7 +137,7 @@ Public Class RegistryService
     ''' Adds the entry with this name (its default value), command (the default value of its subkey "command") and
     ''' icon under the key at location, or removes it when it is there. True when the registry changed.
     ''' </summary>
-    Public Function ru(ByVal location As String, ByVal name As String, ByVal command As String, ByVal icon As String) As Boolean
+    Public Function ToggleEntry(ByVal location As String, ByVal name As String, ByVal command As String, ByVal icon As String) As Boolean
         Dim subPath As String = Nothing
         Dim root As RegistryKey = SplitHive(location, subPath)
         If root Is Nothing OrElse name = "" Then Return False
@@ -160,7 +160,7 @@ Public Class RegistryService
     ''' Installs the extra groups: makes the entries key of each group that the tree asked for and is missing.
     ''' True when one was made.
     ''' </summary>
-    Public Function f() As Boolean
+    Public Function InstallGroups() As Boolean
         Dim made As Boolean = False
         For Each group As KeyValuePair(Of String, String) In _groups
             Dim subPath As String = Nothing
@@ -178,7 +178,7 @@ Public Class RegistryService
     ''' <summary>
     ''' Whether the extra groups are installed: the tree asked for groups and each has its key
     ''' </summary>
-    Public Function g() As Boolean
+    Public Function AreGroupsInstalled() As Boolean
         Return _groups.Count > 0 AndAlso _groups.Keys.All(Function(location)
                                                                  Using key As RegistryKey = OpenKey(location)
                                                                      Return key IsNot Nothing
@@ -189,7 +189,7 @@ Public Class RegistryService
     ''' <summary>
     ''' Makes the folder at this path. True when it was made.
     ''' </summary>
-    Public Function g(ByVal folder As String) As Boolean
+    Public Function MakeFolder(ByVal folder As String) As Boolean
         Try
             If Directory.Exists(folder) Then Return False
             Directory.CreateDirectory(folder)
@@ -203,52 +203,52 @@ Public Class RegistryService
     ''' <summary>
     ''' Whether the folder at this path is there
     ''' </summary>
-    Public Function e(ByVal folder As String) As Boolean
+    Public Function FolderExists(ByVal folder As String) As Boolean
         Return Directory.Exists(folder)
     End Function
 
     ' The two options of the setup page, kept in the program's settings under the names of their buttons
-    Public Function i() As Boolean
+    Public Function GetPulsateWallpapers() As Boolean
         Return SettingsStore.GetValue("PulsateWallpapers", False)
     End Function
 
-    Public Sub b(ByVal value As Boolean)
+    Public Sub SetPulsateWallpapers(ByVal value As Boolean)
         SettingsStore.SetValue("PulsateWallpapers", value)
     End Sub
 
-    Public Function b() As Boolean
+    Public Function GetNoWallpaper() As Boolean
         Return SettingsStore.GetValue("NoWallpaper", False)
     End Function
 
-    Public Sub ru(ByVal value As Boolean)
+    Public Sub SetNoWallpaper(ByVal value As Boolean)
         SettingsStore.SetValue("NoWallpaper", value)
     End Sub
 
     ' The setup chosen with the five buttons of the setup group (in the order of the buttons), kept in the
     ' program's settings; the second one first clears the setup chosen before.
-    Public Sub c()
+    Public Sub ChooseSetup0()
         SettingsStore.SetValue("SetupWallpapers", 0)
     End Sub
 
-    Public Sub ru()
+    Public Sub ClearSetup()
         Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(SettingsStore.KeyPath, True)
             If key IsNot Nothing Then key.DeleteValue("SetupWallpapers", False)
         End Using
     End Sub
 
-    Public Sub d()
+    Public Sub ChooseSetup1()
         SettingsStore.SetValue("SetupWallpapers", 1)
     End Sub
 
-    Public Sub j()
+    Public Sub ChooseSetup2()
         SettingsStore.SetValue("SetupWallpapers", 2)
     End Sub
 
-    Public Sub e()
+    Public Sub ChooseSetup3()
         SettingsStore.SetValue("SetupWallpapers", 3)
     End Sub
 
-    Public Sub h()
+    Public Sub ChooseSetup4()
         SettingsStore.SetValue("SetupWallpapers", 4)
     End Sub
 #End Region

@@ -35,8 +35,8 @@ Public Class TasksPageTests
         Try
             Using page As New MainForm()
                 Dim list As TreeList = Tree(page)
-                Service(page).ru(list, "HKEY_CLASSES_ROOT\NTA\Groups", "Configuration", "Configuration", Table, 0)
-                Service(page).ru(list, "HKEY_CLASSES_ROOT\ProgTweaksNTA", "Configuration", "Configuration", Table, 10)
+                Service(page).AddGroups(list, "HKEY_CLASSES_ROOT\NTA\Groups", "Configuration", "Configuration", Table, 0)
+                Service(page).AddGroups(list, "HKEY_CLASSES_ROOT\ProgTweaksNTA", "Configuration", "Configuration", Table, 10)
                 Assert.Equal({"HKEY_CLASSES_ROOT\NTA\Groups", "HKEY_CLASSES_ROOT\ProgTweaksNTA"}, list.Nodes.Cast(Of Nodes.TreeListNode)().Select(Function(n) CStr(n.GetValue("Path"))).ToArray())
                 Assert.Equal("Nightly backup", list.Nodes(0).Nodes(0).GetValue("Name"))
                 Assert.Equal("backup.exe /all", list.Nodes(0).Nodes(0).GetValue("Exec"))
@@ -74,7 +74,7 @@ Public Class TasksPageTests
             Using form As New Form(), page As New MainForm()
                 form.Controls.Add(page)
                 ModalDialogs.CloseAll(Sub() form.Show())
-                Service(page).ru(Tree(page), "HKEY_CURRENT_USER\Software\TasksTest\Extra", "Configuration", "Configuration", {""}, 0)
+                Service(page).AddGroups(Tree(page), "HKEY_CURRENT_USER\Software\TasksTest\Extra", "Configuration", "Configuration", {""}, 0)
                 ToolItem(page, "Remove Item").PerformClick()
                 Dim install As LauncherButton = DirectCast(page.Controls.Find("iii", True).First(Function(c) c.Text = "Install Extra Groups"), LauncherButton)
                 Assert.True(install.Visible AndAlso install.Enabled)
@@ -82,16 +82,16 @@ Public Class TasksPageTests
                 ModalDialogs.CloseAll(Sub() install.PerformClick())
                 Assert.NotNull(Registry.CurrentUser.OpenSubKey("Software\TasksTest\Extra\Configuration"))
                 Assert.False(install.Enabled)
-                Assert.True(Service(page).g())
+                Assert.True(Service(page).AreGroupsInstalled())
 
                 Dim pulsate As Control = page.Controls.Find("f_", True)(0)
                 ' the install lists the tree again, which hides the setup page
                 ToolItem(page, "Remove Item").PerformClick()
                 ModalDialogs.CloseAll(Sub() DirectCast(pulsate, LauncherButton).PerformClick())
-                Assert.True(Service(page).i())
+                Assert.True(Service(page).GetPulsateWallpapers())
                 Assert.Equal("Unpulsate Wallpapers", pulsate.Text)
                 ModalDialogs.CloseAll(Sub() DirectCast(pulsate, LauncherButton).PerformClick())
-                Assert.False(Service(page).i())
+                Assert.False(Service(page).GetPulsateWallpapers())
             End Using
         Finally
             Registry.CurrentUser.DeleteSubKeyTree("Software\TasksTest", False)
@@ -120,13 +120,13 @@ Public Class TasksPageTests
     Public Sub PredefinedEntryIsAddedThenRemovedAndAnUnknownLocationChangesNothing()
         Dim service As New RegistryService()
         Try
-            Assert.True(service.ru("HKEY_CURRENT_USER\Software\TasksTest", "Quick", "quick.exe", "quick.ico"))
+            Assert.True(service.ToggleEntry("HKEY_CURRENT_USER\Software\TasksTest", "Quick", "quick.exe", "quick.ico"))
             Using entry As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\TasksTest\Quick\command")
                 Assert.Equal("quick.exe", entry.GetValue(""))
             End Using
-            Assert.True(service.ru("HKEY_CURRENT_USER\Software\TasksTest", "Quick", "quick.exe", "quick.ico"))
+            Assert.True(service.ToggleEntry("HKEY_CURRENT_USER\Software\TasksTest", "Quick", "quick.exe", "quick.ico"))
             Assert.Null(Registry.CurrentUser.OpenSubKey("Software\TasksTest\Quick"))
-            Assert.False(service.ru("", "Quick", "", ""))
+            Assert.False(service.ToggleEntry("", "Quick", "", ""))
         Finally
             Registry.CurrentUser.DeleteSubKeyTree("Software\TasksTest", False)
         End Try
@@ -137,11 +137,11 @@ Public Class TasksPageTests
         Dim folder As String = Path.Combine(Path.GetTempPath(), "TasksTestFolder")
         Dim service As New RegistryService()
         Try
-            Assert.False(service.e(folder))
-            Assert.True(service.g(folder))
-            Assert.True(service.e(folder))
-            Assert.False(service.g(folder))
-            Assert.False(service.g(""))
+            Assert.False(service.FolderExists(folder))
+            Assert.True(service.MakeFolder(folder))
+            Assert.True(service.FolderExists(folder))
+            Assert.False(service.MakeFolder(folder))
+            Assert.False(service.MakeFolder(""))
         Finally
             Directory.Delete(folder)
         End Try
@@ -161,10 +161,10 @@ Public Class TasksPageTests
                 Dim list As TreeList = Tree(page)
                 Dim sources() As String = CType(Table.Clone(), String())
                 sources(8) = ini
-                Service(page).ru(list, "HKEY_CLASSES_ROOT\TasksTestMissing", "Configuration", "Configuration", sources, 0)
-                Service(page).ru(list, "HKEY_CURRENT_USER\Software\TasksTest\Alias", "Others", 4)
-                Service(page).ru(list, "HKEY_CURRENT_USER\Software\TasksTest\CIMOM\Autorecover Mofs", "Mofs", 6, images)
-                Service(page).ru(list, "HKEY_CURRENT_USER\Software\TasksTest\CIMOM\Missing", "Missing", 6, images)
+                Service(page).AddGroups(list, "HKEY_CLASSES_ROOT\TasksTestMissing", "Configuration", "Configuration", sources, 0)
+                Service(page).AddValueGroup(list, "HKEY_CURRENT_USER\Software\TasksTest\Alias", "Others", 4)
+                Service(page).AddValueGroup(list, "HKEY_CURRENT_USER\Software\TasksTest\CIMOM\Autorecover Mofs", "Mofs", 6, images)
+                Service(page).AddValueGroup(list, "HKEY_CURRENT_USER\Software\TasksTest\CIMOM\Missing", "Missing", 6, images)
                 Assert.Equal({"TasksTest.ini", "Others", "Mofs"}, list.Nodes.Cast(Of Nodes.TreeListNode)().Select(Function(n) n.GetValue("Name")).ToArray())
                 Assert.Equal({"load", "tool.exe -q"}, {list.Nodes(0).Nodes(0).GetValue("Name"), list.Nodes(0).Nodes(0).GetValue("Exec")})
                 Assert.Equal({"monitor", "mon.exe"}, {list.Nodes(1).Nodes(0).GetValue("Name"), list.Nodes(1).Nodes(0).GetValue("Exec")})
