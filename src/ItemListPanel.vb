@@ -106,8 +106,8 @@ Public Class ItemListPanel
         Dim str(9) As String
         Dim s1(1) As String
         If path <> "" Then
-            If ItemStorage.d(path) <> "" Then
-                str(0) = ItemStorage.d(path)
+            If ItemStorage.ReadName(path) <> "" Then
+                str(0) = ItemStorage.ReadName(path)
                 If str(0) Is Nothing Then
                     str(0) = name
                 End If
@@ -130,9 +130,9 @@ Public Class ItemListPanel
         str(8) = Module1.DecryptString("", key)
         str(9) = name
         If desc <> "" Then
-            s1 = ItemStorage.a(desc)
+            s1 = ItemStorage.ReadShellIcon(desc)
         ElseIf path <> "" Then
-            s1 = ItemStorage.b(id, path)
+            s1 = ItemStorage.ReadItemIcon(id, path)
         End If
         If s1 IsNot Nothing Then
             str(3) = s1(0)
@@ -224,16 +224,16 @@ Public Class ItemListPanel
                     name = lvi.Text
                 End If
                 If lvi.SubItems(3).Text <> "" Then
-                    ItemStorage.a(name, lvi.SubItems(1).Text, lvi.SubItems(2).Text, lvi.SubItems(7).Text, lvi.SubItems(3).Text, lvi.SubItems(4).Text)
+                    ItemStorage.StoreIcon(name, lvi.SubItems(1).Text, lvi.SubItems(2).Text, lvi.SubItems(7).Text, lvi.SubItems(3).Text, lvi.SubItems(4).Text)
                 End If
                 If name <> lvi.SubItems(9).Text Then
-                    ItemStorage.a(lvi.SubItems(1).Text, name)
+                    ItemStorage.StoreName(lvi.SubItems(1).Text, name)
                 End If
                 If lvi.SubItems(3).Text = "" Then
-                    ItemStorage.b(lvi.SubItems(1).Text, lvi.SubItems(2).Text, lvi.SubItems(7).Text)
+                    ItemStorage.ResetIcon(lvi.SubItems(1).Text, lvi.SubItems(2).Text, lvi.SubItems(7).Text)
                 End If
                 If name = lvi.SubItems(9).Text Then
-                    ItemStorage.e(lvi.SubItems(1).Text)
+                    ItemStorage.ResetName(lvi.SubItems(1).Text)
                 End If
                 lvi.SubItems(8).Text = Module1.DecryptString("", key)
             End If

@@ -10,7 +10,7 @@ Friend NotInheritable Class ItemStorage
     Private Const ShellIconsKey As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Icons"
 
     ' The custom name of an item, "" when it has none
-    Public Shared Function d(ByVal path As String) As String
+    Public Shared Function ReadName(ByVal path As String) As String
         Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(ItemsKey & path)
             If key Is Nothing Then Return ""
             Return CStr(key.GetValue("", ""))
@@ -18,17 +18,17 @@ Friend NotInheritable Class ItemStorage
     End Function
 
     ' The custom shell icon {file, index} of an icon index, Nothing when it has none
-    Public Shared Function a(ByVal desc As String) As String()
+    Public Shared Function ReadShellIcon(ByVal desc As String) As String()
         Return ReadIcon(Registry.LocalMachine, ShellIconsKey, desc)
     End Function
 
     ' The custom icon {file, index} of an item, Nothing when it has none
-    Public Shared Function b(ByVal id As String, ByVal path As String) As String()
+    Public Shared Function ReadItemIcon(ByVal id As String, ByVal path As String) As String()
         Return ReadIcon(Registry.CurrentUser, ItemsKey & path & "\DefaultIcon", id)
     End Function
 
     ' Stores the icon of the item called name
-    Public Shared Sub a(ByVal name As String, ByVal path As String, ByVal desc As String, ByVal id As String, ByVal iconFile As String, ByVal iconIndex As String)
+    Public Shared Sub StoreIcon(ByVal name As String, ByVal path As String, ByVal desc As String, ByVal id As String, ByVal iconFile As String, ByVal iconIndex As String)
         Try
             If desc <> "" Then
                 WriteValue(Registry.LocalMachine, ShellIconsKey, desc, iconFile & "," & iconIndex)
@@ -42,7 +42,7 @@ Friend NotInheritable Class ItemStorage
     End Sub
 
     ' Stores the name of an item
-    Public Shared Sub a(ByVal path As String, ByVal name As String)
+    Public Shared Sub StoreName(ByVal path As String, ByVal name As String)
         Try
             WriteValue(Registry.CurrentUser, ItemsKey & path, "", name)
         Catch ex As Exception
@@ -51,7 +51,7 @@ Friend NotInheritable Class ItemStorage
     End Sub
 
     ' Gives an item its default icon back
-    Public Shared Sub b(ByVal path As String, ByVal desc As String, ByVal id As String)
+    Public Shared Sub ResetIcon(ByVal path As String, ByVal desc As String, ByVal id As String)
         If desc <> "" Then
             DeleteValue(Registry.LocalMachine, ShellIconsKey, desc)
         Else
@@ -60,7 +60,7 @@ Friend NotInheritable Class ItemStorage
     End Sub
 
     ' Gives an item its default name back
-    Public Shared Sub e(ByVal path As String)
+    Public Shared Sub ResetName(ByVal path As String)
         DeleteValue(Registry.CurrentUser, ItemsKey & path, "")
     End Sub
 
