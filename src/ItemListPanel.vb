@@ -276,18 +276,18 @@ Public Class ItemListPanel
                 name = lv.SelectedItems(0).Text.Split(s1)(0)
             End If
             editForm = New ItemEditForm()
-            editForm.c.Text = name
+            editForm.NameEdit.Text = name
             If editForm.ShowDialog() <> Windows.Forms.DialogResult.Yes Then
                 Return
             End If
             If lv.SelectedItems(0).SubItems(7).Text = "" Then
-                lv.SelectedItems(0).Text = editForm.c.Text
+                lv.SelectedItems(0).Text = editForm.NameEdit.Text
             ElseIf lv.SelectedItems(0).SubItems(7).Text = [Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("\z{THF[ofefcm", key), 1602), 1602), 1602) Then
-                lv.SelectedItems(0).Text = editForm.c.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1603), 1603), 1603), 1603), 1603)
-                ListView1.Items(6).Text = editForm.c.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1605), 1605), 1605), 1605), 1605)
+                lv.SelectedItems(0).Text = editForm.NameEdit.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1603), 1603), 1603), 1603), 1603)
+                ListView1.Items(6).Text = editForm.NameEdit.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1605), 1605), 1605), 1605), 1605)
             ElseIf lv.SelectedItems(0).SubItems(7).Text = [Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("\z{THFtnjdHpn", key), 1604), 1604), 1604) Then
-                lv.SelectedItems(0).Text = editForm.c.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1605), 1605), 1605), 1605), 1605)
-                ListView1.Items(5).Text = editForm.c.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1603), 1603), 1603), 1603), 1603)
+                lv.SelectedItems(0).Text = editForm.NameEdit.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1605), 1605), 1605), 1605), 1605)
+                ListView1.Items(5).Text = editForm.NameEdit.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1603), 1603), 1603), 1603), 1603)
             End If
             lv.SelectedItems(0).SubItems(8).Text = Module1.DecryptString("OP", key)
         Catch

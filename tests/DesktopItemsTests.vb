@@ -32,7 +32,7 @@ Public Class DesktopItemsTests
         Using typer As New Timer With {.Interval = 20}
             AddHandler typer.Tick, Sub()
                                        For Each dialog As ItemEditForm In Application.OpenForms.OfType(Of ItemEditForm)().ToList()
-                                           dialog.c.Text = newName
+                                           dialog.NameEdit.Text = newName
                                            dialog.DialogResult = answer
                                        Next
                                    End Sub
