@@ -106,7 +106,7 @@ Public Class ProgramsForm2
             RegistryHelper.SetExpandValue(ListView1.SelectedItems(0).SubItems(3).Text, ListView1.SelectedItems(0).SubItems(2).Text)
             ListView1.SelectedItems(0).ForeColor = System.Drawing.Color.Red
             Me.RefreshContextMenuSettings(Nothing, Nothing)
-            ProgramsRegistry.a()
+            ProgramsRegistry.NotifyAssociationsChanged()
         Catch ex As Exception
             ErrorLogger.ReportException(ex)
             Return
@@ -159,7 +159,7 @@ Public Class ProgramsForm2
 
                 ListView1.SelectedItems(0).ForeColor = System.Drawing.Color.Black
                 Me.RefreshContextMenuSettings(Nothing, Nothing)
-                ProgramsRegistry.a()
+                ProgramsRegistry.NotifyAssociationsChanged()
             Catch ex As Exception
                 ErrorLogger.ReportException(ex)
             End Try

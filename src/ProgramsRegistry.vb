@@ -7,7 +7,7 @@ Friend NotInheritable Class ProgramsRegistry
     Private Shared Sub SHChangeNotify(ByVal eventId As Integer, ByVal flags As Integer, ByVal item1 As IntPtr, ByVal item2 As IntPtr)
     End Sub
 
-    Public Shared Sub a()
+    Public Shared Sub NotifyAssociationsChanged()
         ' SHCNE_ASSOCCHANGED, SHCNF_IDLIST
         SHChangeNotify(&H8000000, 0, IntPtr.Zero, IntPtr.Zero)
     End Sub
