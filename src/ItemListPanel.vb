@@ -3,7 +3,7 @@ Imports System.Text
 
 Public Class ItemListPanel
     Implements IToggleable
-    Private cm1 As ContextMenuStrip
+    Private listMenu As ContextMenuStrip
     Private loadedState As Boolean
     Sub New()
         ' This call is required by the Windows Form Designer.
@@ -99,12 +99,12 @@ Public Class ItemListPanel
         Application.DoEvents()
         Me.ListView1.Items(0).Selected = True
     End Sub
-    Private Shared Sub AddListViewItem(ByVal lv As ListView, ByVal il As ImageList, ByVal name As String, ByVal path As String, ByVal desc As String, ByVal CalPoint As String, ByVal CalType As String, ByVal id As String, ByVal typ As String)
+    Private Shared Sub AddListViewItem(ByVal lv As ListView, ByVal il As ImageList, ByVal name As String, ByVal path As String, ByVal desc As String, ByVal defaultIconFile As String, ByVal defaultIconIndex As String, ByVal id As String, ByVal typ As String)
         Dim key As Integer = 7
         Dim itemIcon As Icon = Nothing
         Dim lvi As ListViewItem = Nothing
         Dim str(9) As String
-        Dim s1(1) As String
+        Dim customIcon(1) As String
         If path <> "" Then
             If ItemStorage.ReadName(path) <> "" Then
                 str(0) = ItemStorage.ReadName(path)
@@ -124,19 +124,19 @@ Public Class ItemListPanel
         End If
         str(1) = path
         str(2) = desc
-        str(5) = CalPoint
-        str(6) = CalType
+        str(5) = defaultIconFile
+        str(6) = defaultIconIndex
         str(7) = id
         str(8) = Module1.DecryptString("", key)
         str(9) = name
         If desc <> "" Then
-            s1 = ItemStorage.ReadShellIcon(desc)
+            customIcon = ItemStorage.ReadShellIcon(desc)
         ElseIf path <> "" Then
-            s1 = ItemStorage.ReadItemIcon(id, path)
+            customIcon = ItemStorage.ReadItemIcon(id, path)
         End If
-        If s1 IsNot Nothing Then
-            str(3) = s1(0)
-            str(4) = s1(1)
+        If customIcon IsNot Nothing Then
+            str(3) = customIcon(0)
+            str(4) = customIcon(1)
         Else
             str(3) = ""
             str(4) = ""
@@ -145,7 +145,7 @@ Public Class ItemListPanel
         If str(3) <> "" Then
             itemIcon = IconExtractor.GetIconByResource(str(3), Convert.ToInt32(str(4)))
         Else
-            itemIcon = IconExtractor.GetIconByResource(CalPoint, Convert.ToInt32(CalType))
+            itemIcon = IconExtractor.GetIconByResource(defaultIconFile, Convert.ToInt32(defaultIconIndex))
         End If
         If itemIcon IsNot Nothing Then
             il.Images.Add(itemIcon)
@@ -155,47 +155,47 @@ Public Class ItemListPanel
     End Sub
     Private Sub ChangeIconButton_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
         Dim key As Integer = 15
-        Dim path As String = Nothing
-        Dim pt As Integer = 0
+        Dim indexText As String = Nothing
+        Dim iconIndex As Integer = 0
         Dim success As Integer = 0
         Dim name As String = Nothing
         Dim target As ListView = Nothing
         Dim itemIcon As Icon = Nothing
         Dim lv As ListView
         Dim il As ImageList
-        Dim s1 As String
-        Dim sbDisplayName As StringBuilder
+        Dim iconFile As String
+        Dim fileBuffer As StringBuilder
         Try
             lv = CurrentListView
             il = CurrentImageList
-            s1 = lv.SelectedItems(0).SubItems(3).Text
-            If s1 = "" Then
-                s1 = lv.SelectedItems(0).SubItems(5).Text
+            iconFile = lv.SelectedItems(0).SubItems(3).Text
+            If iconFile = "" Then
+                iconFile = lv.SelectedItems(0).SubItems(5).Text
             End If
-            path = lv.SelectedItems(0).SubItems(4).Text
-            If path = "" Then
-                path = lv.SelectedItems(0).SubItems(6).Text
+            indexText = lv.SelectedItems(0).SubItems(4).Text
+            If indexText = "" Then
+                indexText = lv.SelectedItems(0).SubItems(6).Text
             End If
-            pt = Convert.ToInt32(path)
-            sbDisplayName = New StringBuilder(s1, 500)
-            success = IconExtractor.a(Me.Handle, sbDisplayName, sbDisplayName.Capacity, pt)
-            name = sbDisplayName.ToString()
-            s1 = sbDisplayName.ToString()
+            iconIndex = Convert.ToInt32(indexText)
+            fileBuffer = New StringBuilder(iconFile, 500)
+            success = IconExtractor.a(Me.Handle, fileBuffer, fileBuffer.Capacity, iconIndex)
+            name = fileBuffer.ToString()
+            iconFile = fileBuffer.ToString()
             target = lv
             If success <> 0 Then
-                itemIcon = IconExtractor.GetIconByResource(s1, pt)
+                itemIcon = IconExtractor.GetIconByResource(iconFile, iconIndex)
                 If target.SelectedItems(0).SubItems(3).Text = "" Then
-                    If target.SelectedItems(0).SubItems(5).Text <> name Or target.SelectedItems(0).SubItems(6).Text <> Convert.ToString(pt) Then
+                    If target.SelectedItems(0).SubItems(5).Text <> name Or target.SelectedItems(0).SubItems(6).Text <> Convert.ToString(iconIndex) Then
                         target.SelectedItems(0).SubItems(8).Text = Module1.DecryptString("", key)
                     End If
                 Else
-                    If target.SelectedItems(0).SubItems(3).Text <> name Or target.SelectedItems(0).SubItems(4).Text <> Convert.ToString(pt) Then
+                    If target.SelectedItems(0).SubItems(3).Text <> name Or target.SelectedItems(0).SubItems(4).Text <> Convert.ToString(iconIndex) Then
                         target.SelectedItems(0).SubItems(8).Text = Module1.DecryptString("", key)
                     End If
                 End If
                 If target.SelectedItems(0).SubItems(8).Text = Module1.DecryptString("", key) Then
                     target.SelectedItems(0).SubItems(3).Text = name
-                    target.SelectedItems(0).SubItems(4).Text = Convert.ToString(pt)
+                    target.SelectedItems(0).SubItems(4).Text = Convert.ToString(iconIndex)
                     il.Images.Add(itemIcon)
                     Application.DoEvents()
                     target.SelectedItems(0).ImageIndex = -1
@@ -210,7 +210,7 @@ Public Class ItemListPanel
         Catch ex As Exception
         End Try
     End Sub
-    Private Shared Sub lvSaveChangesClick(ByVal lv As ListView)
+    Private Shared Sub SaveChanges(ByVal lv As ListView)
         Dim key As Integer = 16
         Dim lvi As ListViewItem
         Dim name As String = Nothing
@@ -297,9 +297,9 @@ Public Class ItemListPanel
         If Me.ListView1.SelectedItems.Count = 0 Then
             Return
         End If
-        Me.pasteselected(Me.ListView1.SelectedItems(0), CurrentImageList)
+        Me.RestoreItem(Me.ListView1.SelectedItems(0), CurrentImageList)
     End Sub
-    Private Sub pasteselected(ByVal lvi As ListViewItem, ByVal il As ImageList)
+    Private Sub RestoreItem(ByVal lvi As ListViewItem, ByVal il As ImageList)
         Dim key As Integer = 13
         Dim itemIcon As Icon
         itemIcon = IconExtractor.GetIconByResource(lvi.SubItems(5).Text, Convert.ToInt32(lvi.SubItems(6).Text))
@@ -327,12 +327,12 @@ Public Class ItemListPanel
         Dim lv As ListView = CurrentListView
         Dim lvi2 As ListViewItem
         For Each lvi2 In lv.Items
-            Me.pasteselected(lvi2, CurrentImageList)
+            Me.RestoreItem(lvi2, CurrentImageList)
         Next
     End Sub
     Private Sub ApplyButton_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
         Dim key As Integer = 8
-        lvSaveChangesClick(Me.ListView1)
+        SaveChanges(Me.ListView1)
         If Notifier.Confirm([Shared].Translate(Module1.DecryptString("byyqDrttmp[yXLFZGDFEENotXCGEHCAXVQaHSqvplp\Ipx\vq]cHzsKyqTvswE{`J]ǟ{ޟTsjTq", key), 1606)) = Windows.Forms.DialogResult.Yes Then
             ItemOperations.SetRebootMode(ItemOperations.RebootMode.Normal)
         End If
@@ -352,13 +352,13 @@ Public Class ItemListPanel
     Private Sub InitializeContextMenu()
         Dim key As Integer = 9
         LoadItems()
-        cm1 = New ContextMenuStrip()
-        cm1.ImageScalingSize = New System.Drawing.Size(24, 24)
-        cm1.Items.Add([Shared].Translate(Module1.DecryptString("]t}\ctm{", key), 1565), ImageLoader.GetImage(Module1.DecryptString("abCtQ]^dJjd^ĳ", key)), New EventHandler(AddressOf Me.ChangeIconMenu_Click))
-        cm1.Items.Add([Shared].Translate(Module1.DecryptString("F|f{zpGg{a", key), 1563), ImageLoader.GetImage(Module1.DecryptString("abCtQ]^dVyaXgn~", key)), New EventHandler(AddressOf Me.RenameMenu_Click))
-        cm1.Items.Add([Shared].Translate(Module1.DecryptString("F|f{zp\}~xgAp\x{", key), 1566), ImageLoader.GetImage(Module1.DecryptString("abCtQ]^dIyjWy", key)), New EventHandler(AddressOf Me.RestoreMenu_Click))
-        cm1.Items.Add([Shared].Translate(Module1.DecryptString("I`|aZlf", key), 1567), ImageLoader.GetImage(Module1.DecryptString("abCtQ]^dWlRgo^", key)), New EventHandler(AddressOf RestoreAllMenu_Click))
-        cm1.Items.Add([Shared].Translate(Module1.DecryptString("Igp\Ctm{f", key), 1568), ImageLoader.GetImage(Module1.DecryptString("abCtQZ^d]ogr_V^{x{wW|eȇ", key)), New EventHandler(AddressOf ApplyMenu_Click))
-        Me.ListView1.ContextMenuStrip = cm1
+        listMenu = New ContextMenuStrip()
+        listMenu.ImageScalingSize = New System.Drawing.Size(24, 24)
+        listMenu.Items.Add([Shared].Translate(Module1.DecryptString("]t}\ctm{", key), 1565), ImageLoader.GetImage(Module1.DecryptString("abCtQ]^dJjd^ĳ", key)), New EventHandler(AddressOf Me.ChangeIconMenu_Click))
+        listMenu.Items.Add([Shared].Translate(Module1.DecryptString("F|f{zpGg{a", key), 1563), ImageLoader.GetImage(Module1.DecryptString("abCtQ]^dVyaXgn~", key)), New EventHandler(AddressOf Me.RenameMenu_Click))
+        listMenu.Items.Add([Shared].Translate(Module1.DecryptString("F|f{zp\}~xgAp\x{", key), 1566), ImageLoader.GetImage(Module1.DecryptString("abCtQ]^dIyjWy", key)), New EventHandler(AddressOf Me.RestoreMenu_Click))
+        listMenu.Items.Add([Shared].Translate(Module1.DecryptString("I`|aZlf", key), 1567), ImageLoader.GetImage(Module1.DecryptString("abCtQ]^dWlRgo^", key)), New EventHandler(AddressOf RestoreAllMenu_Click))
+        listMenu.Items.Add([Shared].Translate(Module1.DecryptString("Igp\Ctm{f", key), 1568), ImageLoader.GetImage(Module1.DecryptString("abCtQZ^d]ogr_V^{x{wW|eȇ", key)), New EventHandler(AddressOf ApplyMenu_Click))
+        Me.ListView1.ContextMenuStrip = listMenu
     End Sub
 End Class
