@@ -217,9 +217,7 @@ Public Class ItemListPanel
         For Each lvi In lv.Items
             If lvi.SubItems(8).Text = Module1.DecryptString("PR", key) Then
                 If lvi.SubItems(7).Text <> "" Then
-                    Dim s1(0) As Char
-                    s1(0) = "("c
-                    name = lvi.Text.Split(s1)(0)
+                    name = lvi.Text.Split("("c)(0)
                 Else
                     name = lvi.Text
                 End If
@@ -271,9 +269,7 @@ Public Class ItemListPanel
             If lv.SelectedItems(0).SubItems(7).Text = "" Then
                 name = lv.SelectedItems(0).Text
             Else
-                Dim s1(0) As Char
-                s1(0) = "("c
-                name = lv.SelectedItems(0).Text.Split(s1)(0)
+                name = lv.SelectedItems(0).Text.Split("("c)(0)
             End If
             editForm = New ItemEditForm()
             editForm.NameEdit.Text = name
