@@ -3,49 +3,49 @@ Imports System.Drawing
 
 Friend Module StartupRegistry
 
-    Public Sub PopulateListViewWithIcons(ByVal A_0 As System.Windows.Forms.ListView, ByVal A_1 As System.Windows.Forms.ImageList)
+    Public Sub PopulateListViewWithIcons(ByVal list As System.Windows.Forms.ListView, ByVal images As System.Windows.Forms.ImageList)
         Dim listViewItem As System.Windows.Forms.ListViewItem
-        For Each listViewItem In A_0.Items
+        For Each listViewItem In list.Items
             listViewItem.Checked = IsStartupEnabled(listViewItem.Tag.ToString)
             Dim image As Bitmap = GetProgramIcon(listViewItem.Tag.ToString)
             If image IsNot Nothing Then
-                A_1.Images.Add(image)
-                listViewItem.ImageIndex = A_1.Images.Count - 1
+                images.Images.Add(image)
+                listViewItem.ImageIndex = images.Images.Count - 1
             End If
         Next
     End Sub
 
-    Private Function GetProgramIcon(ByVal A_0 As String) As Bitmap
-        Dim k As Integer = 12
+    Private Function GetProgramIcon(ByVal name As String) As Bitmap
+        Dim key As Integer = 12
         Try
-            Dim registryKey As RegistryKey = Registry.ClassesRoot.OpenSubKey(Module1.DecryptString("", k) & A_0 & Module1.DecryptString("", k))
+            Dim registryKey As RegistryKey = Registry.ClassesRoot.OpenSubKey(Module1.DecryptString("", key) & name & Module1.DecryptString("", key))
             Dim str As String = Environment.ExpandEnvironmentVariables(CStr(registryKey.GetValue(String.Empty, String.Empty)))
             Dim separators() As Char = New Char() {","c}
             Dim path As String = str.Split(separators)(0)
             Dim value As Object = registryKey.GetValue(String.Empty, String.Empty)
             registryKey.Close()
-            Dim parts As Object = CallByName(value, Module1.DecryptString("", k), CallType.Get, Module1.DecryptString("", k))
+            Dim parts As Object = CallByName(value, Module1.DecryptString("", key), CallType.Get, Module1.DecryptString("", key))
             Return IconExtractor.GetIconByResource(path, CShort(parts(1)), False).ToBitmap()
         Catch
         End Try
         Return Nothing
     End Function
 
-    Public Sub SaveCheckedItems(ByVal A_0 As System.Windows.Forms.ListView)
+    Public Sub SaveCheckedItems(ByVal list As System.Windows.Forms.ListView)
         Dim listViewItem As System.Windows.Forms.ListViewItem
-        For Each listViewItem In A_0.Items
+        For Each listViewItem In list.Items
             SetStartupEnabled(listViewItem.Tag.ToString, listViewItem.Checked)
         Next
     End Sub
 
-    Public Function IsStartupEnabled(ByVal A_0 As String) As Boolean
-        Dim g As Integer = 3
+    Public Function IsStartupEnabled(ByVal name As String) As Boolean
+        Dim key As Integer = 3
         Try
-            If A_0.ToLower = Module1.DecryptString("", g).ToLower Then
-                If Registry.CurrentUser.OpenSubKey(Module1.DecryptString("", g)).GetValue(A_0, -1) = 0 Then
+            If name.ToLower = Module1.DecryptString("", key).ToLower Then
+                If Registry.CurrentUser.OpenSubKey(Module1.DecryptString("", key)).GetValue(name, -1) = 0 Then
                     Return True
                 End If
-            ElseIf Registry.CurrentUser.OpenSubKey(Module1.DecryptString("", g)).GetValue(A_0, -1) = 0 Then
+            ElseIf Registry.CurrentUser.OpenSubKey(Module1.DecryptString("", key)).GetValue(name, -1) = 0 Then
                 Return True
             End If
         Catch
@@ -53,15 +53,15 @@ Friend Module StartupRegistry
         Return False
     End Function
 
-    Public Sub SetStartupEnabled(ByVal A_0 As String, ByVal A_1 As Boolean)
-        Dim f As Integer = 5
+    Public Sub SetStartupEnabled(ByVal name As String, ByVal enabled As Boolean)
+        Dim key As Integer = 5
         Try
-            If A_1 Then
-                Registry.CurrentUser.OpenSubKey(Module1.DecryptString("", f), True).SetValue(A_0, 0, RegistryValueKind.DWord)
-            ElseIf A_0.ToLower = Module1.DecryptString("", f).ToLower Then
-                Registry.CurrentUser.OpenSubKey(Module1.DecryptString("", f), True).SetValue(A_0, 1, RegistryValueKind.DWord)
+            If enabled Then
+                Registry.CurrentUser.OpenSubKey(Module1.DecryptString("", key), True).SetValue(name, 0, RegistryValueKind.DWord)
+            ElseIf name.ToLower = Module1.DecryptString("", key).ToLower Then
+                Registry.CurrentUser.OpenSubKey(Module1.DecryptString("", key), True).SetValue(name, 1, RegistryValueKind.DWord)
             Else
-                Registry.CurrentUser.OpenSubKey(Module1.DecryptString("", f), True).DeleteValue(A_0, False)
+                Registry.CurrentUser.OpenSubKey(Module1.DecryptString("", key), True).DeleteValue(name, False)
             End If
         Catch
         End Try
