@@ -20,8 +20,7 @@ Friend Module StartupRegistry
         Try
             Dim registryKey As RegistryKey = Registry.ClassesRoot.OpenSubKey(Module1.DecryptString("", key) & name & Module1.DecryptString("", key))
             Dim str As String = Environment.ExpandEnvironmentVariables(CStr(registryKey.GetValue(String.Empty, String.Empty)))
-            Dim separators() As Char = New Char() {","c}
-            Dim path As String = str.Split(separators)(0)
+            Dim path As String = str.Split(","c)(0)
             Dim value As Object = registryKey.GetValue(String.Empty, String.Empty)
             registryKey.Close()
             Dim parts As Object = CallByName(value, Module1.DecryptString("", key), CallType.Get, Module1.DecryptString("", key))
