@@ -4,8 +4,8 @@ Friend NotInheritable Class RegistryHelper
     Public Shared Function TrySetExpandValue(ByVal t_key As String, ByVal t_value As String) As Boolean
 
         Try
-            Dim al As RegistryKey = Registry.ClassesRoot.OpenSubKey(t_key + Module1.DecryptString("", 6), True)
-            al.SetValue("Content Type", t_value, RegistryValueKind.ExpandString)
+            Dim iconKey As RegistryKey = Registry.ClassesRoot.OpenSubKey(t_key + Module1.DecryptString("", 6), True)
+            iconKey.SetValue("Content Type", t_value, RegistryValueKind.ExpandString)
 
         Catch ex As Exception
             ErrorLogger.LogException(ex)
@@ -14,14 +14,14 @@ Friend NotInheritable Class RegistryHelper
         Return True
     End Function
     Public Shared Sub SetExpandValue(ByVal t_key As String, ByVal t_value As String)
-        Dim al As RegistryKey = Registry.ClassesRoot.OpenSubKey(t_key + Module1.DecryptString("", 9), True)
-        al.SetValue("", t_value, RegistryValueKind.ExpandString)
+        Dim iconKey As RegistryKey = Registry.ClassesRoot.OpenSubKey(t_key + Module1.DecryptString("", 9), True)
+        iconKey.SetValue("", t_value, RegistryValueKind.ExpandString)
     End Sub
     Public Shared Sub RemoveValue(ByVal t_key As String)
         Try
 
-            Dim al As RegistryKey = Registry.ClassesRoot.OpenSubKey(t_key + Module1.DecryptString("", 12), True)
-            al.DeleteValue("Content Type")
+            Dim iconKey As RegistryKey = Registry.ClassesRoot.OpenSubKey(t_key + Module1.DecryptString("", 12), True)
+            iconKey.DeleteValue("Content Type")
 
         Catch ex As Exception
             ErrorLogger.LogException(ex)
@@ -39,14 +39,14 @@ Friend NotInheritable Class RegistryHelper
                     Dim t_currentbinding As String = t_rootkey.GetValue("", "").ToString
                     If t_currentbinding <> "" Then
                         Try
-                            Dim t_temprupkey As RegistryKey
-                            t_temprupkey = Registry.ClassesRoot.OpenSubKey(t_currentbinding + Module1.DecryptString("", 17))
-                            If Not t_temprupkey Is Nothing Then
+                            Dim t_iconkey As RegistryKey
+                            t_iconkey = Registry.ClassesRoot.OpenSubKey(t_currentbinding + Module1.DecryptString("", 17))
+                            If Not t_iconkey Is Nothing Then
                                 Dim t_iconstring As String
-                                Dim t_currentclass As String
+                                Dim t_originalicon As String
 
-                                t_iconstring = Environment.ExpandEnvironmentVariables(t_temprupkey.GetValue("", "").ToString)
-                                t_currentclass = Environment.ExpandEnvironmentVariables(t_temprupkey.GetValue("Content Type", "").ToString)
+                                t_iconstring = Environment.ExpandEnvironmentVariables(t_iconkey.GetValue("", "").ToString)
+                                t_originalicon = Environment.ExpandEnvironmentVariables(t_iconkey.GetValue("Content Type", "").ToString)
                                 If t_iconstring <> "" Then
 
                                     Dim t_icon As System.Drawing.Icon
@@ -55,10 +55,10 @@ Friend NotInheritable Class RegistryHelper
                                         Dim t_listitem As ListViewItem
 
                                         t_values(0) = t_subkey
-                                        t_values(1) = GetIconPath(t_currentbinding)
+                                        t_values(1) = GetTypeName(t_currentbinding)
                                         t_values(2) = t_iconstring
                                         t_values(3) = t_currentbinding
-                                        t_values(4) = t_currentclass
+                                        t_values(4) = t_originalicon
                                         t_listitem = New ListViewItem(t_values)
                                         t_imagelist.Images.Add(t_icon)
                                         t_listitem.ImageIndex = t_imagelist.Images.Count - 1
@@ -81,7 +81,7 @@ Friend NotInheritable Class RegistryHelper
         Next
 
     End Sub
-    Public Shared Function GetIconPath(ByVal t_item As String) As String
+    Public Shared Function GetTypeName(ByVal t_item As String) As String
         Dim t_key As RegistryKey = Registry.ClassesRoot.OpenSubKey(t_item)
         Dim t_binding As String = t_key.GetValue("Content Type", "").ToString()
         If t_binding <> "" Then
