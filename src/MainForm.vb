@@ -31,8 +31,8 @@ Public Class MainForm
         'Context menu
         contextMenu = New ContextMenuStrip
         contextMenu.ImageScalingSize = New Size(24, 24)
-        contextMenu.Items.Add([Shared].Translate("Go to item's location", 1243), ImageLoader.GetImage("NT_ZoomIn"), AddressOf contextMenuResetClick)
-        contextMenu.Items.Add([Shared].Translate("Set as Wallpaper", 1221), ImageLoader.GetImage("NT_Wallpaper"), AddressOf contextMenuRootKeyClick)
+        contextMenu.Items.Add([Shared].Translate("Go to item's location", 1243), ImageLoader.GetImage("NT_ZoomIn"), AddressOf contextMenuGoLocClick)
+        contextMenu.Items.Add([Shared].Translate("Set as Wallpaper", 1221), ImageLoader.GetImage("NT_Wallpaper"), AddressOf contextMenuSetAsWallpaperClick)
         tree.ContextMenuStrip = contextMenu
 
         'Disable customization
@@ -97,10 +97,10 @@ Public Class MainForm
 #End Region
 
 #Region "Common behaviors"
-    Private Sub contextMenuRootKeyClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub contextMenuSetAsWallpaperClick(ByVal sender As Object, ByVal e As EventArgs)
         setAsWallpaper_ItemClick(sender, TryCast(e, DevExpress.XtraBars.ItemClickEventArgs))
     End Sub
-    Private Sub contextMenuResetClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub contextMenuGoLocClick(ByVal sender As Object, ByVal e As System.EventArgs)
         RefreshList()
     End Sub
     Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
