@@ -324,7 +324,7 @@ Public Class MainForm
                 fld = folderBrowseDialog.SelectedPath
                 Dim folderName As String = System.IO.Path.GetFileName(fld)
 
-                Dim folder As String = Environment.GetFolderPath(Environment.SpecialFolder.SendTo).ToString
+                Dim folder As String = Environment.GetFolderPath(Environment.SpecialFolder.SendTo)
 
                 Dim shortcut As IWshShortcut = CType(Me.CreateShortcut(folder & "KeyDeterminationOriginalProgramName" & folderName & ".lnk"), IWshShortcut)
                 With shortcut
