@@ -99,7 +99,7 @@ Public Class ItemListPanel
         Application.DoEvents()
         Me.ListView1.Items(0).Selected = True
     End Sub
-    Private Shared Sub AddListViewItem(ByVal lv As ListView, ByVal il As ImageList, ByVal name As String, ByVal path As String, ByVal desc As String, ByVal defaultIconFile As String, ByVal defaultIconIndex As String, ByVal id As String, ByVal typ As String)
+    Private Shared Sub AddListViewItem(ByVal lv As ListView, ByVal il As ImageList, ByVal name As String, ByVal path As String, ByVal shellIconIndex As String, ByVal defaultIconFile As String, ByVal defaultIconIndex As String, ByVal id As String, ByVal typ As String)
         Dim key As Integer = 7
         Dim itemIcon As Icon = Nothing
         Dim lvi As ListViewItem = Nothing
@@ -123,14 +123,14 @@ Public Class ItemListPanel
             str(0) = str(0) + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("SMQ[u~", key), 1605), 1605), 1605), 1605), 1605)
         End If
         str(1) = path
-        str(2) = desc
+        str(2) = shellIconIndex
         str(5) = defaultIconFile
         str(6) = defaultIconIndex
         str(7) = id
         str(8) = Module1.DecryptString("", key)
         str(9) = name
-        If desc <> "" Then
-            customIcon = ItemStorage.ReadShellIcon(desc)
+        If shellIconIndex <> "" Then
+            customIcon = ItemStorage.ReadShellIcon(shellIconIndex)
         ElseIf path <> "" Then
             customIcon = ItemStorage.ReadItemIcon(id, path)
         End If

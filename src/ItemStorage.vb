@@ -18,8 +18,8 @@ Friend NotInheritable Class ItemStorage
     End Function
 
     ' The custom shell icon {file, index} of an icon index, Nothing when it has none
-    Public Shared Function ReadShellIcon(ByVal desc As String) As String()
-        Return ReadIcon(Registry.LocalMachine, ShellIconsKey, desc)
+    Public Shared Function ReadShellIcon(ByVal shellIconIndex As String) As String()
+        Return ReadIcon(Registry.LocalMachine, ShellIconsKey, shellIconIndex)
     End Function
 
     ' The custom icon {file, index} of an item, Nothing when it has none
@@ -28,10 +28,10 @@ Friend NotInheritable Class ItemStorage
     End Function
 
     ' Stores the icon of the item called name
-    Public Shared Sub StoreIcon(ByVal name As String, ByVal path As String, ByVal desc As String, ByVal id As String, ByVal iconFile As String, ByVal iconIndex As String)
+    Public Shared Sub StoreIcon(ByVal name As String, ByVal path As String, ByVal shellIconIndex As String, ByVal id As String, ByVal iconFile As String, ByVal iconIndex As String)
         Try
-            If desc <> "" Then
-                WriteValue(Registry.LocalMachine, ShellIconsKey, desc, iconFile & "," & iconIndex)
+            If shellIconIndex <> "" Then
+                WriteValue(Registry.LocalMachine, ShellIconsKey, shellIconIndex, iconFile & "," & iconIndex)
             Else
                 WriteValue(Registry.CurrentUser, ItemsKey & path & "\DefaultIcon", id, iconFile & "," & iconIndex)
             End If
@@ -51,9 +51,9 @@ Friend NotInheritable Class ItemStorage
     End Sub
 
     ' Gives an item its default icon back
-    Public Shared Sub ResetIcon(ByVal path As String, ByVal desc As String, ByVal id As String)
-        If desc <> "" Then
-            DeleteValue(Registry.LocalMachine, ShellIconsKey, desc)
+    Public Shared Sub ResetIcon(ByVal path As String, ByVal shellIconIndex As String, ByVal id As String)
+        If shellIconIndex <> "" Then
+            DeleteValue(Registry.LocalMachine, ShellIconsKey, shellIconIndex)
         Else
             DeleteValue(Registry.CurrentUser, ItemsKey & path & "\DefaultIcon", id)
         End If
