@@ -40,10 +40,10 @@ Public Class ChartControl
     Dim showFahrenheit As Boolean = SettingsStore.GetValue(Of Boolean)("", False)
 
 
-    For n As Integer = 0 To Me.m_dataSource.GetDisks().Length - 1
+    For n As Integer = 0 To Me.m_dataSource.GetCores().Length - 1
       Dim locE As New Point(30 + ColumnSpacing * n, 40)
       Dim threshold As Integer = Me.m_dataSource.GetThreshold()
-      Dim activity As Single = Me.m_dataSource.GetDisks()(n).GetActivity()
+      Dim activity As Single = Me.m_dataSource.GetCores()(n).GetActivity()
 
       ' Round the scale up to the next multiple of 500
       If Me.m_maxKey < activity OrElse Me.m_maxKey = 0 Then
@@ -64,12 +64,12 @@ Public Class ChartControl
 
       Dim sLine As String = activity & ""
 
-      If Not (Me.m_dataSource.GetDisks()(n).GetTemperature() Is Nothing) Then   ' There is data
+      If Not (Me.m_dataSource.GetCores()(n).GetTemperature() Is Nothing) Then   ' There is data
         Dim currentText As String
         If showFahrenheit Then
-          currentText = ToFahrenheit(Me.m_dataSource.GetDisks()(n).GetTemperature().GetCurrent()) & ""
+          currentText = ToFahrenheit(Me.m_dataSource.GetCores()(n).GetTemperature().GetCurrent()) & ""
         Else
-          currentText = CInt(Fix(Me.m_dataSource.GetDisks()(n).GetTemperature().GetCurrent())) & ""
+          currentText = CInt(Fix(Me.m_dataSource.GetCores()(n).GetTemperature().GetCurrent())) & ""
         End If
         sLine = sLine & "" & currentText
       End If
@@ -127,30 +127,30 @@ Public Class ChartControl
       Dim barX As Integer = locE.X + Me.m_panelWidth \ 2 + 2
       g.DrawLine(New Pen(Color.Black, 6), barX, locE.Y + Me.m_panelHeight, barX, barTop)
 
-      If Not (Me.m_dataSource.GetDisks()(n).GetTemperature() Is Nothing) Then   ' There is data
-        Dim currentTemp As Single = Me.m_dataSource.GetDisks()(n).GetTemperature().GetCurrent()
+      If Not (Me.m_dataSource.GetCores()(n).GetTemperature() Is Nothing) Then   ' There is data
+        Dim currentTemp As Single = Me.m_dataSource.GetCores()(n).GetTemperature().GetCurrent()
         Dim currentPoint As Single
         Dim valueE As Single
 
         ' Draw maximum
-        currentPoint = locE.Y + Me.m_panelHeight - Me.m_dataSource.GetDisks()(n).GetTemperature().GetMaximum() * Me.m_panelHeight / 120.0F
+        currentPoint = locE.Y + Me.m_panelHeight - Me.m_dataSource.GetCores()(n).GetTemperature().GetMaximum() * Me.m_panelHeight / 120.0F
         g.DrawLine(New Pen(Color.Red, 1), locE.X + Me.m_panelWidth \ 2 + 5, currentPoint, locE.X + Me.m_panelWidth - 4, currentPoint)
 
         If showFahrenheit Then
-          valueE = ToFahrenheit(Me.m_dataSource.GetDisks()(n).GetTemperature().GetMaximum())
+          valueE = ToFahrenheit(Me.m_dataSource.GetCores()(n).GetTemperature().GetMaximum())
         Else
-          valueE = Me.m_dataSource.GetDisks()(n).GetTemperature().GetMaximum()
+          valueE = Me.m_dataSource.GetCores()(n).GetTemperature().GetMaximum()
         End If
         g.DrawString(valueE.ToString(), screenFont, New SolidBrush(Color.Red), locE.X + Me.m_panelWidth - 4, currentPoint - 12)
 
         ' Draw minimum
-        currentPoint = locE.Y + Me.m_panelHeight - Me.m_dataSource.GetDisks()(n).GetTemperature().GetMinimum() * Me.m_panelHeight / 120.0F
+        currentPoint = locE.Y + Me.m_panelHeight - Me.m_dataSource.GetCores()(n).GetTemperature().GetMinimum() * Me.m_panelHeight / 120.0F
         g.DrawLine(New Pen(Color.Green, 1), locE.X + Me.m_panelWidth \ 2 + 5, currentPoint, locE.X + Me.m_panelWidth - 4, currentPoint)
 
         If showFahrenheit Then
-          valueE = ToFahrenheit(Me.m_dataSource.GetDisks()(n).GetTemperature().GetMinimum())
+          valueE = ToFahrenheit(Me.m_dataSource.GetCores()(n).GetTemperature().GetMinimum())
         Else
-          valueE = Me.m_dataSource.GetDisks()(n).GetTemperature().GetMinimum()
+          valueE = Me.m_dataSource.GetCores()(n).GetTemperature().GetMinimum()
         End If
         g.DrawString(valueE.ToString(), screenFont, New SolidBrush(Color.Green), locE.X + Me.m_panelWidth - 4, currentPoint)
 

@@ -5,7 +5,7 @@ Imports DevExpress.Utils
 ''' Панель фрагмента из ведомости деталей: материалы.
 ''' </summary>
 Public Class DetailForm
-    Sub New(ByVal LDE As DataSource, ByVal IFr As Int32)
+    Sub New(ByVal source As DataSource, ByVal index As Int32)
 
         ' Этот вызов является обязательным для конструктора.
         InitializeComponent()
@@ -13,9 +13,9 @@ Public Class DetailForm
         ' Инициализация нашего класса
         Init()
 
-        Me.Title = String.Format("ÏÎÄÑ˲ÛÒÍÛÅ ÄÀÍÍÛÅ Ï. {0}", IFr)
+        Me.Title = String.Format("ÏÎÄÑ˲ÛÒÍÛÅ ÄÀÍÍÛÅ Ï. {0}", index)
 
-        Dim it As ItemRecord = LDE.Child(IFr)
+        Dim it As ItemRecord = source.Child(index)
 
         tx_selection_number.Text = it.SelNumber
         tx_product_name.Text = String.Concat(it.ProductName, Localizator.[Shared].Translate(" Óçåë Ñá", 1471))
@@ -76,13 +76,13 @@ Public Class DetailForm
         ty_material_code_x.Enabled = True
         ty_material_code.Enabled = True
 
-        ty_material_code.Text = String.Concat(material.mk_in, Localizator.[Shared].Translate(" Ç Ê", 1472))
-        ty_material_code_x.Text = material.mq_in.ToString()
-        tx_material_mark.Text = material.mm_in.ToString()
-        tx_material_full_name.Text = material.mi_in.ToString()
-        tx_material_brand_x.Text = material.mh_in.ToString()
-        tx_material_code_x.Text = material.mt_in.ToString()
-        ty_material_form.Text = String.Format("{0}", material.mg_in)
+        ty_material_code.Text = String.Concat(material.Level, Localizator.[Shared].Translate(" Ç Ê", 1472))
+        ty_material_code_x.Text = material.Kind.ToString()
+        tx_material_mark.Text = material.SizeKb.ToString()
+        tx_material_full_name.Text = material.Ways.ToString()
+        tx_material_brand_x.Text = material.LineSize.ToString()
+        tx_material_code_x.Text = material.Count.ToString()
+        ty_material_form.Text = String.Format("{0}", material.TotalSizeKb)
     End Sub
 
     Private Sub tx_material2_kind_code_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)

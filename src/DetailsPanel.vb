@@ -8,7 +8,7 @@ Partial Public Class DetailsPanel
         ImageVisible = True
 
         FillValues(source)
-        source.a(New EventHandler(AddressOf OnDataSourceUpdated))
+        source.AddUpdatedHandler(New EventHandler(AddressOf OnDataSourceUpdated))
 
         LocalizeCaptions()
     End Sub
@@ -70,31 +70,31 @@ Partial Public Class DetailsPanel
     End Sub
 
     Private Sub FillValues(ByVal source As DataSource)
-        SyncLock source.j
-            TopLeftEdit1.Text = source.b.g()
-            TopLeftEdit2.Text = source.b.n()
-            TopLeftEdit3.Text = source.b.i()
-            TopLeftEdit4.Text = String.Format(Module1.DecryptString("", 17), source.b.c(), source.b.k())
-            TopLeftEdit5.Text = source.b.b()
-            TopLeftEdit6.Text = String.Format(Module1.DecryptString("", 17), source.b.h(), source.b.f())
-            MiddleLeftEdit1.Text = source.b.j()
-            MiddleLeftEdit2.Text = source.b.d()
-            MiddleLeftEdit3.Text = source.b.l()
-            TopRightEdit1.Text = source.c.c()
-            TopRightEdit2.Text = source.c.f().ToString()
-            TopRightEdit3.Text = String.Format(Module1.DecryptString("", 17), source.c.d())
+        SyncLock source.SyncRoot
+            TopLeftEdit1.Text = source.Board.GetManufacturer()
+            TopLeftEdit2.Text = source.Board.GetModel()
+            TopLeftEdit3.Text = source.Board.GetRevision()
+            TopLeftEdit4.Text = String.Format(Module1.DecryptString("", 17), source.Board.GetChipsetVendor(), source.Board.GetChipsetModel())
+            TopLeftEdit5.Text = source.Board.GetChipsetRevision()
+            TopLeftEdit6.Text = String.Format(Module1.DecryptString("", 17), source.Board.GetSouthBridgeVendor(), source.Board.GetSouthBridgeModel())
+            MiddleLeftEdit1.Text = source.Board.GetBiosBrand()
+            MiddleLeftEdit2.Text = source.Board.GetBiosVersion()
+            MiddleLeftEdit3.Text = source.Board.GetBiosDate()
+            TopRightEdit1.Text = source.Memory.GetMemoryType()
+            TopRightEdit2.Text = source.Memory.GetSizeMb().ToString()
+            TopRightEdit3.Text = String.Format(Module1.DecryptString("", 17), source.Memory.GetChannels())
             TopRightEdit4.Enabled = False
             TopRightLabel4.Enabled = False
-            BottomRightEdit1.Text = String.Format(Module1.DecryptString("", 17), source.c.b())
+            BottomRightEdit1.Text = String.Format(Module1.DecryptString("", 17), source.Memory.GetClock())
             BottomRightEdit2.Enabled = False
             BottomRightLabel2.Enabled = False
-            BottomRightEdit3.Text = String.Format(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), 1411), 1411), 1411), source.c.g())
-            BottomRightEdit4.Text = String.Format(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), 1411), 1411), 1411), source.c.i())
-            BottomRightEdit5.Text = String.Format(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), 1411), 1411), 1411), source.c.e())
-            BottomRightEdit6.Text = String.Format(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), 1411), 1411), 1411), source.c.j())
+            BottomRightEdit3.Text = String.Format(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), 1411), 1411), 1411), source.Memory.GetCasLatency())
+            BottomRightEdit4.Text = String.Format(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), 1411), 1411), 1411), source.Memory.GetRasToCasDelay())
+            BottomRightEdit5.Text = String.Format(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), 1411), 1411), 1411), source.Memory.GetRasPrecharge())
+            BottomRightEdit6.Text = String.Format(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), 1411), 1411), 1411), source.Memory.GetCycleTime())
             BottomRightEdit7.Enabled = False
             BottomRightLabel7.Enabled = False
-            BottomRightEdit8.Text = String.Format(Module1.DecryptString("", 17), source.c.a())
+            BottomRightEdit8.Text = String.Format(Module1.DecryptString("", 17), source.Memory.GetCommandRate())
         End SyncLock
     End Sub
 

@@ -11,55 +11,55 @@ Partial Public Class RecordDetailView
         ImageVisible = True
         Me.cpuid = cpuid
 
-        SyncLock data.j
+        SyncLock data.SyncRoot
 
-            tbModel.Text = data.a(cpuid).p()
+            tbModel.Text = data.Processor(cpuid).GetName()
 
-            tbStepping.Text = data.a(cpuid).w()
-            tbCpuID.Text = data.a(cpuid).r()
-            tbExtModel.Text = String.Concat(data.a(cpuid).x(), Module1.DecryptString("", 0), data.a(cpuid).aa())
-            tbExtFamily.Text = String.Concat(data.a(cpuid).q(), Module1.DecryptString("", 0))
-            tbFamily.Text = data.a(cpuid).d()
-            tbType.Text = String.Format(Module1.DecryptString("", 0), data.a(cpuid).a())
-            tbCache.Text = String.Format(Module1.DecryptString("", 0), data.a(cpuid).c())
-            tbDesc.Text = String.Format(Module1.DecryptString("", 0), data.a(cpuid).k())
-            tbCodeName.Text = String.Format(Module1.DecryptString("", 0), data.a(cpuid).h())
-            tbPackage.Text = String.Format(Module1.DecryptString("", 0), data.a(cpuid).ac())
-            tbArch.Text = data.a(cpuid).g()
-            tbCores.Text = String.Join(Module1.DecryptString("", 0), data.a(cpuid).l())
-            tbBrand.Text = data.a(cpuid).b().Length.ToString()
-            tbProcessors.Text = data.a(cpuid).o().ToString()
-            tbMode.Text = String.Format(Module1.DecryptString("", 0), data.a(cpuid).i())
-            tbMcu.Text = String.Format(Module1.DecryptString("", 0), data.a(cpuid).t())
-            If data.a(cpuid).e() = RecordKind.Intel Then
-                If data.a(cpuid).a() >= 6 Then
+            tbStepping.Text = data.Processor(cpuid).GetStepping()
+            tbCpuID.Text = data.Processor(cpuid).GetSignature()
+            tbExtModel.Text = String.Concat(data.Processor(cpuid).GetExtendedModel(), Module1.DecryptString("", 0), data.Processor(cpuid).GetModel())
+            tbExtFamily.Text = String.Concat(data.Processor(cpuid).GetExtendedFamily(), Module1.DecryptString("", 0))
+            tbFamily.Text = data.Processor(cpuid).GetBaseFamily()
+            tbType.Text = String.Format(Module1.DecryptString("", 0), data.Processor(cpuid).GetFamily())
+            tbCache.Text = String.Format(Module1.DecryptString("", 0), data.Processor(cpuid).GetCacheSize())
+            tbDesc.Text = String.Format(Module1.DecryptString("", 0), data.Processor(cpuid).GetSpecification())
+            tbCodeName.Text = String.Format(Module1.DecryptString("", 0), data.Processor(cpuid).GetCodeName())
+            tbPackage.Text = String.Format(Module1.DecryptString("", 0), data.Processor(cpuid).GetPackage())
+            tbArch.Text = data.Processor(cpuid).GetArchitecture()
+            tbCores.Text = String.Join(Module1.DecryptString("", 0), data.Processor(cpuid).GetExtensions())
+            tbBrand.Text = data.Processor(cpuid).GetCores().Length.ToString()
+            tbProcessors.Text = data.Processor(cpuid).GetThreadCount().ToString()
+            tbMode.Text = String.Format(Module1.DecryptString("", 0), data.Processor(cpuid).GetAddressSizes())
+            tbMcu.Text = String.Format(Module1.DecryptString("", 0), data.Processor(cpuid).GetMicrocode())
+            If data.Processor(cpuid).GetVendor() = RecordKind.Intel Then
+                If data.Processor(cpuid).GetFamily() >= 6 Then
                     lbCoreCount.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 0), 1436, New Object() {})
                 End If
             End If
             Try
-                If data.a(cpuid).n() IsNot Nothing Then
-                    pbCpu.BackgroundImage = ImageLoader.GetImage(Reflection.Assembly.GetAssembly(GetType(DataSource)), Module1.DecryptString("", 0) & data.a(cpuid).n().ToLower() & Module1.DecryptString("", 0))
+                If data.Processor(cpuid).GetVendorImageName() IsNot Nothing Then
+                    pbCpu.BackgroundImage = ImageLoader.GetImage(Reflection.Assembly.GetAssembly(GetType(DataSource)), Module1.DecryptString("", 0) & data.Processor(cpuid).GetVendorImageName().ToLower() & Module1.DecryptString("", 0))
                 End If
             Catch ex As Exception
                 ErrorLogger.Log(Module1.DecryptString("", 0), ex)
             End Try
-            If data.a(cpuid).s().Length > 0 Then
+            If data.Processor(cpuid).GetCaches().Length > 0 Then
                 Render(data, 0, lbL4, tbLevel1Col1, tbLevel1Col2, tbLevel1Col3, tbLevel1Col4)
             End If
-            If data.a(cpuid).s().Length > 1 Then
+            If data.Processor(cpuid).GetCaches().Length > 1 Then
                 Render(data, 1, lb1, tbLevel2Col1, tbLevel2Col2, tbLevel2Col3, tbLevel2Col4)
             End If
-            If data.a(cpuid).s().Length > 2 Then
+            If data.Processor(cpuid).GetCaches().Length > 2 Then
                 Render(data, 2, L14, tbLevel3Col1, tbLevel3Col2, tbLevel3Col3, tbLevel3Col4)
             End If
-            If data.a(cpuid).s().Length > 3 Then
+            If data.Processor(cpuid).GetCaches().Length > 3 Then
                 Render(data, 3, L1, tbLevel4Col1, tbLevel4Col2, tbLevel4Col3, tbLevel4Col4)
             End If
-            gcInfo.SetData(data.a(cpuid))
+            gcInfo.SetData(data.Processor(cpuid))
             RenderGroups(data)
 
         End SyncLock
-        data.a(New EventHandler(AddressOf Data_Refresh))
+        data.AddUpdatedHandler(New EventHandler(AddressOf Data_Refresh))
     End Sub
 
     Private Sub BuildLocalization()
@@ -116,9 +116,9 @@ Partial Public Class RecordDetailView
                 If InvokeRequired Then
                     Invoke(New System.Windows.Forms.MethodInvoker(Sub() RefreshData(data)))
                 Else
-                    SyncLock data.j
+                    SyncLock data.SyncRoot
                         RenderGroups(data)
-                        gcInfo.SetData(data.a(cpuid))
+                        gcInfo.SetData(data.Processor(cpuid))
                     End SyncLock
                 End If
             End If
@@ -133,9 +133,9 @@ Partial Public Class RecordDetailView
         second.Enabled = True
         first.Enabled = True
         header.Enabled = True
-        Dim item As LineItem = data.a(cpuid).s()(level)
+        Dim item As LineItem = data.Processor(cpuid).GetCaches()(level)
         Dim kindText As String
-        Select Case item.b()
+        Select Case item.GetKind()
             Case ItemState.Data
                 kindText = Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1437, New Object() {})
             Case ItemState.Instruction
@@ -145,28 +145,28 @@ Partial Public Class RecordDetailView
             Case Else
                 kindText = Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1440, New Object() {})
         End Select
-        header.Text = String.Format(Module1.DecryptString("", 13), item.c(), kindText)
-        first.Text = String.Concat(item.f(), Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1441, New Object() {}))
-        second.Text = String.Concat(Module1.DecryptString("", 13), item.d())
-        third.Text = String.Concat(item.a(), Localizator.[Shared].Translate(Module1.DecryptString("", 13), 2553, New Object() {}))
-        fourth.Text = String.Concat(item.e(), Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1442, New Object() {}))
+        header.Text = String.Format(Module1.DecryptString("", 13), item.GetLevel(), kindText)
+        first.Text = String.Concat(item.GetSizeKb(), Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1441, New Object() {}))
+        second.Text = String.Concat(Module1.DecryptString("", 13), item.GetCount())
+        third.Text = String.Concat(item.GetWays(), Localizator.[Shared].Translate(Module1.DecryptString("", 13), 2553, New Object() {}))
+        fourth.Text = String.Concat(item.GetLineSize(), Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1442, New Object() {}))
     End Sub
 
     Private Sub RenderGroups(ByVal data As DataSource)
         RenderGroup(data, 0, lbFamily, tbRow1Col1, tbRow2Col1)
-        If data.a(cpuid).b().Length > 1 Then
+        If data.Processor(cpuid).GetCores().Length > 1 Then
             RenderGroup(data, 1, lbMcu, tbRow1Col2, tbRow2Col2)
         End If
-        If data.a(cpuid).b().Length > 2 Then
+        If data.Processor(cpuid).GetCores().Length > 2 Then
             RenderGroup(data, 2, lbMode, tbRow1Col3, tbRow2Col3)
         End If
-        If data.a(cpuid).b().Length > 3 Then
+        If data.Processor(cpuid).GetCores().Length > 3 Then
             RenderGroup(data, 3, lbArch, tbRow1Col4, tbRow2Col4)
         End If
-        If data.a(cpuid).b().Length > 4 Then
+        If data.Processor(cpuid).GetCores().Length > 4 Then
             RenderGroup(data, 4, lbPackage, tbRow1Col5, tbRow2Col5)
         End If
-        If data.a(cpuid).b().Length > 5 Then
+        If data.Processor(cpuid).GetCores().Length > 5 Then
             RenderGroup(data, 5, lbBrand, tbRow1Col6, tbRow2Col6)
         End If
     End Sub
@@ -175,7 +175,7 @@ Partial Public Class RecordDetailView
         lower.Enabled = True
         upper.Enabled = True
         header.Enabled = True
-        upper.Text = String.Format(Module1.DecryptString("", 8), data.a(cpuid).b()(index).a())
-        lower.Text = String.Format(Module1.DecryptString("", 8), data.a(cpuid).b()(index).b())
+        upper.Text = String.Format(Module1.DecryptString("", 8), data.Processor(cpuid).GetCores()(index).GetActivity())
+        lower.Text = String.Format(Module1.DecryptString("", 8), data.Processor(cpuid).GetCores()(index).GetTemperature())
     End Sub
 End Class

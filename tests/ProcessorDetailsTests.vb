@@ -44,12 +44,12 @@ Public Class ProcessorDetailsTests
     <Fact>
     Public Sub ProcessorPageShowsTheFiguresOfTheFirstProcessor()
         Using source As New DataSource(), page As New RecordDetailView(source, 0)
-            Dim cpu As ProcessorRecord = source.a(0)
-            Assert.Equal(cpu.p(), Member(Of Control)(page, "tbModel").Text)
-            Assert.Equal(cpu.r(), Member(Of Control)(page, "tbCpuID").Text)
-            Assert.Equal(CStr(cpu.b().Length), Member(Of Control)(page, "tbBrand").Text)
-            Assert.Equal(CStr(cpu.o()), Member(Of Control)(page, "tbProcessors").Text)
-            Assert.Equal(CStr(cpu.s()(0).f()), Member(Of Control)(page, "tbLevel1Col1").Text)
+            Dim cpu As ProcessorRecord = source.Processor(0)
+            Assert.Equal(cpu.GetName(), Member(Of Control)(page, "tbModel").Text)
+            Assert.Equal(cpu.GetSignature(), Member(Of Control)(page, "tbCpuID").Text)
+            Assert.Equal(CStr(cpu.GetCores().Length), Member(Of Control)(page, "tbBrand").Text)
+            Assert.Equal(CStr(cpu.GetThreadCount()), Member(Of Control)(page, "tbProcessors").Text)
+            Assert.Equal(CStr(cpu.GetCaches()(0).GetSizeKb()), Member(Of Control)(page, "tbLevel1Col1").Text)
             Assert.Same(cpu, Member(Of ChartSource)(Member(Of ChartControl)(page, "gcInfo"), "m_dataSource"))
         End Using
     End Sub
@@ -57,7 +57,7 @@ Public Class ProcessorDetailsTests
     <Fact>
     Public Sub ChartDrawsAColumnForEachCoreAndNoMore()
         Using source As New DataSource(), chart As New ChartControl() With {.Size = New Size(430, 120)}
-            chart.SetData(source.a(0))
+            chart.SetData(source.Processor(0))
             Using picture As New Bitmap(chart.Width, chart.Height)
                 chart.DrawToBitmap(picture, New Rectangle(Point.Empty, chart.Size))
                 For n As Integer = 0 To 3
@@ -68,7 +68,7 @@ Public Class ProcessorDetailsTests
                             drawn = drawn OrElse CInt(pixel.R) + pixel.G + pixel.B < 200
                         Next
                     Next
-                    Assert.Equal(n < source.a(0).GetDisks().Length, drawn)
+                    Assert.Equal(n < source.Processor(0).GetCores().Length, drawn)
                 Next
             End Using
         End Using
@@ -84,9 +84,9 @@ Public Class ProcessorDetailsTests
     <Fact>
     Public Sub InfoSheetShowsTheBoardAndMemoryOfItsSource()
         Using source As New DataSource(), sheet As New DetailsPanel(source)
-            Assert.Equal(source.c.f().ToString(), Member(Of Control)(sheet, "TopRightEdit2").Text)
-            Assert.Equal(source.b.b(), Member(Of Control)(sheet, "TopLeftEdit5").Text)
-            Assert.Equal(source.b.j(), Member(Of Control)(sheet, "MiddleLeftEdit1").Text)
+            Assert.Equal(source.Memory.GetSizeMb().ToString(), Member(Of Control)(sheet, "TopRightEdit2").Text)
+            Assert.Equal(source.Board.GetChipsetRevision(), Member(Of Control)(sheet, "TopLeftEdit5").Text)
+            Assert.Equal(source.Board.GetBiosBrand(), Member(Of Control)(sheet, "MiddleLeftEdit1").Text)
         End Using
     End Sub
 
@@ -100,7 +100,7 @@ Public Class ProcessorDetailsTests
             Dim size As Control = Member(Of Control)(sheet, "TopRightEdit2")
             size.Text = ""
             GetType(DetailsPanel).GetMethod("OnDataSourceUpdated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(sheet, {source, EventArgs.Empty})
-            Assert.Equal(source.c.f().ToString(), size.Text)
+            Assert.Equal(source.Memory.GetSizeMb().ToString(), size.Text)
         End Using
     End Sub
 
@@ -112,7 +112,7 @@ Public Class ProcessorDetailsTests
             host.Show()
             Application.DoEvents()
             Dim sheet As DetailsPanel = Assert.IsType(Of DetailsPanel)(panel.GetItems().Single())
-            Assert.Equal(source.c.f().ToString(), Member(Of Control)(sheet, "TopRightEdit2").Text)
+            Assert.Equal(source.Memory.GetSizeMb().ToString(), Member(Of Control)(sheet, "TopRightEdit2").Text)
         End Using
     End Sub
 
@@ -123,7 +123,7 @@ Public Class ProcessorDetailsTests
             Assert.Equal(record.SelNumber, Member(Of Control)(sheet, "tx_selection_number").Text)
             Assert.StartsWith(record.ProductName, Member(Of Control)(sheet, "tx_product_name").Text)
             Assert.Equal(record.ProductCode, Member(Of Control)(sheet, "tx_product_code").Text)
-            Assert.Equal(CStr(record.Materials(0).mm_in), Member(Of Control)(sheet, "tx_material1_mark").Text)
+            Assert.Equal(CStr(record.Materials(0).SizeKb), Member(Of Control)(sheet, "tx_material1_mark").Text)
             Dim table As TableLayoutPanel = Member(Of TableLayoutPanel)(sheet, "tbl_main")
             ' Each label, then its value
             Dim pairs() As String = {"lb_design_selection_number", "tx_selection_number", "lb_design_product_name", "tx_product_name",

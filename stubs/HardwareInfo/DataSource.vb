@@ -16,7 +16,7 @@ Namespace HardwareInfo
         Implements IDisposable
 
         ' Held while the records are read or updated
-        Public ReadOnly j As New Object()
+        Public ReadOnly SyncRoot As New Object()
 
         Private ReadOnly _processors As List(Of ProcessorRecord)
         Private ReadOnly _timer As Timer
@@ -34,18 +34,18 @@ Namespace HardwareInfo
         End Sub
 
         ' The main board, its chipset and BIOS
-        Public ReadOnly Property b As New BoardRecord()
+        Public ReadOnly Property Board As New BoardRecord()
 
         ' The memory
-        Public ReadOnly Property c As New MemoryRecord()
+        Public ReadOnly Property Memory As New MemoryRecord()
 
         ' A processor package, by its index
-        Public Function a(ByVal index As Integer) As ProcessorRecord
+        Public Function Processor(ByVal index As Integer) As ProcessorRecord
             Return _processors(index)
         End Function
 
         ' Tells the handler after each update (on the library's own thread)
-        Public Sub a(ByVal handler As EventHandler)
+        Public Sub AddUpdatedHandler(ByVal handler As EventHandler)
             AddHandler Updated, handler
         End Sub
 
@@ -60,7 +60,7 @@ Namespace HardwareInfo
             Try
                 Dim logical As List(Of Dictionary(Of String, String)) = LogicalProcessors()
                 Dim temperature As Single? = Celsius()
-                SyncLock j
+                SyncLock SyncRoot
                     For Each processor As ProcessorRecord In _processors
                         processor.Update(logical, temperature)
                     Next

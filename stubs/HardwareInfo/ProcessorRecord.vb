@@ -22,7 +22,7 @@ Namespace HardwareInfo
     ''' What the chart draws: a column a core, with its clock against a threshold, and its temperature
     ''' </summary>
     Public MustInherit Class ChartSource
-        Public MustOverride Function GetDisks() As CoreItem()
+        Public MustOverride Function GetCores() As CoreItem()
         Public MustOverride Function GetThreshold() As Integer
     End Class
 
@@ -47,7 +47,7 @@ Namespace HardwareInfo
             Update(logical, Celsius())
             ' The nominal clock where the machine tells it, else the first clock read
             Dim baseKhz As Long = Number(ReadText("/sys/devices/system/cpu/cpu" & Field(_info, "processor") & "/cpufreq/base_frequency"))
-            _threshold = If(baseKhz > 0, CInt(baseKhz \ 1000), CInt(_cores(0).a()))
+            _threshold = If(baseKhz > 0, CInt(baseKhz \ 1000), CInt(_cores(0).GetActivity()))
         End Sub
 
         Friend Sub Update(ByVal logical As List(Of Dictionary(Of String, String)), ByVal celsius As Single?)
@@ -60,27 +60,22 @@ Namespace HardwareInfo
         End Sub
 
         ' Family
-        Public Function a() As Integer
+        Public Function GetFamily() As Integer
             Return CInt(Number(Field(_info, "cpu family")))
         End Function
 
-        ' The cores
-        Public Function b() As CoreItem()
-            Return _cores
-        End Function
-
         ' Cache size
-        Public Function c() As String
+        Public Function GetCacheSize() As String
             Return Field(_info, "cache size")
         End Function
 
         ' Family as the identification has it: up to 15, the rest is the extended family (hex)
-        Public Function d() As String
-            Return Math.Min(a(), 15).ToString("X")
+        Public Function GetBaseFamily() As String
+            Return Math.Min(GetFamily(), 15).ToString("X")
         End Function
 
         ' Vendor
-        Public Function e() As RecordKind
+        Public Function GetVendor() As RecordKind
             Select Case Field(_info, "vendor_id")
                 Case "GenuineIntel"
                     Return RecordKind.Intel
@@ -91,87 +86,87 @@ Namespace HardwareInfo
         End Function
 
         ' Architecture
-        Public Function g() As String
+        Public Function GetArchitecture() As String
             Return Runtime.InteropServices.RuntimeInformation.OSArchitecture.ToString()
         End Function
 
         ' Code name: the machine doesn't tell it
-        Public Function h() As String
+        Public Function GetCodeName() As String
             Return ""
         End Function
 
         ' Address sizes
-        Public Function i() As String
+        Public Function GetAddressSizes() As String
             Return Field(_info, "address sizes")
         End Function
 
         ' Specification: the full name
-        Public Function k() As String
+        Public Function GetSpecification() As String
             Return Field(_info, "model name")
         End Function
 
         ' Instruction set extensions
-        Public Function l() As String()
+        Public Function GetExtensions() As String()
             Return Field(_info, "flags").Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
         End Function
 
         ' The vendor's picture name, Nothing for another vendor
-        Public Function n() As String
-            Return If(e() = RecordKind.Other, Nothing, e().ToString())
+        Public Function GetVendorImageName() As String
+            Return If(GetVendor() = RecordKind.Other, Nothing, GetVendor().ToString())
         End Function
 
         ' Logical processors
-        Public Function o() As Integer
+        Public Function GetThreadCount() As Integer
             Return _threads
         End Function
 
         ' Name
-        Public Function p() As String
+        Public Function GetName() As String
             Return Field(_info, "model name")
         End Function
 
         ' Extended family (hex)
-        Public Function q() As String
-            Return Math.Max(a() - 15, 0).ToString("X")
+        Public Function GetExtendedFamily() As String
+            Return Math.Max(GetFamily() - 15, 0).ToString("X")
         End Function
 
         ' Identification signature: extended family, extended model, family, model, stepping (hex)
-        Public Function r() As String
+        Public Function GetSignature() As String
             Dim model As Long = Number(Field(_info, "model"))
-            Return ((CLng(Math.Max(a() - 15, 0)) << 20) Or ((model >> 4) << 16) Or (CLng(Math.Min(a(), 15)) << 8) Or ((model And &HF) << 4) Or Number(w())).ToString("X")
+            Return ((CLng(Math.Max(GetFamily() - 15, 0)) << 20) Or ((model >> 4) << 16) Or (CLng(Math.Min(GetFamily(), 15)) << 8) Or ((model And &HF) << 4) Or Number(GetStepping())).ToString("X")
         End Function
 
         ' Caches
-        Public Function s() As LineItem()
+        Public Function GetCaches() As LineItem()
             Return _caches
         End Function
 
         ' Microcode revision
-        Public Function t() As String
+        Public Function GetMicrocode() As String
             Return Field(_info, "microcode")
         End Function
 
         ' Stepping
-        Public Function w() As String
+        Public Function GetStepping() As String
             Return Field(_info, "stepping")
         End Function
 
         ' Extended model (hex)
-        Public Function x() As String
+        Public Function GetExtendedModel() As String
             Return (Number(Field(_info, "model")) >> 4).ToString("X")
         End Function
 
         ' Model (hex)
-        Public Function aa() As String
+        Public Function GetModel() As String
             Return (Number(Field(_info, "model")) And &HF).ToString("X")
         End Function
 
         ' Package: the machine doesn't tell it
-        Public Function ac() As String
+        Public Function GetPackage() As String
             Return ""
         End Function
 
-        Public Overrides Function GetDisks() As CoreItem()
+        Public Overrides Function GetCores() As CoreItem()
             Return _cores
         End Function
 
@@ -204,21 +199,13 @@ Namespace HardwareInfo
         End Sub
 
         ' Clock in MHz
-        Public Function a() As Single
+        Public Function GetActivity() As Single
             Return _clock
         End Function
 
         ' Temperature, Nothing where the machine tells none
-        Public Function b() As Temperature
-            Return _temperature
-        End Function
-
-        Public Function GetActivity() As Single
-            Return a()
-        End Function
-
         Public Function GetTemperature() As Temperature
-            Return b()
+            Return _temperature
         End Function
 
     End Class
@@ -283,32 +270,32 @@ Namespace HardwareInfo
         End Sub
 
         ' Ways of associativity
-        Public Function a() As Integer
+        Public Function GetWays() As Integer
             Return _ways
         End Function
 
         ' Data, instructions or both
-        Public Function b() As ItemState
+        Public Function GetKind() As ItemState
             Return _kind
         End Function
 
         ' Level
-        Public Function c() As Integer
+        Public Function GetLevel() As Integer
             Return _level
         End Function
 
         ' How many the package has
-        Public Function d() As Integer
+        Public Function GetCount() As Integer
             Return _instances
         End Function
 
         ' Line size in bytes
-        Public Function e() As Integer
+        Public Function GetLineSize() As Integer
             Return _lineSize
         End Function
 
         ' Size in KB
-        Public Function f() As Integer
+        Public Function GetSizeKb() As Integer
             Return _sizeKb
         End Function
 

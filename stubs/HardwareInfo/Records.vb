@@ -21,52 +21,52 @@ Namespace HardwareInfo
         End Function
 
         ' Manufacturer
-        Public Function g() As String
+        Public Function GetManufacturer() As String
             Return Dmi("board_vendor")
         End Function
 
         ' Model
-        Public Function n() As String
+        Public Function GetModel() As String
             Return Dmi("board_name")
         End Function
 
         ' Revision
-        Public Function i() As String
+        Public Function GetRevision() As String
             Return Dmi("board_version")
         End Function
 
         ' Chipset: vendor, model, revision
-        Public Function c() As String
+        Public Function GetChipsetVendor() As String
             Return Bridge("0x0600", "vendor")
         End Function
 
-        Public Function k() As String
+        Public Function GetChipsetModel() As String
             Return Bridge("0x0600", "device")
         End Function
 
-        Public Function b() As String
+        Public Function GetChipsetRevision() As String
             Return Bridge("0x0600", "revision")
         End Function
 
         ' South bridge: vendor, model
-        Public Function h() As String
+        Public Function GetSouthBridgeVendor() As String
             Return Bridge("0x0601", "vendor")
         End Function
 
-        Public Function f() As String
+        Public Function GetSouthBridgeModel() As String
             Return Bridge("0x0601", "device")
         End Function
 
         ' BIOS: brand, version, date
-        Public Function j() As String
+        Public Function GetBiosBrand() As String
             Return Dmi("bios_vendor")
         End Function
 
-        Public Function d() As String
+        Public Function GetBiosVersion() As String
             Return Dmi("bios_version")
         End Function
 
-        Public Function l() As String
+        Public Function GetBiosDate() As String
             Return Dmi("bios_date")
         End Function
 
@@ -78,43 +78,43 @@ Namespace HardwareInfo
     Public Class MemoryRecord
 
         ' Size in MB
-        Public Function f() As Long
+        Public Function GetSizeMb() As Long
             Return Number(Field(Blocks("/proc/meminfo").FirstOrDefault(), "MemTotal").Split(" "c)(0)) \ 1024
         End Function
 
         ' Type
-        Public Function c() As String
+        Public Function GetMemoryType() As String
             Return ""
         End Function
 
         ' Channels
-        Public Function d() As String
+        Public Function GetChannels() As String
             Return ""
         End Function
 
         ' Clock
-        Public Function b() As String
+        Public Function GetClock() As String
             Return ""
         End Function
 
         ' Timings: CAS latency, RAS to CAS delay, RAS precharge, cycle time; command rate
-        Public Function g() As String
+        Public Function GetCasLatency() As String
             Return ""
         End Function
 
-        Public Function i() As String
+        Public Function GetRasToCasDelay() As String
             Return ""
         End Function
 
-        Public Function e() As String
+        Public Function GetRasPrecharge() As String
             Return ""
         End Function
 
-        Public Function j() As String
+        Public Function GetCycleTime() As String
             Return ""
         End Function
 
-        Public Function a() As String
+        Public Function GetCommandRate() As String
             Return ""
         End Function
 
@@ -138,14 +138,14 @@ Namespace HardwareInfo
         ' Number, name, vendor, stepping, full name, identification signature, family and model
         Friend Sub New(ByVal processor As ProcessorRecord, ByVal index As Integer)
             SelNumber = CStr(index)
-            ProductName = processor.p()
-            NominationCode = processor.e().ToString()
-            ModificationName = processor.w()
-            ProductFullName = processor.k()
-            ProductCode = processor.r()
-            DesignSmall = processor.d()
-            DesignBig = processor.x() & processor.aa()
-            Materials = processor.s().Select(Function(cache) New ItemCategory(cache)).ToArray()
+            ProductName = processor.GetName()
+            NominationCode = processor.GetVendor().ToString()
+            ModificationName = processor.GetStepping()
+            ProductFullName = processor.GetSpecification()
+            ProductCode = processor.GetSignature()
+            DesignSmall = processor.GetBaseFamily()
+            DesignBig = processor.GetExtendedModel() & processor.GetModel()
+            Materials = processor.GetCaches().Select(Function(cache) New ItemCategory(cache)).ToArray()
         End Sub
 
         ''' <summary>
@@ -153,22 +153,22 @@ Namespace HardwareInfo
         ''' </summary>
         Public Class ItemCategory
 
-            Public ReadOnly mk_in As Integer
-            Public ReadOnly mq_in As ItemState
-            Public ReadOnly mm_in As Integer
-            Public ReadOnly mi_in As Integer
-            Public ReadOnly mh_in As Integer
-            Public ReadOnly mt_in As Integer
-            Public ReadOnly mg_in As Integer
+            Public ReadOnly Level As Integer
+            Public ReadOnly Kind As ItemState
+            Public ReadOnly SizeKb As Integer
+            Public ReadOnly Ways As Integer
+            Public ReadOnly LineSize As Integer
+            Public ReadOnly Count As Integer
+            Public ReadOnly TotalSizeKb As Integer
 
             Friend Sub New(ByVal cache As LineItem)
-                mk_in = cache.c()
-                mq_in = cache.b()
-                mm_in = cache.f()
-                mi_in = cache.a()
-                mh_in = cache.e()
-                mt_in = cache.d()
-                mg_in = cache.f() * cache.d()
+                Level = cache.GetLevel()
+                Kind = cache.GetKind()
+                SizeKb = cache.GetSizeKb()
+                Ways = cache.GetWays()
+                LineSize = cache.GetLineSize()
+                Count = cache.GetCount()
+                TotalSizeKb = cache.GetSizeKb() * cache.GetCount()
             End Sub
 
         End Class
