@@ -81,19 +81,19 @@ Partial Class RecordDetailView
         Me.labl1 = New DevExpress.XtraEditors.LabelControl()
         Me.tbLevel4Col3 = New DevExpress.XtraEditors.TextEdit()
         Me.tbLevel4Col2 = New DevExpress.XtraEditors.TextEdit()
-        Me.L1 = New DevExpress.XtraEditors.LabelControl()
+        Me.lbLevel4 = New DevExpress.XtraEditors.LabelControl()
         Me.tbLevel4Col1 = New DevExpress.XtraEditors.TextEdit()
         Me.tbLevel3Col3 = New DevExpress.XtraEditors.TextEdit()
         Me.tbLevel3Col2 = New DevExpress.XtraEditors.TextEdit()
-        Me.L14 = New DevExpress.XtraEditors.LabelControl()
+        Me.lbLevel3 = New DevExpress.XtraEditors.LabelControl()
         Me.tbLevel3Col1 = New DevExpress.XtraEditors.TextEdit()
         Me.tbLevel2Col3 = New DevExpress.XtraEditors.TextEdit()
         Me.tbLevel2Col2 = New DevExpress.XtraEditors.TextEdit()
-        Me.lb1 = New DevExpress.XtraEditors.LabelControl()
+        Me.lbLevel2 = New DevExpress.XtraEditors.LabelControl()
         Me.tbLevel2Col1 = New DevExpress.XtraEditors.TextEdit()
         Me.tbLevel1Col3 = New DevExpress.XtraEditors.TextEdit()
         Me.tbLevel1Col2 = New DevExpress.XtraEditors.TextEdit()
-        Me.lbL4 = New DevExpress.XtraEditors.LabelControl()
+        Me.lbLevel1 = New DevExpress.XtraEditors.LabelControl()
         Me.tbLevel1Col1 = New DevExpress.XtraEditors.TextEdit()
         Me.gcInfo = New ChartControl()
         CType(Me.tbModel.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -819,19 +819,19 @@ Partial Class RecordDetailView
         Me.GroupControl1.Controls.Add(Me.labl1)
         Me.GroupControl1.Controls.Add(Me.tbLevel4Col3)
         Me.GroupControl1.Controls.Add(Me.tbLevel4Col2)
-        Me.GroupControl1.Controls.Add(Me.L1)
+        Me.GroupControl1.Controls.Add(Me.lbLevel4)
         Me.GroupControl1.Controls.Add(Me.tbLevel4Col1)
         Me.GroupControl1.Controls.Add(Me.tbLevel3Col3)
         Me.GroupControl1.Controls.Add(Me.tbLevel3Col2)
-        Me.GroupControl1.Controls.Add(Me.L14)
+        Me.GroupControl1.Controls.Add(Me.lbLevel3)
         Me.GroupControl1.Controls.Add(Me.tbLevel3Col1)
         Me.GroupControl1.Controls.Add(Me.tbLevel2Col3)
         Me.GroupControl1.Controls.Add(Me.tbLevel2Col2)
-        Me.GroupControl1.Controls.Add(Me.lb1)
+        Me.GroupControl1.Controls.Add(Me.lbLevel2)
         Me.GroupControl1.Controls.Add(Me.tbLevel2Col1)
         Me.GroupControl1.Controls.Add(Me.tbLevel1Col3)
         Me.GroupControl1.Controls.Add(Me.tbLevel1Col2)
-        Me.GroupControl1.Controls.Add(Me.lbL4)
+        Me.GroupControl1.Controls.Add(Me.lbLevel1)
         Me.GroupControl1.Controls.Add(Me.tbLevel1Col1)
         Me.GroupControl1.Location = New System.Drawing.Point(503, 298)
         Me.GroupControl1.Name = Module1.DecryptString("", 0)
@@ -944,18 +944,18 @@ Partial Class RecordDetailView
         Me.tbLevel4Col2.Size = New System.Drawing.Size(53, 20)
         Me.tbLevel4Col2.TabIndex = 81
         '
-        'L1
+        'lbLevel4
         '
-        Me.L1.Appearance.Options.UseTextOptions = True
-        Me.L1.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
-        Me.L1.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Vertical
-        Me.L1.Enabled = False
-        Me.L1.Location = New System.Drawing.Point(5, 120)
-        Me.L1.Name = Module1.DecryptString("", 0)
-        Me.L1.Size = New System.Drawing.Size(57, 13)
-        Me.L1.TabIndex = 79
-        Me.L1.Text = Module1.DecryptString("", 0)
-        Me.L1.ToolTip = Module1.DecryptString("", 0)
+        Me.lbLevel4.Appearance.Options.UseTextOptions = True
+        Me.lbLevel4.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.lbLevel4.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Vertical
+        Me.lbLevel4.Enabled = False
+        Me.lbLevel4.Location = New System.Drawing.Point(5, 120)
+        Me.lbLevel4.Name = Module1.DecryptString("", 0)
+        Me.lbLevel4.Size = New System.Drawing.Size(57, 13)
+        Me.lbLevel4.TabIndex = 79
+        Me.lbLevel4.Text = Module1.DecryptString("", 0)
+        Me.lbLevel4.ToolTip = Module1.DecryptString("", 0)
         '
         'tbLevel4Col1
         '
@@ -994,18 +994,18 @@ Partial Class RecordDetailView
         Me.tbLevel3Col2.Size = New System.Drawing.Size(53, 20)
         Me.tbLevel3Col2.TabIndex = 77
         '
-        'L14
+        'lbLevel3
         '
-        Me.L14.Appearance.Options.UseTextOptions = True
-        Me.L14.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
-        Me.L14.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Vertical
-        Me.L14.Enabled = False
-        Me.L14.Location = New System.Drawing.Point(5, 94)
-        Me.L14.Name = Module1.DecryptString("", 0)
-        Me.L14.Size = New System.Drawing.Size(57, 13)
-        Me.L14.TabIndex = 75
-        Me.L14.Text = Module1.DecryptString("", 0)
-        Me.L14.ToolTip = Module1.DecryptString("", 0)
+        Me.lbLevel3.Appearance.Options.UseTextOptions = True
+        Me.lbLevel3.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.lbLevel3.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Vertical
+        Me.lbLevel3.Enabled = False
+        Me.lbLevel3.Location = New System.Drawing.Point(5, 94)
+        Me.lbLevel3.Name = Module1.DecryptString("", 0)
+        Me.lbLevel3.Size = New System.Drawing.Size(57, 13)
+        Me.lbLevel3.TabIndex = 75
+        Me.lbLevel3.Text = Module1.DecryptString("", 0)
+        Me.lbLevel3.ToolTip = Module1.DecryptString("", 0)
         '
         'tbLevel3Col1
         '
@@ -1043,17 +1043,17 @@ Partial Class RecordDetailView
         Me.tbLevel2Col2.Size = New System.Drawing.Size(53, 20)
         Me.tbLevel2Col2.TabIndex = 73
         '
-        'lb1
+        'lbLevel2
         '
-        Me.lb1.Appearance.Options.UseTextOptions = True
-        Me.lb1.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
-        Me.lb1.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Vertical
-        Me.lb1.Enabled = False
-        Me.lb1.Location = New System.Drawing.Point(5, 68)
-        Me.lb1.Name = Module1.DecryptString("", 0)
-        Me.lb1.Size = New System.Drawing.Size(57, 13)
-        Me.lb1.TabIndex = 71
-        Me.lb1.Text = Module1.DecryptString("", 0)
+        Me.lbLevel2.Appearance.Options.UseTextOptions = True
+        Me.lbLevel2.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.lbLevel2.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Vertical
+        Me.lbLevel2.Enabled = False
+        Me.lbLevel2.Location = New System.Drawing.Point(5, 68)
+        Me.lbLevel2.Name = Module1.DecryptString("", 0)
+        Me.lbLevel2.Size = New System.Drawing.Size(57, 13)
+        Me.lbLevel2.TabIndex = 71
+        Me.lbLevel2.Text = Module1.DecryptString("", 0)
         '
         'tbLevel2Col1
         '
@@ -1092,17 +1092,17 @@ Partial Class RecordDetailView
         Me.tbLevel1Col2.Size = New System.Drawing.Size(53, 20)
         Me.tbLevel1Col2.TabIndex = 69
         '
-        'lbL4
+        'lbLevel1
         '
-        Me.lbL4.Appearance.Options.UseTextOptions = True
-        Me.lbL4.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
-        Me.lbL4.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Vertical
-        Me.lbL4.Enabled = False
-        Me.lbL4.Location = New System.Drawing.Point(5, 42)
-        Me.lbL4.Name = Module1.DecryptString("", 0)
-        Me.lbL4.Size = New System.Drawing.Size(57, 13)
-        Me.lbL4.TabIndex = 68
-        Me.lbL4.Text = Module1.DecryptString("", 0)
+        Me.lbLevel1.Appearance.Options.UseTextOptions = True
+        Me.lbLevel1.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.lbLevel1.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Vertical
+        Me.lbLevel1.Enabled = False
+        Me.lbLevel1.Location = New System.Drawing.Point(5, 42)
+        Me.lbLevel1.Name = Module1.DecryptString("", 0)
+        Me.lbLevel1.Size = New System.Drawing.Size(57, 13)
+        Me.lbLevel1.TabIndex = 68
+        Me.lbLevel1.Text = Module1.DecryptString("", 0)
         '
         'tbLevel1Col1
         '
@@ -1248,19 +1248,19 @@ Partial Class RecordDetailView
     Private WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
     Private WithEvents tbLevel1Col3 As DevExpress.XtraEditors.TextEdit
     Private WithEvents tbLevel1Col2 As DevExpress.XtraEditors.TextEdit
-    Private WithEvents lbL4 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents lbLevel1 As DevExpress.XtraEditors.LabelControl
     Private WithEvents tbLevel1Col1 As DevExpress.XtraEditors.TextEdit
     Private WithEvents tbLevel4Col3 As DevExpress.XtraEditors.TextEdit
     Private WithEvents tbLevel4Col2 As DevExpress.XtraEditors.TextEdit
-    Private WithEvents L1 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents lbLevel4 As DevExpress.XtraEditors.LabelControl
     Private WithEvents tbLevel4Col1 As DevExpress.XtraEditors.TextEdit
     Private WithEvents tbLevel3Col3 As DevExpress.XtraEditors.TextEdit
     Private WithEvents tbLevel3Col2 As DevExpress.XtraEditors.TextEdit
-    Private WithEvents L14 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents lbLevel3 As DevExpress.XtraEditors.LabelControl
     Private WithEvents tbLevel3Col1 As DevExpress.XtraEditors.TextEdit
     Private WithEvents tbLevel2Col3 As DevExpress.XtraEditors.TextEdit
     Private WithEvents tbLevel2Col2 As DevExpress.XtraEditors.TextEdit
-    Private WithEvents lb1 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents lbLevel2 As DevExpress.XtraEditors.LabelControl
     Private WithEvents tbLevel2Col1 As DevExpress.XtraEditors.TextEdit
     Private WithEvents tbProcessors As DevExpress.XtraEditors.TextEdit
     Private WithEvents tbBrand As DevExpress.XtraEditors.TextEdit

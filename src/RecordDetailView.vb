@@ -44,16 +44,16 @@ Partial Public Class RecordDetailView
                 ErrorLogger.Log(Module1.DecryptString("", 0), ex)
             End Try
             If data.Processor(cpuid).GetCaches().Length > 0 Then
-                Render(data, 0, lbL4, tbLevel1Col1, tbLevel1Col2, tbLevel1Col3, tbLevel1Col4)
+                Render(data, 0, lbLevel1, tbLevel1Col1, tbLevel1Col2, tbLevel1Col3, tbLevel1Col4)
             End If
             If data.Processor(cpuid).GetCaches().Length > 1 Then
-                Render(data, 1, lb1, tbLevel2Col1, tbLevel2Col2, tbLevel2Col3, tbLevel2Col4)
+                Render(data, 1, lbLevel2, tbLevel2Col1, tbLevel2Col2, tbLevel2Col3, tbLevel2Col4)
             End If
             If data.Processor(cpuid).GetCaches().Length > 2 Then
-                Render(data, 2, L14, tbLevel3Col1, tbLevel3Col2, tbLevel3Col3, tbLevel3Col4)
+                Render(data, 2, lbLevel3, tbLevel3Col1, tbLevel3Col2, tbLevel3Col3, tbLevel3Col4)
             End If
             If data.Processor(cpuid).GetCaches().Length > 3 Then
-                Render(data, 3, L1, tbLevel4Col1, tbLevel4Col2, tbLevel4Col3, tbLevel4Col4)
+                Render(data, 3, lbLevel4, tbLevel4Col1, tbLevel4Col2, tbLevel4Col3, tbLevel4Col4)
             End If
             gcInfo.SetData(data.Processor(cpuid))
             RenderGroups(data)
@@ -97,12 +97,12 @@ Partial Public Class RecordDetailView
         Me.labl3.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1467, New Object() {})
         Me.labl2.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1468, New Object() {})
         Me.labl1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 2558, New Object() {})
-        Me.L1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1469, New Object() {})
-        Me.L1.ToolTip = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1470, New Object() {})
-        Me.L14.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1469, New Object() {})
-        Me.L14.ToolTip = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1470, New Object() {})
-        Me.lb1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1469, New Object() {})
-        Me.lbL4.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1469, New Object() {})
+        Me.lbLevel4.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1469, New Object() {})
+        Me.lbLevel4.ToolTip = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1470, New Object() {})
+        Me.lbLevel3.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1469, New Object() {})
+        Me.lbLevel3.ToolTip = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1470, New Object() {})
+        Me.lbLevel2.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1469, New Object() {})
+        Me.lbLevel1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1469, New Object() {})
         Title = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1443, New Object() {})
     End Sub
 
