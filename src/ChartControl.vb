@@ -102,7 +102,7 @@ Public Class ChartControl
       ' Draw temperature scale
       lineStep = Me.m_panelHeight \ 6
       For j As Integer = 0 To 6
-        Dim degrees As Integer = j * 120 \ 6
+        Dim degrees As Integer = j * MaxScale \ 6
         Dim degreeText As String
 
         If showFahrenheit Then
@@ -133,7 +133,7 @@ Public Class ChartControl
         Dim valueE As Single
 
         ' Draw maximum
-        currentPoint = locE.Y + Me.m_panelHeight - Me.m_dataSource.GetCores()(n).GetTemperature().GetMaximum() * Me.m_panelHeight / 120.0F
+        currentPoint = locE.Y + Me.m_panelHeight - Me.m_dataSource.GetCores()(n).GetTemperature().GetMaximum() * Me.m_panelHeight / MaxScale
         g.DrawLine(New Pen(Color.Red, 1), locE.X + Me.m_panelWidth \ 2 + 5, currentPoint, locE.X + Me.m_panelWidth - 4, currentPoint)
 
         If showFahrenheit Then
@@ -144,7 +144,7 @@ Public Class ChartControl
         g.DrawString(valueE.ToString(), screenFont, New SolidBrush(Color.Red), locE.X + Me.m_panelWidth - 4, currentPoint - 12)
 
         ' Draw minimum
-        currentPoint = locE.Y + Me.m_panelHeight - Me.m_dataSource.GetCores()(n).GetTemperature().GetMinimum() * Me.m_panelHeight / 120.0F
+        currentPoint = locE.Y + Me.m_panelHeight - Me.m_dataSource.GetCores()(n).GetTemperature().GetMinimum() * Me.m_panelHeight / MaxScale
         g.DrawLine(New Pen(Color.Green, 1), locE.X + Me.m_panelWidth \ 2 + 5, currentPoint, locE.X + Me.m_panelWidth - 4, currentPoint)
 
         If showFahrenheit Then
@@ -156,13 +156,13 @@ Public Class ChartControl
 
         ' Draw current value
         Dim barValue As Single
-        If currentTemp <= 120.0F Then
+        If currentTemp <= MaxScale Then
           barValue = currentTemp
         Else
-          barValue = 120.0F
+          barValue = MaxScale
         End If
 
-        currentPoint = Fix(locE.Y + Me.m_panelHeight - barValue * Me.m_panelHeight / 120.0F)
+        currentPoint = Fix(locE.Y + Me.m_panelHeight - barValue * Me.m_panelHeight / MaxScale)
         barX = locE.X + Me.m_panelWidth \ 2 + 4
         g.DrawLine(New Pen(Color.Red, 2), barX, locE.Y + Me.m_panelHeight, barX, currentPoint)
       End If
