@@ -3,19 +3,19 @@
 ''' Then it returns the color of the category with the highest value.
 ''' </summary>
 Public Class ColorMapper
-    Private mAxisValues As List(Of Category)
-    Private mGridValues As List(Of Integer)
+    Private mCategories As List(Of Category)
+    Private mPercents As List(Of Integer)
 
     Private Sub Init()
-        mAxisValues = New List(Of Category)
-        mGridValues = New List(Of Integer)
+        mCategories = New List(Of Category)
+        mPercents = New List(Of Integer)
     End Sub
 
     Public Sub AddEntry(ByVal category As Category, ByVal percent As Integer)
-        If (mAxisValues Is Nothing) Then Init()
+        If (mCategories Is Nothing) Then Init()
 
-        mAxisValues.Add(category)
-        mGridValues.Add(percent)
+        mCategories.Add(category)
+        mPercents.Add(percent)
 
     End Sub
 
@@ -25,23 +25,23 @@ Public Class ColorMapper
     ''' With no entries the color of the first category is returned.
     ''' </summary>
     Public Function GetDominantColor() As System.Drawing.Color
-        Dim gVal As Integer
-        Dim IndexValue As Integer
+        Dim highest As Integer
+        Dim highestIndex As Integer
 
-        If (mAxisValues Is Nothing) Then
+        If (mCategories Is Nothing) Then
             Return ToColor(Category.First)
         Else
-            gVal = mGridValues(0)
-            IndexValue = 0
+            highest = mPercents(0)
+            highestIndex = 0
 
-            For i As Integer = 1 To mGridValues.Count - 1
-                If (gVal < mGridValues(i)) Then
-                    gVal = mGridValues(i)
-                    IndexValue = i
+            For i As Integer = 1 To mPercents.Count - 1
+                If (highest < mPercents(i)) Then
+                    highest = mPercents(i)
+                    highestIndex = i
                 End If
             Next
 
-            Return ToColor(mAxisValues(IndexValue))
+            Return ToColor(mCategories(highestIndex))
         End If
     End Function
 
