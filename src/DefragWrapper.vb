@@ -6,7 +6,7 @@ Public Class DefragMonitor
 
 	Private _defragInfo As DefragData
 	Private defragCurrentFile As String
-	Private tempWait As Boolean
+	Private _running As Boolean
 	Private _tasks() As DefragTask
 	Private ReadOnly runLock As New Object
 
@@ -37,14 +37,14 @@ Public Class DefragMonitor
 
 	Public ReadOnly Property GetIsRunning As Boolean
 		Get
-			Return tempWait
+			Return _running
 		End Get
 	End Property
 
 	Public Sub StartJobs(ByVal ParamArray tasks() As DefragTask)
-		If tempWait Then
+		If _running Then
 			' While running, a new request replaces the run only if the current first task uses
-			' Mode.Alpha; RequestStop clears tempWait, so the recursive call queues the new tasks.
+			' Mode.Alpha; RequestStop clears _running, so the recursive call queues the new tasks.
 			' Otherwise the request is dropped.
 			If _tasks IsNot Nothing AndAlso _tasks(0).Mode = Mode.Alpha Then
 				RequestStop(True)
@@ -56,7 +56,7 @@ Public Class DefragMonitor
 		defragCurrentFile = Nothing
 		_defragInfo = Nothing
 		_tasks = tasks
-		tempWait = True
+		_running = True
 		ThreadPool.QueueUserWorkItem(AddressOf ProcessJobs, tasks)
 	End Sub
 
@@ -70,7 +70,7 @@ Public Class DefragMonitor
 			For Each job As DefragTask In tasks
 				' A stop request is seen only after the current drive's Start returns; the remaining
 				' drives are then skipped.
-				If Not tempWait OrElse tasks IsNot _tasks Then Exit For
+				If Not _running OrElse tasks IsNot _tasks Then Exit For
 				RaiseEvent ItemStarting(Me, New TaskEventArgs(job))
 				MyBase.Start(job.Drive, job.Mode, job.Priority, job.Weight)
 				RaiseEvent ItemFinished(Me, New TaskEventArgs(job))
@@ -78,7 +78,7 @@ Public Class DefragMonitor
 			If tasks IsNot _tasks Then Return
 
 			' State is cleared before Completed, so handlers see the monitor as idle.
-			tempWait = False
+			_running = False
 			defragCurrentFile = Nothing
 			_defragInfo = Nothing
 			RaiseEvent Completed(Me, EventArgs.Empty)
@@ -86,8 +86,8 @@ Public Class DefragMonitor
 	End Sub
 
 	Public Sub RequestStop(ByVal cancel As Boolean)
-		If tempWait Then
-			tempWait = False
+		If _running Then
+			_running = False
 			MyBase.Stop(cancel)
 		End If
 	End Sub
@@ -107,7 +107,7 @@ Public Class DefragMonitor
 	End Sub
 
 	Protected Overrides Sub RaiseProgress(ByVal total As ULong, ByVal processed As ULong, ByVal stage As Integer)
-		RaiseEvent Progress(Me, New ProgressEventArgs(total, processed, CType(stage, Category)))
+		RaiseEvent Progress(Me, New ProgressEventArgs(total, processed, stage))
 	End Sub
 
 	Protected Overrides Sub RaiseItemFound(ByVal data As DefragData, ByVal item As DefragItem)
