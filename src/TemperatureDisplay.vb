@@ -48,27 +48,27 @@ Partial Public Class TemperatureDisplay
             End If
 
             SyncLock Me._device.Smart
-                Dim localValueWielkoscGrafu As Measurement = Me._device.Cycles(Me._cycleNb).Attributes()(Me._channelNb)
-                Dim ValueWielkoscGrafu As String = GetActualValue(localValueWielkoscGrafu)
+                Dim measurement As Measurement = Me._device.Cycles(Me._cycleNb).Attributes()(Me._channelNb)
+                Dim caption As String = GetUnitName(measurement)
                 Dim strName As String
 
-                If ValueWielkoscGrafu.Length > 0 Then
+                If caption.Length > 0 Then
                     If AppTheme.TranslateNames Then
-                        strName = localValueWielkoscGrafu.GetName()
+                        strName = measurement.GetName()
                         strName = strName.Replace("", "")
                         strName = strName.Replace("", "")
                         strName = strName.Replace("", "")
                         strName = strName.Replace("", "")
                         strName = strName.Replace("", "")
-                        ValueWielkoscGrafu = String.Format("", ValueWielkoscGrafu, strName)
+                        caption = String.Format("", caption, strName)
                     Else
-                        ValueWielkoscGrafu = String.Format("", localValueWielkoscGrafu.GetName(), ValueWielkoscGrafu)
+                        caption = String.Format("", measurement.GetName(), caption)
                     End If
                 Else
-                    ValueWielkoscGrafu = localValueWielkoscGrafu.GetName()
+                    caption = measurement.GetName()
                 End If
 
-                Me.labelAttributeName.Text = ValueWielkoscGrafu
+                Me.labelAttributeName.Text = caption
 
                 If AppTheme.TranslateNames Then
                     If Me.labelAttributeName.Text = "" Then
@@ -97,24 +97,24 @@ Partial Public Class TemperatureDisplay
                     End If
                 End If
 
-                Dim RawStr As String = ConvertToTemp(localValueWielkoscGrafu)
-                Dim strTempC As String
-                Dim strTempF As String
-                Dim strTempK As String
+                Dim RawStr As String = GetRawText(measurement)
+                Dim valueText As String
+                Dim worstText As String
+                Dim thresholdText As String
 
-                If localValueWielkoscGrafu.GetStatus() = MeasurementStatus.Temperature Then
-                    strTempC = String.Format("", localValueWielkoscGrafu.GetValue(), localValueWielkoscGrafu.GetValue() * 1.8 + 32.0)
-                    strTempF = String.Format("", localValueWielkoscGrafu.GetWorst(), localValueWielkoscGrafu.GetWorst() * 1.8 + 32.0)
-                    strTempK = String.Format("", localValueWielkoscGrafu.GetThreshold(), localValueWielkoscGrafu.GetThreshold() * 1.8 + 32.0)
+                If measurement.GetStatus() = MeasurementStatus.Temperature Then
+                    valueText = String.Format("", measurement.GetValue(), measurement.GetValue() * 1.8 + 32.0)
+                    worstText = String.Format("", measurement.GetWorst(), measurement.GetWorst() * 1.8 + 32.0)
+                    thresholdText = String.Format("", measurement.GetThreshold(), measurement.GetThreshold() * 1.8 + 32.0)
                 Else
-                    strTempC = String.Format("{0} ({1})", localValueWielkoscGrafu.GetValue(), RawStr)
-                    strTempF = String.Format("{0} ({1})", localValueWielkoscGrafu.GetWorst(), RawStr)
-                    strTempK = String.Format("{0} ({1})", localValueWielkoscGrafu.GetThreshold(), RawStr)
+                    valueText = String.Format("{0} ({1})", measurement.GetValue(), RawStr)
+                    worstText = String.Format("{0} ({1})", measurement.GetWorst(), RawStr)
+                    thresholdText = String.Format("{0} ({1})", measurement.GetThreshold(), RawStr)
                 End If
 
-                Me.textDeg.Text = strTempC
-                Me.textLP.Text = strTempF
-                Me.textCH.Text = strTempK
+                Me.textDeg.Text = valueText
+                Me.textLP.Text = worstText
+                Me.textCH.Text = thresholdText
 
             End SyncLock
         Catch ex As Exception
@@ -122,7 +122,7 @@ Partial Public Class TemperatureDisplay
         End Try
     End Sub
 
-    Private Shared Function GetActualValue(ByVal sa As Measurement) As String
+    Private Shared Function GetUnitName(ByVal sa As Measurement) As String
         Select Case sa.GetStatus()
             Case MeasurementStatus.Count
                 Return ""
@@ -153,7 +153,7 @@ Partial Public Class TemperatureDisplay
         End Select
     End Function
 
-    Private Shared Function ConvertToTemp(ByVal sa As Measurement) As String
+    Private Shared Function GetRawText(ByVal sa As Measurement) As String
         Select Case sa.GetStatus()
             Case MeasurementStatus.Count
                 Return ""
