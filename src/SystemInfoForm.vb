@@ -129,8 +129,7 @@ Partial Public Class SystemInfoForm
 
             For Each objMO As ManagementObject In results
                 Try
-                    Dim capacity As ULong = Convert.ToUInt64(objMO("Capacity"))
-                    memoryTotal += capacity
+                    memoryTotal += Convert.ToUInt64(objMO("Capacity"))
                 Catch exception2 As Exception
                     ErrorLogger.LogException(exception2)
                 End Try
@@ -153,7 +152,7 @@ Partial Public Class SystemInfoForm
                     ParallelEdit.Text = Convert.ToString(objMO("ExternalConnectorType"))
                     IrqEdit.Text = Convert.ToString(objMO("Units"))
                     AddressRangeEdit.Text = Convert.ToString(objMO("PortNumber"))
-                    ControllerModeEdit.Text = ConvertMSYS(Convert.ToString(objMO("BaseAddress")))
+                    ControllerModeEdit.Text = ToPortName(Convert.ToString(objMO("BaseAddress")))
                 Catch exception3 As Exception
                     ErrorLogger.LogException(exception3)
                 End Try
@@ -166,7 +165,7 @@ Partial Public Class SystemInfoForm
         End Try
     End Sub
 
-    Private Shared Function ConvertMSYS(ByVal value As String) As String
+    Private Shared Function ToPortName(ByVal value As String) As String
         If Not AppTheme.x Then
             Return value
         End If
