@@ -41,7 +41,7 @@ Public Class ChartControl
 
 
     For n As Integer = 0 To Me.m_dataSource.GetCores().Length - 1
-      Dim locE As New Point(30 + ColumnSpacing * n, 40)
+      Dim origin As New Point(30 + ColumnSpacing * n, 40)
       Dim threshold As Integer = Me.m_dataSource.GetThreshold()
       Dim activity As Single = Me.m_dataSource.GetCores()(n).GetActivity()
 
@@ -50,7 +50,7 @@ Public Class ChartControl
         Me.m_maxKey = activity - activity Mod 500.0F + 500.0F
       End If
 
-      g.DrawImage(Me.m_digitalNumbers, locE)
+      g.DrawImage(Me.m_digitalNumbers, origin)
 
 
       ' Draw txt
@@ -60,7 +60,7 @@ Public Class ChartControl
       Dim brushGrFG2 As Brush = New SolidBrush(Color.Gray)
       Dim valueFont As New System.Drawing.Font(Me.Font, FontStyle.Bold)
 
-      g.DrawString(Localizator.[Shared].Translate("", 1385) & "" & (n + 1), valueFont, brushFG, locE.X, locE.Y - 35)
+      g.DrawString(Localizator.[Shared].Translate("", 1385) & "" & (n + 1), valueFont, brushFG, origin.X, origin.Y - 35)
 
       Dim sLine As String = activity & ""
 
@@ -76,7 +76,7 @@ Public Class ChartControl
 
       Dim width As Integer = TextMeasure.GetTextWidth(screenFont, sLine)
       ' Draw key avg
-      g.DrawString(sLine, screenFont, brushFG, locE.X + 20 - width \ 2, locE.Y - 23)
+      g.DrawString(sLine, screenFont, brushFG, origin.X + 20 - width \ 2, origin.Y - 23)
 
 
       ' Draw activity scale
@@ -90,13 +90,13 @@ Public Class ChartControl
         End If
 
         Dim keyWidth As Integer = TextMeasure.GetTextWidth(screenFont, keyText)
-        g.DrawString(keyText, screenFont, brushGrFG, locE.X - keyWidth, Me.m_panelHeight + locE.Y - lineStep * i - 5)
+        g.DrawString(keyText, screenFont, brushGrFG, origin.X - keyWidth, Me.m_panelHeight + origin.Y - lineStep * i - 5)
       Next
 
       ' Draw threshold
       If threshold <= Me.m_maxKey Then
-        Dim thresholdPoint As Single = locE.Y + Me.m_panelHeight - threshold * Me.m_panelHeight / Me.m_maxKey
-        g.DrawLine(New Pen(Color.Black, 1), locE.X + 7, thresholdPoint, locE.X + Me.m_panelWidth \ 2, thresholdPoint)
+        Dim thresholdPoint As Single = origin.Y + Me.m_panelHeight - threshold * Me.m_panelHeight / Me.m_maxKey
+        g.DrawLine(New Pen(Color.Black, 1), origin.X + 7, thresholdPoint, origin.X + Me.m_panelWidth \ 2, thresholdPoint)
       End If
 
       ' Draw temperature scale
@@ -119,40 +119,40 @@ Public Class ChartControl
           End If
         End If
 
-        g.DrawString(degreeText, screenFont, brushGrFG2, locE.X + Me.m_panelWidth + 7, Me.m_panelHeight + locE.Y - lineStep * j - 5)
+        g.DrawString(degreeText, screenFont, brushGrFG2, origin.X + Me.m_panelWidth + 7, Me.m_panelHeight + origin.Y - lineStep * j - 5)
       Next
 
       ' Draw activity bar
-      Dim barTop As Single = Fix(locE.Y + Me.m_panelHeight - activity * Me.m_panelHeight / Me.m_maxKey)
-      Dim barX As Integer = locE.X + Me.m_panelWidth \ 2 + 2
-      g.DrawLine(New Pen(Color.Black, 6), barX, locE.Y + Me.m_panelHeight, barX, barTop)
+      Dim barTop As Single = Fix(origin.Y + Me.m_panelHeight - activity * Me.m_panelHeight / Me.m_maxKey)
+      Dim barX As Integer = origin.X + Me.m_panelWidth \ 2 + 2
+      g.DrawLine(New Pen(Color.Black, 6), barX, origin.Y + Me.m_panelHeight, barX, barTop)
 
       If Not (Me.m_dataSource.GetCores()(n).GetTemperature() Is Nothing) Then   ' There is data
         Dim currentTemp As Single = Me.m_dataSource.GetCores()(n).GetTemperature().GetCurrent()
         Dim currentPoint As Single
-        Dim valueE As Single
+        Dim markValue As Single
 
         ' Draw maximum
-        currentPoint = locE.Y + Me.m_panelHeight - Me.m_dataSource.GetCores()(n).GetTemperature().GetMaximum() * Me.m_panelHeight / MaxScale
-        g.DrawLine(New Pen(Color.Red, 1), locE.X + Me.m_panelWidth \ 2 + 5, currentPoint, locE.X + Me.m_panelWidth - 4, currentPoint)
+        currentPoint = origin.Y + Me.m_panelHeight - Me.m_dataSource.GetCores()(n).GetTemperature().GetMaximum() * Me.m_panelHeight / MaxScale
+        g.DrawLine(New Pen(Color.Red, 1), origin.X + Me.m_panelWidth \ 2 + 5, currentPoint, origin.X + Me.m_panelWidth - 4, currentPoint)
 
         If showFahrenheit Then
-          valueE = ToFahrenheit(Me.m_dataSource.GetCores()(n).GetTemperature().GetMaximum())
+          markValue = ToFahrenheit(Me.m_dataSource.GetCores()(n).GetTemperature().GetMaximum())
         Else
-          valueE = Me.m_dataSource.GetCores()(n).GetTemperature().GetMaximum()
+          markValue = Me.m_dataSource.GetCores()(n).GetTemperature().GetMaximum()
         End If
-        g.DrawString(valueE.ToString(), screenFont, New SolidBrush(Color.Red), locE.X + Me.m_panelWidth - 4, currentPoint - 12)
+        g.DrawString(markValue.ToString(), screenFont, New SolidBrush(Color.Red), origin.X + Me.m_panelWidth - 4, currentPoint - 12)
 
         ' Draw minimum
-        currentPoint = locE.Y + Me.m_panelHeight - Me.m_dataSource.GetCores()(n).GetTemperature().GetMinimum() * Me.m_panelHeight / MaxScale
-        g.DrawLine(New Pen(Color.Green, 1), locE.X + Me.m_panelWidth \ 2 + 5, currentPoint, locE.X + Me.m_panelWidth - 4, currentPoint)
+        currentPoint = origin.Y + Me.m_panelHeight - Me.m_dataSource.GetCores()(n).GetTemperature().GetMinimum() * Me.m_panelHeight / MaxScale
+        g.DrawLine(New Pen(Color.Green, 1), origin.X + Me.m_panelWidth \ 2 + 5, currentPoint, origin.X + Me.m_panelWidth - 4, currentPoint)
 
         If showFahrenheit Then
-          valueE = ToFahrenheit(Me.m_dataSource.GetCores()(n).GetTemperature().GetMinimum())
+          markValue = ToFahrenheit(Me.m_dataSource.GetCores()(n).GetTemperature().GetMinimum())
         Else
-          valueE = Me.m_dataSource.GetCores()(n).GetTemperature().GetMinimum()
+          markValue = Me.m_dataSource.GetCores()(n).GetTemperature().GetMinimum()
         End If
-        g.DrawString(valueE.ToString(), screenFont, New SolidBrush(Color.Green), locE.X + Me.m_panelWidth - 4, currentPoint)
+        g.DrawString(markValue.ToString(), screenFont, New SolidBrush(Color.Green), origin.X + Me.m_panelWidth - 4, currentPoint)
 
         ' Draw current value
         Dim barValue As Single
@@ -162,9 +162,9 @@ Public Class ChartControl
           barValue = MaxScale
         End If
 
-        currentPoint = Fix(locE.Y + Me.m_panelHeight - barValue * Me.m_panelHeight / MaxScale)
-        barX = locE.X + Me.m_panelWidth \ 2 + 4
-        g.DrawLine(New Pen(Color.Red, 2), barX, locE.Y + Me.m_panelHeight, barX, currentPoint)
+        currentPoint = Fix(origin.Y + Me.m_panelHeight - barValue * Me.m_panelHeight / MaxScale)
+        barX = origin.X + Me.m_panelWidth \ 2 + 4
+        g.DrawLine(New Pen(Color.Red, 2), barX, origin.Y + Me.m_panelHeight, barX, currentPoint)
       End If
       brushFG.Dispose()
       brushGrFG.Dispose()
