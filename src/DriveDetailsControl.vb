@@ -144,8 +144,7 @@ Partial Public Class DriveDetailsControl
         res += Me.AtaTableView.GetRowCellDisplayText(CType(Me.AtaTableView.GetSelectedRows.GetValue(0), Integer), Me.AtaTableView.Columns.Item(""))
 
         res += ""
-        Dim val As String = Me.AtaTableView.GetRowCellDisplayText(CType(Me.AtaTableView.GetSelectedRows.GetValue(0), Integer), Me.AtaTableView.Columns.Item(""))
-        res += val
+        res += Me.AtaTableView.GetRowCellDisplayText(CType(Me.AtaTableView.GetSelectedRows.GetValue(0), Integer), Me.AtaTableView.Columns.Item(""))
         DescrLabel.Text = res
     End Sub
 
