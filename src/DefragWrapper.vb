@@ -119,10 +119,10 @@ Public Class DefragMonitor
 		RaiseEvent ItemFound(Me, New ItemFoundEventArgs(data, item))
 	End Sub
 
-	Protected Overrides Sub RaiseStatusChanged(ByVal path As String, ByVal first As ULong, ByVal second As ULong, ByVal third As ULong, ByVal fourth As ULong)
+	Protected Overrides Sub RaiseStatusChanged(ByVal path As String, ByVal processedFiles As ULong, ByVal totalFiles As ULong, ByVal processedBytes As ULong, ByVal totalBytes As ULong)
 		defragCurrentFile = path
-		' The fourth counter is not passed on.
-		RaiseEvent StatusChanged(Me, New StatusEventArgs(first, second, third))
+		' The bytes found are not passed on.
+		RaiseEvent StatusChanged(Me, New StatusEventArgs(processedFiles, totalFiles, processedBytes))
 	End Sub
 
 	Public Shared ReadOnly Property GetInstance As DefragMonitor

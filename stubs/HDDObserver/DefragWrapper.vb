@@ -127,7 +127,7 @@ Namespace HDDObserver.Implementation.DF
         Protected MustOverride Sub RaiseProgress(ByVal total As ULong, ByVal processed As ULong, ByVal stage As Integer)
         Protected MustOverride Sub RaiseItemFound(ByVal data As DefragData, ByVal item As DefragItem)
         ' The path at hand, files processed, files found, bytes processed, bytes found
-        Protected MustOverride Sub RaiseStatusChanged(ByVal path As String, ByVal first As ULong, ByVal second As ULong, ByVal third As ULong, ByVal fourth As ULong)
+        Protected MustOverride Sub RaiseStatusChanged(ByVal path As String, ByVal processedFiles As ULong, ByVal totalFiles As ULong, ByVal processedBytes As ULong, ByVal totalBytes As ULong)
 
         Public Sub Start(ByVal drive As String, ByVal mode As Integer, ByVal priority As Integer, ByVal weight As Double)
             _stopping = False
