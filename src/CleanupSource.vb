@@ -19,7 +19,7 @@ Public Class CleanupSource
     End Sub
 
     ''' <summary>The sources the program cleans</summary>
-    Public Shared Function a() As CleanupSource()
+    Public Shared Function GetAll() As CleanupSource()
         Dim windows As String = Environment.GetFolderPath(Environment.SpecialFolder.Windows)
         Return New CleanupSource() {
             New CleanupSource("UserTemp", "Temporary files of the user", "*", Path.GetTempPath()),
@@ -29,17 +29,17 @@ Public Class CleanupSource
     End Function
 
     ''' <summary>Key of the source</summary>
-    Public Function d() As String
+    Public Function Key() As String
         Return _key
     End Function
 
     ''' <summary>Name shown</summary>
-    Public Function e() As String
+    Public Function Name() As String
         Return _name
     End Function
 
     ''' <summary>Pattern of its files</summary>
-    Public Function f() As String
+    Public Function Pattern() As String
         Return _pattern
     End Function
 

@@ -91,7 +91,7 @@ Partial Public Class DiskCleaningPage
 	End Sub
 
 	Private Sub DiskCleaningPage_HandleCreated(ByVal sender As Object, ByVal e As System.EventArgs)
-		Me.sources = CleanupSource.a()
+		Me.sources = CleanupSource.GetAll()
 
 		Me.FillSourceList()
 
@@ -105,7 +105,7 @@ Partial Public Class DiskCleaningPage
 				Continue For
 			End If
 
-			Dim sourceItem As CleanupItem(Of FileEntry) = New CleanupItem(Of FileEntry)(panel.OptionToggle, panel.SecondaryButton, panel.DetailLabel, New ItemListSource(panel.Model.d()), panel.PrimaryButton, AppTheme.c())
+			Dim sourceItem As CleanupItem(Of FileEntry) = New CleanupItem(Of FileEntry)(panel.OptionToggle, panel.SecondaryButton, panel.DetailLabel, New ItemListSource(panel.Model.Key()), panel.PrimaryButton, AppTheme.c())
 
 			sourceItem.i = panel
 
@@ -134,7 +134,7 @@ Partial Public Class DiskCleaningPage
 
 		For index = 0 To Me.sources.Length - 1
 			Me.summaryPanels(index) = New SummaryPanel(Me.sources(index))
-			rows(index) = New ListViewItem(New String() {"", Me.sources(index).e(), Me.sources(index).f() & Module1.DecryptString("", 0), "", "", "", "", ""})
+			rows(index) = New ListViewItem(New String() {"", Me.sources(index).Name(), Me.sources(index).Pattern() & Module1.DecryptString("", 0), "", "", "", "", ""})
 		Next
 
 		Me.sourceListView.Items.AddRange(rows)

@@ -8,7 +8,7 @@ Public Class ItemListSource
     Public ReadOnly Source As CleanupSource
 
     Public Sub New(ByVal key As String)
-        Source = CleanupSource.a().FirstOrDefault(Function(s) s.d() = key)
+        Source = CleanupSource.GetAll().FirstOrDefault(Function(s) s.Key() = key)
     End Sub
 
     Public Function Folders() As String()
@@ -22,7 +22,7 @@ Public Class ItemListSource
             Dim folder As New DirectoryInfo(pending.Pop())
             Dim files As FileInfo()
             Try
-                files = folder.GetFiles(Source.f())
+                files = folder.GetFiles(Source.Pattern())
                 ' linked folders lead elsewhere: not followed
                 For Each subFolder As DirectoryInfo In folder.GetDirectories()
                     If (subFolder.Attributes And FileAttributes.ReparsePoint) = 0 Then pending.Push(subFolder.FullName)
@@ -37,7 +37,7 @@ Public Class ItemListSource
                 Catch ex As IOException ' gone meanwhile
                     Continue For
                 End Try
-                Yield New FileEntry(file.FullName, size, Source.e())
+                Yield New FileEntry(file.FullName, size, Source.Name())
             Next
         End While
     End Function

@@ -13,9 +13,9 @@ Partial Public Class SummaryPanel
         PrimaryButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         OptionToggle.Properties.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         SecondaryButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
-        HeaderLabel.Text = String.Format([Shared].Translate("", 1310), smart.d(), smart.e(), smart.f())
-        OptionToggle.Tweaker = New BooleanTweaker(String.Format("ups_wake_on_lan_{0}", smart.d()))
-        OptionToggle.Text = smart.d()
+        HeaderLabel.Text = String.Format([Shared].Translate("", 1310), smart.Key(), smart.Name(), smart.Pattern())
+        OptionToggle.Tweaker = New BooleanTweaker(String.Format("ups_wake_on_lan_{0}", smart.Key()))
+        OptionToggle.Text = smart.Key()
         RefreshTexts()
     End Sub
 

@@ -48,16 +48,16 @@ Public Class DiskCleaningTests
         End Get
     End Property
 
-    ''' <summary>The controls of the given type in a source's row (rows in the order of CleanupSource.a()), from left to right</summary>
+    ''' <summary>The controls of the given type in a source's row (rows in the order of CleanupSource.GetAll()), from left to right</summary>
     Private Function RowControls(Of T As Control)(ByVal row As Integer) As T()
         Dim toggle As ToggleEdit = SourceList.Controls.OfType(Of ToggleEdit)().OrderBy(Function(c) c.Top).ElementAt(row)
         Return SourceList.Controls.OfType(Of T)().Where(Function(c) c.Top = toggle.Top).OrderBy(Function(c) c.Left).ToArray()
     End Function
 
     Private Sub CheckOnly(ByVal ParamArray keys As String())
-        Dim sources As CleanupSource() = CleanupSource.a()
+        Dim sources As CleanupSource() = CleanupSource.GetAll()
         For row As Integer = 0 To sources.Length - 1
-            RowControls(Of ToggleEdit)(row)(0).Checked = keys.Contains(sources(row).d())
+            RowControls(Of ToggleEdit)(row)(0).Checked = keys.Contains(sources(row).Key())
         Next
     End Sub
 
