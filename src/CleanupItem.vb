@@ -109,7 +109,7 @@ Public Class CleanupItem(Of T As {EventArgs, IFound})
     Private Sub AddEntry(ByVal entry As FileEntry)
         Dim item As T = CType(CObj(entry), T)
         Found.Add(item)
-        _label.Text = IO.Path.GetDirectoryName(entry.a)
+        _label.Text = IO.Path.GetDirectoryName(entry.FullPath)
         _filesButton.Enabled = True
         RaiseEvent ItemFound(Me, item)
     End Sub
@@ -142,7 +142,7 @@ Public Class CleanupItem(Of T As {EventArgs, IFound})
         Found.Clear()
         Found.AddRange(kept)
         _label.Text = Found.Count.ToString()
-        DirectCast(i, SummaryPanel).FooterLabel.Text = FormatNumber(Found.Sum(Function(f) CType(CObj(f), FileEntry).c) / (1024 * 1024), 2, TriState.True, TriState.UseDefault)
+        DirectCast(i, SummaryPanel).FooterLabel.Text = FormatNumber(Found.Sum(Function(f) CType(CObj(f), FileEntry).Size) / (1024 * 1024), 2, TriState.True, TriState.UseDefault)
         _filesButton.Enabled = Found.Count > 0
     End Sub
 

@@ -191,7 +191,7 @@ Partial Public Class DiskCleaningPage
 				Dim total As Int64 = 0
 
 				For Each entry As FileEntry In sourceItem.Found
-					total += entry.c
+					total += entry.Size
 				Next
 
 				panel.FooterLabel.Text = FormatNumber((total / (1024 * 1024)), 2, TriState.True, TriState.UseDefault)
@@ -202,10 +202,10 @@ Partial Public Class DiskCleaningPage
 	End Sub
 
 	Protected Overrides Function CreateListItem(ByVal entry As FileEntry) As ListViewItem
-		Dim size As String = FormatNumber((entry.c / 1024), 2, TriState.True, TriState.UseDefault)
-		Dim lvi As ListViewItem = New ListViewItem(New String() {"", entry.f(), size, entry.d, entry.a})
+		Dim size As String = FormatNumber((entry.Size / 1024), 2, TriState.True, TriState.UseDefault)
+		Dim lvi As ListViewItem = New ListViewItem(New String() {"", entry.Name, size, entry.Detail, entry.FullPath})
 
-		lvi.ToolTipText = entry.a()
+		lvi.ToolTipText = entry.FullPath
 		lvi.Tag = entry
 		lvi.Checked = CType(entry, Interfaces.IBooleanTweaker).Value
 		lvi.Name = Me.GetItemKey(entry)
@@ -234,7 +234,7 @@ Partial Public Class DiskCleaningPage
 	End Function
 
 	Protected Overrides Function GetItemKey(ByVal entry As FileEntry) As String
-		Return entry.a
+		Return entry.FullPath
 	End Function
 
 	Private Sub fileListView_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs)

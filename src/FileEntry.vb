@@ -19,30 +19,25 @@ Public Class FileEntry
     End Sub
 
     ''' <summary>Full path of the file (also its key in the list)</summary>
-    Public ReadOnly Property a() As String
+    Public ReadOnly Property FullPath() As String
         Get
             Return _path
         End Get
     End Property
 
     ''' <summary>Size in bytes</summary>
-    Public ReadOnly Property c() As Long
+    Public ReadOnly Property Size() As Long
         Get
             Return _size
         End Get
     End Property
 
     ''' <summary>Detail: the name of the source that found it</summary>
-    Public ReadOnly Property d() As String
+    Public ReadOnly Property Detail() As String
         Get
             Return _detail
         End Get
     End Property
-
-    ''' <summary>File name</summary>
-    Public Function f() As String
-        Return IO.Path.GetFileName(_path)
-    End Function
 
     ''' <summary>A file is reported once, when the scan finds it</summary>
     Public Function IsNew() As Boolean Implements IFound.IsNew
@@ -51,7 +46,7 @@ Public Class FileEntry
 
     Public ReadOnly Property Name() As String Implements IBooleanTweaker.Name
         Get
-            Return f()
+            Return IO.Path.GetFileName(_path)
         End Get
     End Property
 

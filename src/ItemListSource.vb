@@ -43,7 +43,7 @@ Public Class ItemListSource
     End Function
 
     Public Sub Remove(ByVal entry As FileEntry)
-        File.Delete(entry.a)
+        File.Delete(entry.FullPath)
     End Sub
 
 End Class

@@ -103,7 +103,7 @@ Public Class DiskCleaningTests
         Assert.True(IO.File.Exists(kept))
         Assert.Equal({kept}, Listed().Select(Function(item) item.Name).ToArray())
         ' the size shown is that of the files left
-        Dim left As Long = FileList.Items.Cast(Of ListViewItem)().Sum(Function(item) DirectCast(item.Tag, FileEntry).c)
+        Dim left As Long = FileList.Items.Cast(Of ListViewItem)().Sum(Function(item) DirectCast(item.Tag, FileEntry).Size)
         Assert.Equal(FormatNumber(left / (1024 * 1024), 2, TriState.True, TriState.UseDefault), RowControls(Of Label)(0).Last().Text)
     End Sub
 
