@@ -13,9 +13,9 @@ Public Class CleanupItem(Of T As {EventArgs, IFound})
 
     Public ReadOnly Found As New List(Of T)
     ''' <summary>What the page keeps with this source</summary>
-    Public i As Object
+    Public Tag As Object
     ''' <summary>The progress of the scan</summary>
-    Public ReadOnly c As ProgressBar
+    Public ReadOnly Progress As ProgressBar
 
     Private ReadOnly _toggle As ToggleEdit
     Private ReadOnly _stopButton As SimpleButton
@@ -32,7 +32,7 @@ Public Class CleanupItem(Of T As {EventArgs, IFound})
         _label = label
         _source = source
         _filesButton = filesButton
-        c = New ProgressBar With {.ForeColor = progressColor, .Maximum = 1}
+        Progress = New ProgressBar With {.ForeColor = progressColor, .Maximum = 1}
         _label.Text = String.Join("; ", source.Folders())
         AddHandler _stopButton.Click, Sub() Me.Stop()
         AddHandler _filesButton.Click, Sub() RaiseEvent EntriesUpdated(Me, New EntryDataEventArgs(Of T)(Found))
@@ -67,7 +67,7 @@ Public Class CleanupItem(Of T As {EventArgs, IFound})
         _stopRequested = False
         _busy = True
         If clearFound Then Found.Clear()
-        c.Value = 0
+        Progress.Value = 0
         _filesButton.Enabled = Found.Count > 0
     End Sub
 
@@ -75,7 +75,7 @@ Public Class CleanupItem(Of T As {EventArgs, IFound})
     Public Sub Run(ByVal inBackground As Boolean)
         _busy = True
         _running = True
-        c.Style = ProgressBarStyle.Marquee
+        Progress.Style = ProgressBarStyle.Marquee
         _stopButton.Enabled = True
         If inBackground Then
             Dim worker As New Thread(AddressOf Scan) With {.IsBackground = True}
@@ -103,7 +103,7 @@ Public Class CleanupItem(Of T As {EventArgs, IFound})
     End Sub
 
     Private Sub OnPageThread(ByVal action As MethodInvoker)
-        If c.InvokeRequired Then c.Invoke(action) Else action()
+        If Progress.InvokeRequired Then Progress.Invoke(action) Else action()
     End Sub
 
     Private Sub AddEntry(ByVal entry As FileEntry)
@@ -117,8 +117,8 @@ Public Class CleanupItem(Of T As {EventArgs, IFound})
     Private Sub Finish()
         _running = False
         _busy = False
-        c.Style = ProgressBarStyle.Blocks
-        c.Value = If(_stopRequested, 0, 1)
+        Progress.Style = ProgressBarStyle.Blocks
+        Progress.Value = If(_stopRequested, 0, 1)
         _stopButton.Enabled = False
         _label.Text = Found.Count.ToString()
         RaiseEvent Stopped(Me, EventArgs.Empty)
@@ -142,7 +142,7 @@ Public Class CleanupItem(Of T As {EventArgs, IFound})
         Found.Clear()
         Found.AddRange(kept)
         _label.Text = Found.Count.ToString()
-        DirectCast(i, SummaryPanel).FooterLabel.Text = FormatNumber(Found.Sum(Function(f) CType(CObj(f), FileEntry).Size) / (1024 * 1024), 2, TriState.True, TriState.UseDefault)
+        DirectCast(Tag, SummaryPanel).FooterLabel.Text = FormatNumber(Found.Sum(Function(f) CType(CObj(f), FileEntry).Size) / (1024 * 1024), 2, TriState.True, TriState.UseDefault)
         _filesButton.Enabled = Found.Count > 0
     End Sub
 

@@ -107,10 +107,10 @@ Partial Public Class DiskCleaningPage
 
 			Dim sourceItem As CleanupItem(Of FileEntry) = New CleanupItem(Of FileEntry)(panel.OptionToggle, panel.SecondaryButton, panel.DetailLabel, New ItemListSource(panel.Model.Key()), panel.PrimaryButton, AppTheme.c())
 
-			sourceItem.i = panel
+			sourceItem.Tag = panel
 
 			Me.cleanupItems.Add(sourceItem)
-			Me.sourceListView.SetControl(sourceItem.c, 4, row)
+			Me.sourceListView.SetControl(sourceItem.Progress, 4, row)
 
 			row += 1
 		Next
@@ -186,7 +186,7 @@ Partial Public Class DiskCleaningPage
 			SyncLock (Me.fileListView)
 				Dim sourceItem As CleanupItem(Of FileEntry) = DirectCast(sender, CleanupItem(Of FileEntry))
 
-				Dim panel As SummaryPanel = DirectCast(sourceItem.i, SummaryPanel)
+				Dim panel As SummaryPanel = DirectCast(sourceItem.Tag, SummaryPanel)
 
 				Dim total As Int64 = 0
 
