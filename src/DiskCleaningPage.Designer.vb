@@ -151,7 +151,7 @@ Partial Class DiskCleaningPage
         Me.sourceListView.Items.AddRange(New System.Windows.Forms.ListViewItem() {listViewItem1, listViewItem2, listViewItem3, listViewItem4, listViewItem5, listViewItem6, listViewItem7})
         Me.sourceListView.Location = New System.Drawing.Point(6, 64)
         Me.sourceListView.Name = Module1.DecryptString("", 5)
-        Me.sourceListView.a(25)
+        Me.sourceListView.SetRowHeight(25)
         Me.sourceListView.Size = New System.Drawing.Size(852, 218)
         Me.sourceListView.TabIndex = 65
         Me.sourceListView.UnfocusedBackColorActive = System.Drawing.SystemColors.Control

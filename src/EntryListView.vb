@@ -14,7 +14,7 @@ Public Class EntryListView
     Public Property UnfocusedBackColorActive As Color = SystemColors.Control
 
     ' Row height (a 1-pixel-wide image list sets it).
-    Public Sub a(ByVal rowHeight As Integer)
+    Public Sub SetRowHeight(ByVal rowHeight As Integer)
         SmallImageList = New ImageList()
         SmallImageList.ImageSize = New Size(1, rowHeight)
     End Sub
