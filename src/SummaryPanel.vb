@@ -5,17 +5,17 @@ Partial Public Class SummaryPanel
 
     Public Model As CleanupSource
 
-    Public Sub New(ByVal smart As CleanupSource)
+    Public Sub New(ByVal source As CleanupSource)
         MyBase.New()
-        Model = smart
+        Model = source
 
         InitializeComponent()
         PrimaryButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         OptionToggle.Properties.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         SecondaryButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
-        HeaderLabel.Text = String.Format([Shared].Translate("", 1310), smart.Key(), smart.Name(), smart.Pattern())
-        OptionToggle.Tweaker = New BooleanTweaker(String.Format("ups_wake_on_lan_{0}", smart.Key()))
-        OptionToggle.Text = smart.Key()
+        HeaderLabel.Text = String.Format([Shared].Translate("", 1310), source.Key(), source.Name(), source.Pattern())
+        OptionToggle.Tweaker = New BooleanTweaker(String.Format("ups_wake_on_lan_{0}", source.Key()))
+        OptionToggle.Text = source.Key()
         RefreshTexts()
     End Sub
 
