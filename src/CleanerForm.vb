@@ -31,10 +31,10 @@ Public Class CleanerForm
         Me.WinZipSendToButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
         Me.WordPadFileMenuButton.LookAndFeel.SkinName = AppTheme.CurrentSkinName
 
-        Me.RefreshTitle2()
+        Me.ApplyLocalizedText()
     End Sub
 
-    Public Sub RefreshTitle2()
+    Public Sub ApplyLocalizedText()
         Const titleKey As Integer = 19
         Me.TitleLabel.Text = [Shared].Translate([Shared].Translate(DecryptString("", titleKey), 1118, New Object() {}), 1118, New Object() {})
         Me.Title = [Shared].Translate([Shared].Translate(DecryptString("", titleKey), 1118, New Object() {}), 1118, New Object() {})
@@ -44,10 +44,10 @@ End Class
 
 Friend Class LauncherGroup
     Implements Interfaces.IProgramsLauncher
-    Private totalgroup As LauncherButton()
+    Private buttons As LauncherButton()
 
     Public Sub New(ByVal ParamArray buttons As LauncherButton())
-        Me.totalgroup = buttons
+        Me.buttons = buttons
     End Sub
 
     Private ReadOnly Property Name() As String Implements Interfaces.IProgramsLauncher.Name
@@ -59,9 +59,9 @@ Friend Class LauncherGroup
 
     Public Sub Launch() Implements Interfaces.IProgramsLauncher.Launch
         Const messageKey As Integer = 15
-        For Each GroupUI As LauncherButton In Me.totalgroup
-            If Not GroupUI.Enabled Then Continue For
-            GroupUI.Launcher.Launch()
+        For Each button As LauncherButton In Me.buttons
+            If Not button.Enabled Then Continue For
+            button.Launcher.Launch()
             Application.DoEvents()
         Next
         Notifier.ShowInfo([Shared].Translate(DecryptString("", messageKey), 1848, New Object() {}))
