@@ -100,7 +100,6 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
         End If
 
         Dim filename As String
-        Dim newItem As ListViewItem
         Try
             SyncLock mResultsView
                 If _selectedEntry Is Nothing OrElse _selectedEntry Is sender Then
@@ -111,12 +110,10 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
 
                     If e.IsNew() Then
                         If Not mResultsView.Items.ContainsKey(filename) Then
-                            newItem = Me.CreateListItem(e)
-                            mResultsView.Items.Add(newItem)
+                            mResultsView.Items.Add(Me.CreateListItem(e))
                         End If
                     ElseIf mResultsView.Items IsNot Nothing AndAlso mResultsView.Items.Count > 0 AndAlso mResultsView.Items.ContainsKey(filename) Then
-                        Dim foundList As ListViewItem() = mResultsView.Items.Find(filename, False)
-                        For Each result In foundList
+                        For Each result In mResultsView.Items.Find(filename, False)
                             mResultsView.UpdateItem(result)
                         Next
                     End If

@@ -179,9 +179,7 @@ Partial Public Class DiskCleaningPage
 
 	Protected Overrides Sub OnItemFound(ByVal sender As Object, ByVal item As FileEntry)
 		If Me.InvokeRequired Then
-			Dim invoker As MethodInvoker = Sub() Me.OnItemFound(sender, item)
-
-			Me.Invoke(invoker)
+			Me.Invoke(New MethodInvoker(Sub() Me.OnItemFound(sender, item)))
 		Else
 			SyncLock (Me.fileListView)
 				Dim sourceItem As CleanupItem(Of FileEntry) = DirectCast(sender, CleanupItem(Of FileEntry))
@@ -207,7 +205,7 @@ Partial Public Class DiskCleaningPage
 
 		lvi.ToolTipText = entry.FullPath
 		lvi.Tag = entry
-		lvi.Checked = CType(entry, Interfaces.IBooleanTweaker).Value
+		lvi.Checked = entry.Value
 		lvi.Name = Me.GetItemKey(entry)
 
 		Return lvi

@@ -86,8 +86,7 @@ Public Class LauncherButton
 				Return
 			End If
 			Cursor.Current = Cursors.WaitCursor
-			Dim launcherType As Type = _launcher.GetType()
-			Dim usesWaitForm As Boolean = Attribute.GetCustomAttribute(launcherType, GetType(WaitFormUser)) IsNot Nothing
+			Dim usesWaitForm As Boolean = Attribute.GetCustomAttribute(_launcher.GetType(), GetType(WaitFormUser)) IsNot Nothing
 			If usesWaitForm Then
 				BusyDialog.ShowWaiting(New MethodInvoker(AddressOf RunLauncher))
 				Notifier.ShowInfo(Localizator.[Shared].Translate("", 2578, New Object() {}))
