@@ -91,7 +91,7 @@ Partial Public Class DiskCleaningPage
 	End Sub
 
 	Private Sub DiskCleaningPage_HandleCreated(ByVal sender As Object, ByVal e As System.EventArgs)
-		Me.sources = CleanupSource.a()
+		Me.sources = CleanupSource.GetAll()
 
 		Me.FillSourceList()
 
@@ -105,12 +105,12 @@ Partial Public Class DiskCleaningPage
 				Continue For
 			End If
 
-			Dim sourceItem As CleanupItem(Of FileEntry) = New CleanupItem(Of FileEntry)(panel.OptionToggle, panel.SecondaryButton, panel.DetailLabel, New ItemListSource(panel.Model.d()), panel.PrimaryButton, AppTheme.ActivePipeColor1)
+			Dim sourceItem As CleanupItem(Of FileEntry) = New CleanupItem(Of FileEntry)(panel.OptionToggle, panel.SecondaryButton, panel.DetailLabel, New ItemListSource(panel.Model.Key()), panel.PrimaryButton, AppTheme.ActivePipeColor1)
 
-			sourceItem.i = panel
+			sourceItem.Tag = panel
 
 			Me.cleanupItems.Add(sourceItem)
-			Me.sourceListView.SetControl(sourceItem.c, 4, row)
+			Me.sourceListView.SetControl(sourceItem.Progress, 4, row)
 
 			row += 1
 		Next
@@ -134,7 +134,7 @@ Partial Public Class DiskCleaningPage
 
 		For index = 0 To Me.sources.Length - 1
 			Me.summaryPanels(index) = New SummaryPanel(Me.sources(index))
-			rows(index) = New ListViewItem(New String() {"", Me.sources(index).e(), Me.sources(index).f() & Module1.DecryptString("", 0), "", "", "", "", ""})
+			rows(index) = New ListViewItem(New String() {"", Me.sources(index).Name(), Me.sources(index).Pattern() & Module1.DecryptString("", 0), "", "", "", "", ""})
 		Next
 
 		Me.sourceListView.Items.AddRange(rows)
@@ -179,19 +179,17 @@ Partial Public Class DiskCleaningPage
 
 	Protected Overrides Sub OnItemFound(ByVal sender As Object, ByVal item As FileEntry)
 		If Me.InvokeRequired Then
-			Dim invoker As MethodInvoker = Sub() Me.OnItemFound(sender, item)
-
-			Me.Invoke(invoker)
+			Me.Invoke(New MethodInvoker(Sub() Me.OnItemFound(sender, item)))
 		Else
 			SyncLock (Me.fileListView)
 				Dim sourceItem As CleanupItem(Of FileEntry) = DirectCast(sender, CleanupItem(Of FileEntry))
 
-				Dim panel As SummaryPanel = DirectCast(sourceItem.i, SummaryPanel)
+				Dim panel As SummaryPanel = DirectCast(sourceItem.Tag, SummaryPanel)
 
 				Dim total As Int64 = 0
 
 				For Each entry As FileEntry In sourceItem.Found
-					total += entry.c
+					total += entry.Size
 				Next
 
 				panel.FooterLabel.Text = FormatNumber((total / (1024 * 1024)), 2, TriState.True, TriState.UseDefault)
@@ -202,12 +200,12 @@ Partial Public Class DiskCleaningPage
 	End Sub
 
 	Protected Overrides Function CreateListItem(ByVal entry As FileEntry) As ListViewItem
-		Dim size As String = FormatNumber((entry.c / 1024), 2, TriState.True, TriState.UseDefault)
-		Dim lvi As ListViewItem = New ListViewItem(New String() {"", entry.f(), size, entry.d, entry.a})
+		Dim size As String = FormatNumber((entry.Size / 1024), 2, TriState.True, TriState.UseDefault)
+		Dim lvi As ListViewItem = New ListViewItem(New String() {"", entry.Name, size, entry.Detail, entry.FullPath})
 
-		lvi.ToolTipText = entry.a()
+		lvi.ToolTipText = entry.FullPath
 		lvi.Tag = entry
-		lvi.Checked = CType(entry, Interfaces.IBooleanTweaker).Value
+		lvi.Checked = entry.Value
 		lvi.Name = Me.GetItemKey(entry)
 
 		Return lvi
@@ -234,7 +232,7 @@ Partial Public Class DiskCleaningPage
 	End Function
 
 	Protected Overrides Function GetItemKey(ByVal entry As FileEntry) As String
-		Return entry.a
+		Return entry.FullPath
 	End Function
 
 	Private Sub fileListView_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs)
