@@ -3,11 +3,11 @@ Partial Public Class FileListPopulator
     Public Sub ApplySetting(ByVal A_0 As String, ByVal A_1 As String)
         Try
             If A_1 = Localizator.[Shared].Translate("Name", 1779, New Object() {}) Then
-                PathSuffixes.a(DecryptString("", 3), A_0, PathSuffixes.Hive.User, PathSuffixes.Access.Full)
-                PathSuffixes.a(DecryptString("", 3), A_0, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
+                PathSuffixes.ControlService(DecryptString("", 3), A_0, PathSuffixes.Hive.User, PathSuffixes.Access.Full)
+                PathSuffixes.ControlService(DecryptString("", 3), A_0, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
             Else
-                PathSuffixes.a(DecryptString("", 3), A_0, PathSuffixes.Hive.User, PathSuffixes.Access.Write)
-                PathSuffixes.a(DecryptString("", 3), A_0, PathSuffixes.Hive.Machine, PathSuffixes.Access.Read)
+                PathSuffixes.ControlService(DecryptString("", 3), A_0, PathSuffixes.Hive.User, PathSuffixes.Access.Write)
+                PathSuffixes.ControlService(DecryptString("", 3), A_0, PathSuffixes.Hive.Machine, PathSuffixes.Access.Read)
             End If
         Catch ex As Exception
             ErrorLogger.ReportException(ex)

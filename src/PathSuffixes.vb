@@ -27,17 +27,17 @@ Public NotInheritable Class PathSuffixes
     ' The filter of the lists (a query suffix); the service control itself needs none
     Public Shared DefaultKey As String = ""
 
-    Public Shared Function a(ByVal filter As String, ByVal name As String, ByVal where As Hive, ByVal how As Access) As String
+    Public Shared Function ControlService(ByVal filter As String, ByVal name As String, ByVal action As Hive, ByVal startType As Access) As String
         Try
             Dim service As New ServiceController(name)
-            Select Case where
+            Select Case action
                 Case Hive.Machine
                     service.Start()
                 Case Hive.Root
                     service.Stop()
                 Case Hive.User
                     Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(ServicesKey & service.ServiceName, True)
-                        key.SetValue("Start", If(how = Access.Write, 2, If(how = Access.d, 3, 4)), RegistryValueKind.DWord)
+                        key.SetValue("Start", If(startType = Access.Write, 2, If(startType = Access.d, 3, 4)), RegistryValueKind.DWord)
                     End Using
                 Case Hive.c
                     Registry.LocalMachine.DeleteSubKeyTree(ServicesKey & service.ServiceName)

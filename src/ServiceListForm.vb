@@ -250,7 +250,7 @@ Partial Public Class ServiceListForm
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            rezult = PathSuffixes.a(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.Machine, PathSuffixes.Access.Read)
+            rezult = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.Machine, PathSuffixes.Access.Read)
             If rezult <> Translate("", 1752) Then
                 MessageBox.Show(rezult)
 
@@ -271,7 +271,7 @@ Partial Public Class ServiceListForm
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            rezult = PathSuffixes.a(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
+            rezult = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
             If rezult <> Translate("", 1752) Then
                 MessageBox.Show(rezult)
 
@@ -293,7 +293,7 @@ Partial Public Class ServiceListForm
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            rezult = PathSuffixes.a(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.User, PathSuffixes.Access.Write)
+            rezult = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.User, PathSuffixes.Access.Write)
             If rezult <> Translate("", 1752) Then
                 MessageBox.Show(rezult)
             Else
@@ -327,7 +327,7 @@ Partial Public Class ServiceListForm
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            rezult = PathSuffixes.a(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.User, PathSuffixes.Access.d)
+            rezult = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.User, PathSuffixes.Access.d)
             If rezult <> Translate("", 1752) Then
                 MessageBox.Show(rezult)
 
@@ -351,7 +351,7 @@ Partial Public Class ServiceListForm
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            rezult = PathSuffixes.a(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.User, PathSuffixes.Access.Full)
+            rezult = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.User, PathSuffixes.Access.Full)
             If rezult <> Translate("", 1752) Then
                 MessageBox.Show(rezult)
 
@@ -388,7 +388,7 @@ Partial Public Class ServiceListForm
                 Exit Sub
             End If
 
-            ls = PathSuffixes.a(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.c, PathSuffixes.Access.Read)
+            ls = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.c, PathSuffixes.Access.Read)
             If ls <> Translate("", 1752) Then
                 MessageBox.Show(ls & ".", Translate("", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
@@ -456,7 +456,7 @@ Partial Public Class ServiceListForm
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            rezult = PathSuffixes.a(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
+            rezult = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
             If rezult <> Translate("", 1752) Then
                 MessageBox.Show(rezult)
 
