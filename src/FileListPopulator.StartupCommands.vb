@@ -1,20 +1,20 @@
 Partial Public Class FileListPopulator
 
-    Public Sub ApplySetting(ByVal A_0 As String, ByVal A_1 As String)
+    Public Sub ApplySetting(ByVal serviceName As String, ByVal startType As String)
         Try
-            If A_1 = Localizator.[Shared].Translate("Name", 1779, New Object() {}) Then
-                PathSuffixes.ControlService(DecryptString("", 3), A_0, PathSuffixes.Hive.User, PathSuffixes.Access.Full)
-                PathSuffixes.ControlService(DecryptString("", 3), A_0, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
+            If startType = Localizator.[Shared].Translate("Name", 1779, New Object() {}) Then
+                PathSuffixes.ControlService(DecryptString("", 3), serviceName, PathSuffixes.Hive.User, PathSuffixes.Access.Full)
+                PathSuffixes.ControlService(DecryptString("", 3), serviceName, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
             Else
-                PathSuffixes.ControlService(DecryptString("", 3), A_0, PathSuffixes.Hive.User, PathSuffixes.Access.Write)
-                PathSuffixes.ControlService(DecryptString("", 3), A_0, PathSuffixes.Hive.Machine, PathSuffixes.Access.Read)
+                PathSuffixes.ControlService(DecryptString("", 3), serviceName, PathSuffixes.Hive.User, PathSuffixes.Access.Write)
+                PathSuffixes.ControlService(DecryptString("", 3), serviceName, PathSuffixes.Hive.Machine, PathSuffixes.Access.Read)
             End If
         Catch ex As Exception
             ErrorLogger.ReportException(ex)
         End Try
     End Sub
 
-    Public Shared Function QueryCommandOutput(ByVal A_0 As String) As String
+    Public Shared Function QueryCommandOutput(ByVal filePath As String) As String
         Dim sValue As String
         Dim objStreamReader As System.IO.StreamReader
         Dim objProcess As System.Diagnostics.Process
@@ -25,8 +25,8 @@ Partial Public Class FileListPopulator
             objProcess.StartInfo.RedirectStandardOutput = True
             objProcess.StartInfo.CreateNoWindow = True
             objProcess.StartInfo.FileName = "cmd.exe"
-            objProcess.StartInfo.Arguments = "/C assoc " & A_0 & ".exe"
-            If A_0 Is Nothing OrElse A_0.IndexOfAny(New Char() {"&"c, "|"c, "<"c, ">"c, "^"c, ControlChars.Cr, ControlChars.Lf}) < 0 Then
+            objProcess.StartInfo.Arguments = "/C assoc " & filePath & ".exe"
+            If filePath Is Nothing OrElse filePath.IndexOfAny(New Char() {"&"c, "|"c, "<"c, ">"c, "^"c, ControlChars.Cr, ControlChars.Lf}) < 0 Then
                 objProcess.Start()
                 objStreamReader = objProcess.StandardOutput
                 While objStreamReader.EndOfStream = False
@@ -41,29 +41,29 @@ Partial Public Class FileListPopulator
         Catch ex As Exception
             ErrorLogger.ReportException(ex)
         End Try
-        If A_0.ToLower().Contains(".exe") Then
+        If filePath.ToLower().Contains(".exe") Then
             Return DecryptString("", 6)
         Else
             Return ""
         End If
     End Function
 
-    Public Shared Sub FillItemDetails(ByVal A_0 As System.Windows.Forms.ListViewItem, ByVal A_1 As String)
+    Public Shared Sub FillItemDetails(ByVal item As System.Windows.Forms.ListViewItem, ByVal filePath As String)
         Dim sOpenWith As String
         Dim sBuffer As String
         Dim iPos As Integer
         Dim [cChar] As Char
-        A_0.ForeColor = System.Drawing.Color.Navy
-        If A_1 = "" Then
-            sOpenWith = QueryCommandOutput(A_0.SubItems(3).Text)
+        item.ForeColor = System.Drawing.Color.Navy
+        If filePath = "" Then
+            sOpenWith = QueryCommandOutput(item.SubItems(3).Text)
         Else
-            sOpenWith = QueryCommandOutput(A_1)
+            sOpenWith = QueryCommandOutput(filePath)
         End If
         If sOpenWith.ToLower().Contains(DecryptString("", 3)) OrElse sOpenWith.ToLower().Contains(DecryptString("", 3)) Then
-            A_0.SubItems(7).Text = DecryptString("", 3)
+            item.SubItems(7).Text = DecryptString("", 3)
         ElseIf sOpenWith = "" Then
-            A_0.SubItems(7).Text = Localizator.[Shared].Translate(DecryptString("", 3), 1732, New Object() {})
-            A_0.ForeColor = System.Drawing.Color.Maroon
+            item.SubItems(7).Text = Localizator.[Shared].Translate(DecryptString("", 3), 1732, New Object() {})
+            item.ForeColor = System.Drawing.Color.Maroon
         Else
             sBuffer = sOpenWith.Substring(Math.Min(40, sOpenWith.Length))
             sOpenWith = ""
@@ -81,20 +81,20 @@ Partial Public Class FileListPopulator
                 iPos += 1
             Loop
             If sOpenWith.Length < 6 Then
-                A_0.SubItems(7).Text = ""
+                item.SubItems(7).Text = ""
             Else
-                A_0.SubItems(7).Text = sOpenWith
+                item.SubItems(7).Text = sOpenWith
             End If
-            A_0.ForeColor = System.Drawing.Color.Navy
+            item.ForeColor = System.Drawing.Color.Navy
         End If
         System.Windows.Forms.Application.DoEvents()
     End Sub
 
-    Public Sub PopulateList(ByVal A_0 As System.Windows.Forms.ListView, ByVal A_1 As System.Windows.Forms.ImageList)
+    Public Sub PopulateList(ByVal list As System.Windows.Forms.ListView, ByVal imageList As System.Windows.Forms.ImageList)
         Dim lvItm As System.Windows.Forms.ListViewItem
         Dim Ico As System.Drawing.Icon
-        With A_0
-            .SmallImageList = A_1
+        With list
+            .SmallImageList = imageList
             .BeginUpdate()
             Dim sItems(8) As String
             .Items.Clear()
@@ -134,10 +134,10 @@ Partial Public Class FileListPopulator
                     End If
                     Ico = IconExtractor.a(sItems(7), IconExtractor.IconSize.Small, "")
                     If Ico IsNot Nothing Then
-                        If A_1.Images IsNot Nothing Then
-                            A_1.Images.Add(Ico)
+                        If imageList.Images IsNot Nothing Then
+                            imageList.Images.Add(Ico)
                         End If
-                        lvItm.ImageIndex = A_1.Images.Count - 1
+                        lvItm.ImageIndex = imageList.Images.Count - 1
                     End If
                     .Items.Add(lvItm)
                     System.Windows.Forms.Application.DoEvents()

@@ -91,9 +91,9 @@ Partial Public Class FileListPopulator
                 Else
                     i.SubItems.Add("")
                 End If
-                Dim mys As String = CStr(Registry.GetValue("" & service.ServiceName, "", [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Defragmentor", 1237), 1237), 1237), 1237), 1237), 1237)))
-                i.SubItems.Add(mys)
-                i.SubItems.Add(GetFileDate(PathResolver.ResolveExecutablePath(mys)))
+                Dim imagePath As String = CStr(Registry.GetValue("" & service.ServiceName, "", [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Defragmentor", 1237), 1237), 1237), 1237), 1237), 1237)))
+                i.SubItems.Add(imagePath)
+                i.SubItems.Add(GetFileDate(PathResolver.ResolveExecutablePath(imagePath)))
                 FillServiceDetails(i, service)
                 i.SubItems.Add("")
                 i.ImageIndex = ImageList.Images.Count - 1
