@@ -86,8 +86,8 @@ Public Class FileScanner
                 Directory.CreateDirectory(CStr(target))
             End If
             _pathInfo = New PathInfo(CStr(target & Path.DirectorySeparatorChar & entryName & Module1.DecryptString("", 19)))
-            _pathInfo.e(entryValue)
-            _pathInfo.j()
+            _pathInfo.SetTarget(entryValue)
+            _pathInfo.Save()
             ErrorLogger.LogException(ex)
         End Try
     End Sub
@@ -465,7 +465,7 @@ Public Class FileScanner
                     _entry(0) = Path.GetFileNameWithoutExtension(fileName)
                     If Path.GetExtension(fileName).ToLower = Module1.DecryptString("", 13) Then
                         _pathInfo = New PathInfo(fileName)
-                        _entry(1) = _pathInfo.k()
+                        _entry(1) = _pathInfo.GetTarget()
                     Else
                         _entry(1) = fileName
                     End If
@@ -581,7 +581,7 @@ Public Class FileScanner
                         For Each fileName As String In Directory.GetFiles(folder, Module1.DecryptString("", 5))
                             Try
                                 _pathInfo = New PathInfo(fileName)
-                                writer.WriteLine(_pathInfo.k())
+                                writer.WriteLine(_pathInfo.GetTarget())
                             Catch fileEx As Exception
                                 ErrorLogger.LogException(fileEx)
                             End Try

@@ -10,17 +10,17 @@ Public Class PathInfo
     End Sub
 
     ''' <summary>Sets the target</summary>
-    Public Sub e(ByVal target As String)
+    Public Sub SetTarget(ByVal target As String)
         _shortcut.TargetPath = target
     End Sub
 
     ''' <summary>Saves the shortcut</summary>
-    Public Sub j()
+    Public Sub Save()
         _shortcut.Save()
     End Sub
 
     ''' <summary>The target</summary>
-    Public Function k() As String
+    Public Function GetTarget() As String
         Return _shortcut.TargetPath
     End Function
 
