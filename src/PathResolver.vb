@@ -2,8 +2,8 @@ Imports System.Text.RegularExpressions
 
 Module PathResolver
 
-    Private vf As String = "((?<=\.)[\w]+|\.)"
-    Private vg As String
+    Private extensionPattern As String = "((?<=\.)[\w]+|\.)"
+    Private lastExtension As String
 
     Public Function ResolveExecutablePath(ByVal path As String) As String
         If path <> "" Then
@@ -25,7 +25,7 @@ Module PathResolver
                     path = CheckDLLs(path)
                     If path = "" Then
                         Return path
-                    ElseIf Trim(Regex.Match(path, vf).ToString) <> "" Then
+                    ElseIf Trim(Regex.Match(path, extensionPattern).ToString) <> "" Then
                         Return path
                     Else
                         Return SearchPathVariable(path)
@@ -49,8 +49,8 @@ Module PathResolver
                 path = path.Split(";"c)(0)
                 Return path
             Else
-                vg = Trim(Regex.Match(path, vf).ToString)
-                If vg <> "" AndAlso vg.Length > 3 Then
+                lastExtension = Trim(Regex.Match(path, extensionPattern).ToString)
+                If lastExtension <> "" AndAlso lastExtension.Length > 3 Then
                     Return path
                 End If
                 Return SearchPathVariable(path)
@@ -59,15 +59,15 @@ Module PathResolver
         Return ""
     End Function
 
-    Private Function DeAliasSysPath(ByVal fi As String) As String
-        If fi = "" Then
+    Private Function DeAliasSysPath(ByVal path As String) As String
+        If path = "" Then
             Return ""
         End If
-        fi = fi.ToLower
-        If InStr(fi, Environment.SystemDirectory.ToLower & DecryptString("", 15)) > 0 AndAlso InStr(fi, Environment.SystemDirectory.ToLower & DecryptString("", 15)) = 0 Then
-            fi = fi.ToLower.Replace(Environment.SystemDirectory.ToLower & DecryptString("", 15), Environment.SystemDirectory.ToLower & DecryptString("", 15))
+        path = path.ToLower
+        If InStr(path, Environment.SystemDirectory.ToLower & DecryptString("", 15)) > 0 AndAlso InStr(path, Environment.SystemDirectory.ToLower & DecryptString("", 15)) = 0 Then
+            path = path.ToLower.Replace(Environment.SystemDirectory.ToLower & DecryptString("", 15), Environment.SystemDirectory.ToLower & DecryptString("", 15))
         End If
-        Return fi
+        Return path
     End Function
 
     Private Function CheckDLLs(ByVal path As String) As String
@@ -113,25 +113,25 @@ Module PathResolver
     End Function
 
     Public Function SearchPathVariable(ByVal path As String) As String
-        Dim rlz As String = ""
+        Dim pathVariable As String = ""
         For Each entry As DictionaryEntry In Environment.GetEnvironmentVariables()
             If entry.Key.ToString.ToLower = DecryptString("", 7) Then
-                rlz = CStr(entry.Value)
+                pathVariable = CStr(entry.Value)
             End If
         Next
-        Dim obj As String
-        Dim xx As String
-        Dim ars() As String = rlz.Split(";"c)
+        Dim folder As String
+        Dim candidate As String
+        Dim folders() As String = pathVariable.Split(";"c)
         Dim cnt As Integer = 0
-        While cnt < ars.Length
-            obj = ars(cnt)
-            If obj.EndsWith(DecryptString("", 7)) Then
-                xx = obj & path
+        While cnt < folders.Length
+            folder = folders(cnt)
+            If folder.EndsWith(DecryptString("", 7)) Then
+                candidate = folder & path
             Else
-                xx = obj & DecryptString("", 7) & path
+                candidate = folder & DecryptString("", 7) & path
             End If
-            If FileOrDirectoryExists(xx) Then
-                Return xx
+            If FileOrDirectoryExists(candidate) Then
+                Return candidate
             End If
             cnt += 1
         End While
