@@ -389,7 +389,7 @@ Partial Class ServiceListForm
         '
         'Timer1
         '
-        AddHandler Me.Timer1.Tick, AddressOf Me.Form1_Closing
+        AddHandler Me.Timer1.Tick, AddressOf Me.Timer1_Tick
         '
         'dbImages
         '

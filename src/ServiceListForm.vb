@@ -160,7 +160,7 @@ Partial Public Class ServiceListForm
 
         lvList.Columns(3).Width = PlBody.Width - Overal
     End Sub
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs)
         Timer1.Dispose()
     End Sub
     Private Sub bw_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs)
