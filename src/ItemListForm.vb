@@ -5,19 +5,19 @@ Public Class ItemListForm
         InitializeComponent()
     End Sub
 
-    Private Sub cl(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Me.Close()
     End Sub
-    Private Sub inc(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Try
-            Dim indi As Int16 = lv.SelectedItems(0).Index
+            Dim index As Int16 = lv.SelectedItems(0).Index
             lv.SelectedItems(0).Remove()
-            ProcessUtilities.ProcessEntries.RemoveAt(indi)
+            ProcessUtilities.ProcessEntries.RemoveAt(index)
         Catch : End Try
     End Sub
 
 
-    Private Sub init(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ItemListForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim lvi(1) As String
         Try
             For Each itm As TreeListNode In ProcessUtilities.ProcessEntries
