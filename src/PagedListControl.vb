@@ -1,18 +1,18 @@
 Partial Public Class PagedListControl : Inherits UserControl
 
-    Private _marY As Int32
+    Private _footerOffset As Int32
 #Region "Properties"
 
     'Marginli veya Marginsiz bir göz verici görsel arabirim tasarımı sağlayan bir sistem kullanılıyor. Ayarlanacak Pozisyon değerini LeftOffset property'si sağlar.
 
-    Private _locPadding As Int32
+    Private _leftOffset As Int32
 
     Property LeftOffset As Int32
         Get
-            Return _locPadding
+            Return _leftOffset
         End Get
         Set(value As Int32)
-            _locPadding = value
+            _leftOffset = value
         End Set
     End Property
 
@@ -24,30 +24,30 @@ Partial Public Class PagedListControl : Inherits UserControl
 
     Public ReadOnly Property AvailableHeight As Int32
         Get
-            Return pnlPage.Height - _marY - _btmPadding
+            Return pnlPage.Height - _footerOffset - _headerOffset
         End Get
     End Property
 
 
-    Private _btmPadding As Int32
+    Private _headerOffset As Int32
 
     Public Property HeaderOffset As Int32
         Get
-            Return _btmPadding
+            Return _headerOffset
         End Get
         Set(value As Int32)
-            _btmPadding = value
+            _headerOffset = value
         End Set
     End Property
 
 
-    Private _uniformY As Int32
+    Private _spacing As Int32
     Public Property Spacing As Int32
         Get
-            Return _uniformY
+            Return _spacing
         End Get
         Set(value As Int32)
-            _uniformY = value
+            _spacing = value
         End Set
     End Property
 #End Region
@@ -66,10 +66,10 @@ Partial Public Class PagedListControl : Inherits UserControl
 
     Public Property FooterOffset As Int32
         Get
-            Return _marY
+            Return _footerOffset
         End Get
         Set(value As Int32)
-            _marY = value
+            _footerOffset = value
         End Set
     End Property
 
@@ -117,13 +117,13 @@ Partial Public Class PagedListControl : Inherits UserControl
         SuspendLayout()
         pnlPage.Controls.Clear()
         Dim tmpY As Int32 = 0
-        Dim startIndex As Int32 = ShowIndex(_pageIndex)
-        Dim stopIndex As Int32 = ShowIndex(_pageIndex + 1)
+        Dim startIndex As Int32 = FirstIndexOfPage(_pageIndex)
+        Dim stopIndex As Int32 = FirstIndexOfPage(_pageIndex + 1)
 
         For i As Int32 = startIndex To stopIndex - 1
             Dim c As Control = ctrls(i)
-            c.Location = New Point(_locPadding, tmpY)
-            tmpY += _uniformY + c.Height
+            c.Location = New Point(_leftOffset, tmpY)
+            tmpY += _spacing + c.Height
             pnlPage.Controls.Add(c)
 
         Next
@@ -136,7 +136,7 @@ Partial Public Class PagedListControl : Inherits UserControl
         Dim canGoBack As Boolean = _pageIndex > 0
         llMinFirst.Enabled = canGoBack
         llPrev.Enabled = canGoBack
-        Dim canGoForward As Boolean = ShowIndex(_pageIndex + 1) < ctrls.Count
+        Dim canGoForward As Boolean = FirstIndexOfPage(_pageIndex + 1) < ctrls.Count
         llMaxLast.Enabled = canGoForward
         llNext.Enabled = canGoForward
         Dim maxpage As Int32 = PageCount()
@@ -157,7 +157,7 @@ Partial Public Class PagedListControl : Inherits UserControl
 
 #Region "Acquirer"
 
-    Private Function ShowIndex(pageIndex As Int32) As Int32
+    Private Function FirstIndexOfPage(pageIndex As Int32) As Int32
 
 
         If pageIndex <> 0 Then
@@ -165,7 +165,7 @@ Partial Public Class PagedListControl : Inherits UserControl
             Dim pageIndice As Int32 = 0
             Dim pi As Int32 = 0
             For Each c As Control In ctrls
-                pageY += c.Height + _uniformY
+                pageY += c.Height + _spacing
 
                 If pageY > AvailableHeight Then
                     pageY = c.Height
@@ -186,7 +186,7 @@ Partial Public Class PagedListControl : Inherits UserControl
     Public Function PageCount() As Int32
         Dim cnum As Int32 = 0
 
-        While ShowIndex(cnum) <> ctrls.Count
+        While FirstIndexOfPage(cnum) <> ctrls.Count
             cnum += 1
         End While
         Return cnum
