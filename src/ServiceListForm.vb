@@ -150,15 +150,15 @@ Partial Public Class ServiceListForm
         SearchFiles()
     End Sub
     Private Sub listView_Resize(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Overal As Integer = 120
-        Dim Restante As Byte = CByte(lvList.Columns.Count - 3)
-        For fori As Byte = 0 To Restante
-            If fori <> 3 Then
-                Overal += lvList.Columns(fori).Width
+        Dim otherWidth As Integer = 120
+        Dim lastColumn As Byte = CByte(lvList.Columns.Count - 3)
+        For column As Byte = 0 To lastColumn
+            If column <> 3 Then
+                otherWidth += lvList.Columns(column).Width
             End If
         Next
 
-        lvList.Columns(3).Width = PlBody.Width - Overal
+        lvList.Columns(3).Width = PlBody.Width - otherWidth
     End Sub
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs)
         Timer1.Dispose()
@@ -246,13 +246,13 @@ Partial Public Class ServiceListForm
 
     Private Sub barbtnLocation_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
 
-        Dim rezult As String = Nothing
+        Dim result As String = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            rezult = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.Machine, PathSuffixes.Access.Read)
-            If rezult <> Translate("", 1752) Then
-                MessageBox.Show(rezult)
+            result = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.Machine, PathSuffixes.Access.Read)
+            If result <> Translate("", 1752) Then
+                MessageBox.Show(result)
 
             Else
                 lvList.SelectedItems(0).SubItems(1).Text = FileListPopulator.GetStatusText(System.ServiceProcess.ServiceControllerStatus.Running)
@@ -267,13 +267,13 @@ Partial Public Class ServiceListForm
 
     Private Sub barbtninsert2_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
 
-        Dim rezult As String = Nothing
+        Dim result As String = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            rezult = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
-            If rezult <> Translate("", 1752) Then
-                MessageBox.Show(rezult)
+            result = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
+            If result <> Translate("", 1752) Then
+                MessageBox.Show(result)
 
             Else
 
@@ -289,13 +289,13 @@ Partial Public Class ServiceListForm
 
     Private Sub BarBtnJump_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
 
-        Dim rezult As String = Nothing
+        Dim result As String = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            rezult = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.User, PathSuffixes.Access.Write)
-            If rezult <> Translate("", 1752) Then
-                MessageBox.Show(rezult)
+            result = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.User, PathSuffixes.Access.Write)
+            If result <> Translate("", 1752) Then
+                MessageBox.Show(result)
             Else
                 lvList.SelectedItems(0).SubItems(2).Text = Translate(Translate("", 1786), 1786)
                 listView_MouseClick(sender, e)
@@ -323,13 +323,13 @@ Partial Public Class ServiceListForm
 
     Private Sub barbtnStartType_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
 
-        Dim rezult As String = Nothing
+        Dim result As String = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            rezult = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.User, PathSuffixes.Access.d)
-            If rezult <> Translate("", 1752) Then
-                MessageBox.Show(rezult)
+            result = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.User, PathSuffixes.Access.d)
+            If result <> Translate("", 1752) Then
+                MessageBox.Show(result)
 
             Else
 
@@ -347,13 +347,13 @@ Partial Public Class ServiceListForm
 
     Private Sub barbtnAutomatic_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
 
-        Dim rezult As String = Nothing
+        Dim result As String = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            rezult = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.User, PathSuffixes.Access.Full)
-            If rezult <> Translate("", 1752) Then
-                MessageBox.Show(rezult)
+            result = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.User, PathSuffixes.Access.Full)
+            If result <> Translate("", 1752) Then
+                MessageBox.Show(result)
 
             Else
 
@@ -370,8 +370,8 @@ Partial Public Class ServiceListForm
     End Sub
     Private Sub barbtnManual_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
         If lvList.SelectedItems.Count = 0 Then Exit Sub
-        Dim ls As String = Nothing
-        Dim inform As Short = CShort(lvList.SelectedItems(0).Index)
+        Dim result As String = Nothing
+        Dim selectedIndex As Short = CShort(lvList.SelectedItems(0).Index)
 
         Try
             If lvList.SelectedItems(0).SubItems(4).Text = Translate(Translate(Translate("", 1034), 1034), 1034) Then
@@ -388,9 +388,9 @@ Partial Public Class ServiceListForm
                 Exit Sub
             End If
 
-            ls = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.c, PathSuffixes.Access.Read)
-            If ls <> Translate("", 1752) Then
-                MessageBox.Show(ls & ".", Translate("", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            result = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.c, PathSuffixes.Access.Read)
+            If result <> Translate("", 1752) Then
+                MessageBox.Show(result & ".", Translate("", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 ListViewHelper.a(lvList)
             End If
@@ -398,10 +398,10 @@ Partial Public Class ServiceListForm
         End Try
 
         If lvList.Items.Count > 0 Then
-            If inform = lvList.Items.Count Then
+            If selectedIndex = lvList.Items.Count Then
                 lvList.Items(0).Selected = True
             Else
-                lvList.Items(inform).Selected = True
+                lvList.Items(selectedIndex).Selected = True
             End If
         End If
 
@@ -452,13 +452,13 @@ Partial Public Class ServiceListForm
     End Sub
     Private Sub barbtnKill_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
 
-        Dim rezult As String = Nothing
+        Dim result As String = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            rezult = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
-            If rezult <> Translate("", 1752) Then
-                MessageBox.Show(rezult)
+            result = PathSuffixes.ControlService(PathSuffixes.DefaultKey, lvList.SelectedItems(0).Text, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
+            If result <> Translate("", 1752) Then
+                MessageBox.Show(result)
 
             Else
 
