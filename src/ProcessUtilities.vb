@@ -21,7 +21,7 @@ Module ProcessUtilities
 #Region "GetProcessList"
 
     Public Function GetProcessList() As List(Of String())
-        Dim d As New List(Of String())
+        Dim rows As New List(Of String())
         Dim MySysInfo As ManagementObject
         Dim MySysDriverName(), MySysDriverOutput() As String
         Dim regexPattern As String = Nothing
@@ -95,9 +95,9 @@ Module ProcessUtilities
             Catch
             End Try
             MySysDriverName(9) = ""
-            d.Add(MySysDriverName)
+            rows.Add(MySysDriverName)
         Next
-        Return d
+        Return rows
     End Function
 
     Private lastAppendedName As String
@@ -181,18 +181,18 @@ Module ProcessUtilities
 #Region "FillProcessTree"
 
     Public Sub FillProcessTree(ByVal tree As TreeList, ByVal images As Windows.Forms.ImageList, ByVal entries As List(Of String()))
-        Dim drvlist() As String
+        Dim row() As String
         Dim imageIndex As Short
         Dim ico As Icon
-        For Each drvlist In entries
+        For Each row In entries
             Try
-                If drvlist(5) IsNot Nothing Then
-                    ico = IconExtractor.a(drvlist(5), IconExtractor.IconSize.Small, "")
+                If row(5) IsNot Nothing Then
+                    ico = IconExtractor.a(row(5), IconExtractor.IconSize.Small, "")
                     If ico IsNot Nothing Then
                         images.Images.Add(ico)
                     End If
                     imageIndex = CShort(If(ico IsNot Nothing, images.Images.Count - 1, 1))
-                ElseIf drvlist(1) = DecryptString("", 2) OrElse drvlist(1) = DecryptString("", 2) Then
+                ElseIf row(1) = DecryptString("", 2) OrElse row(1) = DecryptString("", 2) Then
                     imageIndex = 0
                 Else
                     imageIndex = 1
@@ -201,9 +201,9 @@ Module ProcessUtilities
                 imageIndex = 1
             End Try
             If tree.Nodes.Count = 0 Then
-                tree.AppendNode(drvlist, -1, imageIndex, imageIndex, imageIndex)
-            ElseIf AppendToParent(tree.Nodes, drvlist(10), drvlist, imageIndex) <> drvlist(1) Then
-                tree.AppendNode(drvlist, -1, imageIndex, imageIndex, imageIndex)
+                tree.AppendNode(row, -1, imageIndex, imageIndex, imageIndex)
+            ElseIf AppendToParent(tree.Nodes, row(10), row, imageIndex) <> row(1) Then
+                tree.AppendNode(row, -1, imageIndex, imageIndex, imageIndex)
             End If
         Next
         tree.ExpandAll()
@@ -254,11 +254,11 @@ Module ProcessUtilities
         Dim candidate As String
 
         '   Verify if Path exists.
-        For Each d As String In searchPath.Split(";"c)
-            If d.EndsWith(DecryptString("", 18)) Then
-                candidate = d & fileName
+        For Each folder As String In searchPath.Split(";"c)
+            If folder.EndsWith(DecryptString("", 18)) Then
+                candidate = folder & fileName
             Else
-                candidate = d & DecryptString("", 18) & fileName
+                candidate = folder & DecryptString("", 18) & fileName
             End If
 
             If PathExists(candidate) Then
@@ -277,21 +277,21 @@ Module ProcessUtilities
 
     Public Function SetProcessPriority(ByVal processId As Integer, ByVal priorityName As String) As Boolean
         Try
-            Dim PD As Process = Process.GetProcessById(processId)
+            Dim targetProcess As Process = Process.GetProcessById(processId)
             If priorityName = [Shared].Translate([Shared].Translate(DecryptString("", 4), 1720), 1720) Then
-                PD.PriorityClass = ProcessPriorityClass.RealTime
+                targetProcess.PriorityClass = ProcessPriorityClass.RealTime
             ElseIf priorityName = [Shared].Translate([Shared].Translate(DecryptString("", 4), 1719), 1719) Then
-                PD.PriorityClass = ProcessPriorityClass.High
+                targetProcess.PriorityClass = ProcessPriorityClass.High
             ElseIf priorityName = [Shared].Translate([Shared].Translate(DecryptString("", 4), 1718), 1718) Then
-                PD.PriorityClass = ProcessPriorityClass.AboveNormal
+                targetProcess.PriorityClass = ProcessPriorityClass.AboveNormal
             ElseIf priorityName = [Shared].Translate([Shared].Translate(DecryptString("", 4), 1717), 1717) Then
-                PD.PriorityClass = ProcessPriorityClass.Normal
+                targetProcess.PriorityClass = ProcessPriorityClass.Normal
             ElseIf priorityName = [Shared].Translate([Shared].Translate(DecryptString("", 4), 1716), 1716) Then
-                PD.PriorityClass = ProcessPriorityClass.BelowNormal
+                targetProcess.PriorityClass = ProcessPriorityClass.BelowNormal
             ElseIf priorityName = [Shared].Translate([Shared].Translate(DecryptString("", 4), 1715), 1715) Then
-                PD.PriorityClass = ProcessPriorityClass.Idle
+                targetProcess.PriorityClass = ProcessPriorityClass.Idle
             End If
-            PD.Dispose()
+            targetProcess.Dispose()
             Return True
         Catch ex As Exception
             ErrorLogger.ReportException(ex)
