@@ -41,7 +41,7 @@ Friend NotInheritable Class PathResolver2
                 End If
 
                 If value.StartsWith("") Then
-                    value = getOS()(0) & value
+                    value = getSystemRoot()(0) & value
                 End If
 
                 If InStr(value, "") = 0 Then
@@ -92,7 +92,7 @@ Friend NotInheritable Class PathResolver2
         Return ""
     End Function
 
-    Private Shared Function getOS() As String
+    Private Shared Function getSystemRoot() As String
         Return System.IO.Directory.GetParent(System.IO.Directory.GetParent(Environment.SystemDirectory.ToString).ToString).ToString
     End Function
 
