@@ -75,8 +75,7 @@ Partial Public Class FileListPopulator
         list.SmallImageList = ImageList
         list.BeginUpdate()
         list.Items.Clear()
-        Dim ico As Icon = ImageLoader.GetIcon("")
-        ImageList.Images.Add(ico)
+        ImageList.Images.Add(ImageLoader.GetIcon(""))
         Try
             For Each service As ServiceController In services
                 Dim i As ListViewItem = list.Items.Add(service.DisplayName, 0)
