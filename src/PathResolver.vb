@@ -139,7 +139,7 @@ Module PathResolver
     End Function
 
     Private Function getDrive() As String
-        Return IO.Directory.GetParent(IO.Directory.GetParent(Environment.SystemDirectory.ToString).ToString).ToString
+        Return IO.Directory.GetParent(IO.Directory.GetParent(Environment.SystemDirectory).ToString).ToString
     End Function
 
     Public Function FileOrDirectoryExists(ByVal path As String) As Boolean

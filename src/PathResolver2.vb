@@ -93,7 +93,7 @@ Friend NotInheritable Class PathResolver2
     End Function
 
     Private Shared Function getSystemRoot() As String
-        Return System.IO.Directory.GetParent(System.IO.Directory.GetParent(Environment.SystemDirectory.ToString).ToString).ToString
+        Return System.IO.Directory.GetParent(System.IO.Directory.GetParent(Environment.SystemDirectory).ToString).ToString
     End Function
 
 #End Region
