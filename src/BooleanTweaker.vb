@@ -20,7 +20,7 @@ Public Class BooleanTweaker
     End Sub
 
     ' Reads a stored flag; a flag never stored is on.
-    Public Shared Function a(ByVal settingsKey As String) As Boolean
+    Public Shared Function ReadFlag(ByVal settingsKey As String) As Boolean
         Return SettingsStore.GetValue(Of Boolean)(settingsKey, True)
     End Function
 
@@ -41,7 +41,7 @@ Public Class BooleanTweaker
             If _key Is Nothing Then
                 Return _value
             End If
-            Return a(_key)
+            Return ReadFlag(_key)
         End Get
         Set(ByVal value As Boolean)
             If _key Is Nothing Then

@@ -63,7 +63,7 @@ Public Module ExpiryMonitor
 
         Try
 
-            If (Not BooleanTweaker.a(Module1.DecryptString("", 15))) Then Exit Sub
+            If (Not BooleanTweaker.ReadFlag(Module1.DecryptString("", 15))) Then Exit Sub
 
             tmp1 = DirectCast(Microsoft.Win32.Registry.GetValue(Module1.DecryptString("", 15), Module1.DecryptString("", 15), Module1.DecryptString("", 15)), String)
             result = GetDirectorySize(New IO.DirectoryInfo(tmp1))

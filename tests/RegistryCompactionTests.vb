@@ -102,7 +102,7 @@ Public Class RegistryCompactionTests
             Dim unticked As StatusPanel2 = Row(page, "\REGISTRY\MACHINE\SAM")
             unticked._toggle.Checked = False
             Dim index As Integer = Array.IndexOf(Rows(page), unticked)
-            Assert.False(BooleanTweaker.a("RegDefragTask" & index))
+            Assert.False(BooleanTweaker.ReadFlag("RegDefragTask" & index))
             Dim untouched As String = unticked._secondLabel.Text
             Dim runNow As Control = page.Controls("btn_clean")
             Dim started As DateTime = DateTime.Now.AddSeconds(-1)
