@@ -15,13 +15,13 @@ Partial Class TweakerPanel
 
     Private components As System.ComponentModel.IContainer
     Private panelTweak As System.Windows.Forms.FlowLayoutPanel
-    Private h5 As System.Windows.Forms.Label
-    Private h6 As System.Windows.Forms.Label
+    Private nameLabel As System.Windows.Forms.Label
+    Private noSettingsLabel As System.Windows.Forms.Label
 
     Private Sub InitializeComponent()
         Me.panelTweak = New System.Windows.Forms.FlowLayoutPanel
-        Me.h6 = New System.Windows.Forms.Label
-        Me.h5 = New System.Windows.Forms.Label
+        Me.noSettingsLabel = New System.Windows.Forms.Label
+        Me.nameLabel = New System.Windows.Forms.Label
         Me.panelTweak.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -35,35 +35,35 @@ Partial Class TweakerPanel
         Me.panelTweak.Size = New System.Drawing.Size(342, 68)
         Me.panelTweak.TabIndex = 4
         '
-        'h6
+        'noSettingsLabel
         '
-        Me.h6.AutoSize = True
-        Me.h6.ForeColor = System.Drawing.Color.Navy
-        Me.h6.Location = New System.Drawing.Point(3, 25)
-        Me.h6.Name = "h6"
-        Me.h6.Size = New System.Drawing.Size(57, 13)
-        Me.h6.TabIndex = 0
-        Me.h6.Text = "No settings"
-        Me.h6.Visible = False
+        Me.noSettingsLabel.AutoSize = True
+        Me.noSettingsLabel.ForeColor = System.Drawing.Color.Navy
+        Me.noSettingsLabel.Location = New System.Drawing.Point(3, 25)
+        Me.noSettingsLabel.Name = "h6"
+        Me.noSettingsLabel.Size = New System.Drawing.Size(57, 13)
+        Me.noSettingsLabel.TabIndex = 0
+        Me.noSettingsLabel.Text = "No settings"
+        Me.noSettingsLabel.Visible = False
         '
-        'h5
+        'nameLabel
         '
-        Me.h5.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.nameLabel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.h5.ForeColor = System.Drawing.Color.Navy
-        Me.h5.Location = New System.Drawing.Point(3, 1)
-        Me.h5.Name = "h5"
-        Me.h5.Size = New System.Drawing.Size(336, 28)
-        Me.h5.TabIndex = 3
-        Me.h5.Text = "Policy Settings"
+        Me.nameLabel.ForeColor = System.Drawing.Color.Navy
+        Me.nameLabel.Location = New System.Drawing.Point(3, 1)
+        Me.nameLabel.Name = "h5"
+        Me.nameLabel.Size = New System.Drawing.Size(336, 28)
+        Me.nameLabel.TabIndex = 3
+        Me.nameLabel.Text = "Policy Settings"
         '
         'TweakerPanel
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.Controls.Add(Me.h6)
+        Me.Controls.Add(Me.noSettingsLabel)
         Me.Controls.Add(Me.panelTweak)
-        Me.Controls.Add(Me.h5)
+        Me.Controls.Add(Me.nameLabel)
         Me.DoubleBuffered = True
         Me.ForeColor = System.Drawing.Color.Navy
         Me.Name = "TweakerPanel"

@@ -33,13 +33,13 @@ Public Class TweakerPanel
         Checks = New List(Of CheckEdit)
         RestorableRegistry.RegisterForm(Me)
 
-        h5.ForeColor = AppTheme.LinkActiveTextColor
+        nameLabel.ForeColor = AppTheme.LinkActiveTextColor
 
     End Sub
 
     Private Sub _Translate()
 
-        h6.Text = Localizator.[Shared].Translate("", 1187)
+        noSettingsLabel.Text = Localizator.[Shared].Translate("", 1187)
 
     End Sub
 
@@ -53,7 +53,7 @@ Public Class TweakerPanel
         Set(ByVal value As Interfaces.ISelectTweaker)
             Try
 
-                h5.Text = Nothing
+                nameLabel.Text = Nothing
                 _Tweaker = value
                 For Each old As CheckEdit In Checks
                     old.Dispose()
@@ -61,7 +61,7 @@ Public Class TweakerPanel
                 Checks.Clear()
                 If _Tweaker Is Nothing Then
 
-                    h6.Visible = True
+                    noSettingsLabel.Visible = True
 
                     Exit Property
 
@@ -69,13 +69,13 @@ Public Class TweakerPanel
 
                 Me.Enabled = Not Interfaces.VistaOnlyAttribute.IsVistaOnly(_Tweaker)
 
-                h5.Text = _Tweaker.Name
+                nameLabel.Text = _Tweaker.Name
 
-                Dim Tww() As Interfaces.IBooleanTweaker = _Tweaker.Values
+                Dim tweaks() As Interfaces.IBooleanTweaker = _Tweaker.Values
 
-                For z As Integer = 0 To Tww.Length - 1
+                For z As Integer = 0 To tweaks.Length - 1
 
-                    Dim tweak As Interfaces.IBooleanTweaker = Tww(z)
+                    Dim tweak As Interfaces.IBooleanTweaker = tweaks(z)
                     Dim cb As New CheckEdit
 
                     Try
@@ -108,7 +108,7 @@ Public Class TweakerPanel
 
                 Next
 
-                h6.Visible = _Tweaker.Values.Length = 0
+                noSettingsLabel.Visible = _Tweaker.Values.Length = 0
                 panelTweak.Visible = _Tweaker.Values.Length > 0
 
                 Watching = True
@@ -153,7 +153,7 @@ Public Class TweakerPanel
         Dim tag As Interfaces.IBooleanTweaker
         Dim val As Boolean
 
-        Dim w As Interfaces.IBooleanTweaker = Nothing
+        Dim selected As Interfaces.IBooleanTweaker = Nothing
 
         For Each cb In Checks
 
@@ -198,7 +198,7 @@ Public Class TweakerPanel
 
                 End Try
 
-                w = tag
+                selected = tag
 
             Else
 
@@ -220,7 +220,7 @@ Public Class TweakerPanel
 
         Next cb
 
-        Return w
+        Return selected
 
     End Function
 
