@@ -18,7 +18,7 @@ Public Class RegistryDefragForm
     End Sub
 
     Dim rdTasks() As StatusPanel2
-    Dim rdl As RegistryScanner
+    Dim scanner As RegistryScanner
 
     Public Sub ApplyLocalization()
         TitleLabel.Text = Translate(Translate("", 1346), 1346)
@@ -36,15 +36,15 @@ Public Class RegistryDefragForm
     End Sub
 
     Private Sub ControlsInit()
-        rdl = New RegistryScanner
+        scanner = New RegistryScanner
 
         SetupHelper.OpenFromXml()
 
-        rdl.LoadEntries()
-        ReDim rdTasks(rdl.Entries.Count - 1)
+        scanner.LoadEntries()
+        ReDim rdTasks(scanner.Entries.Count - 1)
         Dim i As Integer = 0
         While i < rdTasks.Length
-            rdTasks(i) = New StatusPanel2(rdl.Entries(i), New BooleanTweaker(String.Format("RegDefragTask{0}", i)))
+            rdTasks(i) = New StatusPanel2(scanner.Entries(i), New BooleanTweaker(String.Format("RegDefragTask{0}", i)))
             i += 1
         End While
 

@@ -15,26 +15,23 @@ Public Class RegistryScanner
 
     Public Sub LoadEntries()
 
-        Dim url As String()
+        Dim valueNames As String()
         Dim value As String
         Try
             Dim Reg As Microsoft.Win32.RegistryKey
 
             Reg = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\WS\WS")
 
-            url = Reg.GetValueNames
-            For z As Integer = 0 To url.Length - 1
-                value = Reg.GetValue(url(z)).ToString
+            valueNames = Reg.GetValueNames
+            For z As Integer = 0 To valueNames.Length - 1
+                value = Reg.GetValue(valueNames(z)).ToString
 
 
                 If value.Length > 0 Then
 
 
                     Try
-                        Dim l As RegistryHiveBackup
-                        l = New RegistryHiveBackup(url(z), value, dosDevices)
-
-                        Entries.Add(l)
+                        Entries.Add(New RegistryHiveBackup(valueNames(z), value, dosDevices))
                     Catch ex As Exception
                         ErrorLogger.LogException(ex)
                     End Try
