@@ -3,10 +3,10 @@
 ''' </summary>
 Public Class ControlGroup
 	Private dependencies As ArrayList
-	Private states As ArrayList
+	Private dependentControls As ArrayList
 	Private prevState As Boolean
 	Public Sub New()
-		states = New ArrayList
+		dependentControls = New ArrayList
 		dependencies = New ArrayList
 	End Sub
 
@@ -22,7 +22,7 @@ Public Class ControlGroup
 	End Sub
 
 	Public Sub AddControl(ByVal element As Control)
-		states.Add(element)
+		dependentControls.Add(element)
 		Update(Nothing, Nothing)
 	End Sub
 
@@ -30,7 +30,7 @@ Public Class ControlGroup
 	''' Returns True only when every dependency is active; with no dependencies it returns True, so
 	''' controls start enabled.
 	''' </summary>
-	Public Function AnyItemActive() As Boolean
+	Public Function AllItemsActive() As Boolean
 		For Each dep As IStatusNotifier In dependencies
 			If Not dep.IsActive() Then Return False
 		Next
@@ -45,15 +45,15 @@ Public Class ControlGroup
 	End Sub
 
 	Private Sub Update(ByVal sender As Object, ByVal e As EventArgs)
-		Dim tempState = AnyItemActive()
+		Dim allActive = AllItemsActive()
 
-		For Each control As Control In states
-			control.Enabled = tempState
+		For Each control As Control In dependentControls
+			control.Enabled = allActive
 		Next
 
 		' Changed fires only on a transition; prevState starts False, so the first all-active
 		' update also fires it.
-		If prevState <> tempState Then RaiseEvent Changed(sender, e)
-		prevState = tempState
+		If prevState <> allActive Then RaiseEvent Changed(sender, e)
+		prevState = allActive
 	End Sub
 End Class
