@@ -6,19 +6,19 @@ Friend Class ComboBoxSelectionValidator
 
 #Region "Конструктор"
 
-    Public Sub New(ByVal c As ComboBox, ByVal message As String)
-        MyBase.New(c, message)
+    Public Sub New(ByVal target As ComboBox, ByVal message As String)
+        MyBase.New(target, message)
     End Sub
 
 #End Region
 
 #Region "Методы"
 
-    Public Overrides Function Start() As Boolean
+    Public Overrides Function IsValid() As Boolean
         Return If(CType(Me.TargetControl, ComboBox).SelectedItem Is Nothing, False, True)
     End Function
 
-    Public Overrides Sub IsActive()
+    Public Overrides Sub WatchTarget()
         AddHandler CType(Me.TargetControl, ComboBox).SelectedValueChanged, AddressOf Me.RaiseChanged
     End Sub
 

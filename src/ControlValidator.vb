@@ -10,7 +10,7 @@ Public MustInherit Class ControlValidator
         Me.TargetControl = target
         Me.ErrorMessage = message
 
-        Me.IsActive()
+        Me.WatchTarget()
 
         AddHandler target.EnabledChanged, AddressOf Me.RaiseChanged
 
@@ -32,9 +32,9 @@ Public MustInherit Class ControlValidator
     Protected ErrorMessage As String
 #End Region
 
-    Public MustOverride Function Start() As Boolean
+    Public MustOverride Function IsValid() As Boolean
 
-    Public MustOverride Sub IsActive()
+    Public MustOverride Sub WatchTarget()
 
 #Region "Методы"
     Public Sub ShowError() Implements IStatusNotifier.Start
@@ -46,7 +46,7 @@ Public MustInherit Class ControlValidator
     End Sub
 
     Public Function IsSatisfied() As Boolean Implements IStatusNotifier.IsActive
-        Return If(Me.Start = False, Me.TargetControl.Enabled = False, True)
+        Return If(Me.IsValid = False, Me.TargetControl.Enabled = False, True)
     End Function
 #End Region
 
@@ -57,7 +57,7 @@ Public MustInherit Class ControlValidator
         AddHandler Changed, handler
     End Sub
 
-    Public Sub Updated(ByVal handler As EventHandler) Implements IStatusNotifier.AddChangedHandler
+    Public Sub RemoveChangedHandler(ByVal handler As EventHandler) Implements IStatusNotifier.AddChangedHandler
         RemoveHandler Changed, handler
     End Sub
 

@@ -6,29 +6,29 @@ Public Class RegexValidator
 
 #Region "Конструктор"
 
-    Public Sub New(ByVal t As TextBox, ByVal message As String)
-        MyBase.New(t, message)
+    Public Sub New(ByVal target As TextBox, ByVal message As String)
+        MyBase.New(target, message)
     End Sub
 
 #End Region
 
-    Public Overrides Function Start() As Boolean
+    Public Overrides Function IsValid() As Boolean
         Return Me.MatchesPattern(Me.TargetControl.Text)
     End Function
 
     Public Function MatchesPattern(ByVal path As String) As Boolean
         If path Is Nothing Then Return False
 
-        Dim p As String = "  §×ÓŸË)£Ó£§£¦Ó £¢Ó×ÈÎ„ \:œ*?""<>|"
+        Dim pattern As String = "  §×ÓŸË)£Ó£§£¦Ó £¢Ó×ÈÎ„ \:œ*?""<>|"
 
-        Dim r As New Regex(p)
+        Dim regex As New Regex(pattern)
 
-        If r.IsMatch(path) Then Return True
+        If regex.IsMatch(path) Then Return True
 
         Return False
     End Function
 
-    Public Overrides Sub IsActive()
+    Public Overrides Sub WatchTarget()
         AddHandler Me.TargetControl.TextChanged, AddressOf Me.RaiseChanged
     End Sub
 End Class

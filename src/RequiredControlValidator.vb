@@ -6,17 +6,17 @@ Public Class RequiredControlValidator
 
 #Region "Конструктор"
 
-    Public Sub New(ByVal c As Control, ByVal message As String)
-        MyBase.New(c, message)
+    Public Sub New(ByVal target As Control, ByVal message As String)
+        MyBase.New(target, message)
     End Sub
 
 #End Region
 
-    Public Overrides Function Start() As Boolean
+    Public Overrides Function IsValid() As Boolean
         Return If(Me.TargetControl.Text.Trim.Length > 0, True, False)
     End Function
 
-    Public Overrides Sub IsActive()
+    Public Overrides Sub WatchTarget()
         AddHandler Me.TargetControl.TextChanged, AddressOf Me.RaiseChanged
     End Sub
 
