@@ -21,15 +21,15 @@ Friend Class PermanentDiskSelectTweaker
 
     Private ReadOnly Property Values() As Interfaces.IBooleanTweaker() Implements Interfaces.ISelectTweaker.Values
         Get
-            If TweakerList Is Nothing Then ApplySelection()
+            If TweakerList Is Nothing Then LoadDrives()
             Return TweakerList
         End Get
     End Property
 
-    Public Sub ApplySelection()
+    Public Sub LoadDrives()
         TweakerList = DriveMapper.EnumerateDrives()
         For Each tw As SingleStringTweaker In TweakerList
-            tw.Installer = DirectCast(TweakerList, SingleStringTweaker())
+            tw.Group = DirectCast(TweakerList, SingleStringTweaker())
         Next
 
         Dim res = RecentCleaner.VirtualDriveWrapper.GetPermanentVirtualDisk()

@@ -2,14 +2,14 @@ Imports Interfaces
 
 ''' <summary>
 ''' A virtual drive (a drive letter that stands for a folder) as one option of a choice: the chosen drive is one that
-''' Windows makes again at each start, and the other drives of its group (Installer) no longer are
+''' Windows makes again at each start, and the other drives of its Group no longer are
 ''' </summary>
 Public Class SingleStringTweaker
     Implements IBooleanTweaker
 
     Public ReadOnly Letter As Char
     Public ReadOnly Directory As String
-    Public Installer As SingleStringTweaker()
+    Public Group As SingleStringTweaker()
     Public IsCurrent As Boolean
 
     Public Sub New(ByVal letter As Char, ByVal directory As String)
@@ -34,7 +34,7 @@ Public Class SingleStringTweaker
             Return IsCurrent
         End Get
         Set(ByVal value As Boolean)
-            For Each drive As SingleStringTweaker In Installer
+            For Each drive As SingleStringTweaker In Group
                 drive.IsCurrent = False
                 RecentCleaner.VirtualDriveWrapper.SetPermanentVirtualDisk(drive.Letter, Nothing)
             Next

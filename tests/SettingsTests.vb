@@ -141,7 +141,7 @@ Public Class SettingsTests
     Public Sub ChoosingAVirtualDriveMakesItTheOnePermanentDrive()
         Dim drives As SingleStringTweaker() = {New SingleStringTweaker("X"c, "C:\one\"), New SingleStringTweaker("Y"c, "C:\two\")}
         For Each drive As SingleStringTweaker In drives
-            drive.Installer = drives
+            drive.Group = drives
         Next
         Using form As New Form(), panel As New TweakerPanel With {.Tweaker = New Choice With {.Values = drives}}
             form.Controls.Add(panel)
