@@ -27,13 +27,13 @@ Public Class DownloadProgress
       Source.CreateBackup()
     Finally
       ' A hive that could not be saved, or has no size, saved nothing
-      If Source._partialSize > 0 AndAlso Source._fileSize > 0 Then
-        Me._savedPercent = CLng(Fix(100 - (CDbl(Source._partialSize) / CDbl(Source._fileSize)) * 100))
+      If Source._backupSize > 0 AndAlso Source._fileSize > 0 Then
+        Me._savedPercent = CLng(Fix(100 - (CDbl(Source._backupSize) / CDbl(Source._fileSize)) * 100))
       Else
         Me._savedPercent = 0
       End If
       Me._percentLabel.Text = String.Format(DecryptString("", 1), Me._savedPercent)
-      _sizeLabel.Text = FormatNumber(Source._partialSize / 1024.0F, 2)
+      _sizeLabel.Text = FormatNumber(Source._backupSize / 1024.0F, 2)
     End Try
 
     Return Me._savedPercent > 0

@@ -89,7 +89,7 @@ Public Class RegistryDefragForm
             If Notifier.Confirm(Translate("RegAutoDefrag", 1344)) = DialogResult.Yes Then
                 Try
                     For Each rdTask As StatusPanel2 In rdTasks
-                        rdTask.Refresh()
+                        rdTask.ReplaceHive()
                     Next
                 Catch ex As Exception
                     Notifier.ShowError(ex.Message)

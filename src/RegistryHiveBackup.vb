@@ -28,7 +28,7 @@ Public Class RegistryHiveBackup
 
     Public _pathMapper As DosDeviceScanner
     Public _sourcePath As String
-    Public _partialSize As Long
+    Public _backupSize As Long
     Public _fileSize As Long
     Public _targetPath As String
     Public _backupFile As String
@@ -65,7 +65,7 @@ Public Class RegistryHiveBackup
     REM METHODS
     REM ==========================================================================================================
     Public Sub SaveHive()
-        Dim tempHandle As Integer = 0
+        Dim errorCode As Integer = 0
         Dim key As Integer = 12
         If Not Me.isPopulated Then
             Return
@@ -75,9 +75,9 @@ Public Class RegistryHiveBackup
         Catch exception As Exception
             ErrorLogger.LogException(exception)
         End Try
-        tempHandle = RegReplaceKey(Me.keyHandle, Nothing, Me._backupFile, Me._targetPath & Module1.DecryptString("", key))
-        If tempHandle <> 0 Then
-            Throw New Exception(New Win32Exception(tempHandle).Message)
+        errorCode = RegReplaceKey(Me.keyHandle, Nothing, Me._backupFile, Me._targetPath & Module1.DecryptString("", key))
+        If errorCode <> 0 Then
+            Throw New Exception(New Win32Exception(errorCode).Message)
         End If
         Me.isPopulated = False
     End Sub
@@ -159,12 +159,12 @@ Public Class RegistryHiveBackup
         If RegSaveKey(tempHandle, Me._backupFile, 0) = 0 Then
             Me.isPopulated = True
         Else
-            Me._partialSize = 0
+            Me._backupSize = 0
             Return
         End If
-        Me._partialSize = New FileInfo(Me._backupFile).Length
-        If Me._partialSize < 1024L Then
-            Me._partialSize = 1024L
+        Me._backupSize = New FileInfo(Me._backupFile).Length
+        If Me._backupSize < 1024L Then
+            Me._backupSize = 1024L
         End If
     End Sub
 End Class

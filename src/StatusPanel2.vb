@@ -34,7 +34,7 @@ Partial Public Class StatusPanel2
         End Try
     End Function
 
-    Public Shadows Sub Refresh()
+    Public Sub ReplaceHive()
         _prop.Finish()
     End Sub
 End Class
