@@ -12,7 +12,7 @@ Partial Class AboutForm3
     'NOTE: The following procedure is required by the Component Designer
     'It can be modified using the Component Designer.  Do not modify it
     'using the code editor.
-    Private Sub m_init()
+    Private Sub InitializeComponent()
 Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AboutForm3))
             Me.m_ServersList = New System.Windows.Forms.Label()
             Me.m_CurrentVersionLabel = New System.Windows.Forms.Label()

@@ -7,16 +7,16 @@ Public Partial Class AboutForm3
     Public Sub New()
         MyBase.New()
 
-        m_init()
+        InitializeComponent()
 
-        m_localize()
+        Localize()
 
         m_UpdateAvailableLink.Text = ""
         m_UpdateAvailableLink.LinkColor = AppTheme.LinkColor
-        AddHandler m_UpdateAvailableLink.LinkClicked, AddressOf m_updateAvailable
+        AddHandler m_UpdateAvailableLink.LinkClicked, AddressOf UpdateAvailableLink_LinkClicked
     End Sub
 
-    Private Sub m_localize()
+    Private Sub Localize()
 
 
         TitleLabel.Text = [Shared].Translate("Настоящим подтверждается, что Вы приобрели лицензию на программное обеспечение и получили носитель с файлами программы.", 1372)
@@ -27,7 +27,7 @@ Public Partial Class AboutForm3
         m_ServersList.Text = [Shared].Translate("Вы можете скачать последнюю версию системы Misarex с сервера производителя.", 2560)
     End Sub
 
-    Private Sub m_updateAvailable(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub UpdateAvailableLink_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Try
             System.Diagnostics.Process.Start(String.Format("", _
                                                            "", "", _
