@@ -131,7 +131,7 @@ Public Class RegistryEditorForm
         Try
             If sourcePath <> "" AndAlso targetPath <> "" Then
                 If action = DecryptString("", 2) Then
-                    Me.StartDelete(sourcePath, targetPath, True)
+                    Me.StartMove(sourcePath, targetPath, True)
                 ElseIf action = DecryptString("", 2) Then
                     StartCopy(sourcePath, targetPath, True)
                 End If
@@ -455,7 +455,7 @@ Public Class RegistryEditorForm
         Me.PerformCopy()
     End Sub
 
-    Public Sub StartDelete(ByVal sourcePath As String, ByVal targetPath As String, ByVal overwrite As Boolean)
+    Public Sub StartMove(ByVal sourcePath As String, ByVal targetPath As String, ByVal overwrite As Boolean)
         _sourcePath = sourcePath
         _targetPath = targetPath
         _overwrite = overwrite
@@ -772,7 +772,7 @@ Public Class RegistryEditorForm
         End If
         If defaultPath = "" Then Return
         If action = DecryptString("", 4) Then
-            Me.StartDelete(sourcePath, defaultPath, True)
+            Me.StartMove(sourcePath, defaultPath, True)
         ElseIf action = DecryptString("", 4) Then
             StartCopy(sourcePath, defaultPath, True)
         End If

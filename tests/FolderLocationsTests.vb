@@ -119,12 +119,12 @@ Public Class FolderLocationsTests
         Using dialog As New RegistryEditorForm()
             ' a folder can't be made where a file stands: the destination itself, then a subfolder of it
             File.WriteAllText(Path.Combine(folder, "file"), "")
-            dialog.StartDelete(source, Path.Combine(folder, "file"), True)
+            dialog.StartMove(source, Path.Combine(folder, "file"), True)
             Assert.True(File.Exists(Path.Combine(source, "a.txt")))
             Directory.CreateDirectory(Path.Combine(source, "sub", "deep"))
             Directory.CreateDirectory(Path.Combine(destination, "sub"))
             File.WriteAllText(Path.Combine(destination, "sub", "deep"), "")
-            dialog.StartDelete(source, destination, True)
+            dialog.StartMove(source, destination, True)
             Assert.True(File.Exists(Path.Combine(source, "a.txt")))
         End Using
     End Sub
