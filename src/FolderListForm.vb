@@ -36,10 +36,10 @@ Public Class FolderListForm
         tbDelete.Caption = [Shared].Translate("", &H679)
     End Sub
     Private Sub EditMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        AddTask(sender, TryCast(e, DevExpress.XtraBars.ItemClickEventArgs))
+        EditSelectedLocation(sender, TryCast(e, DevExpress.XtraBars.ItemClickEventArgs))
     End Sub
     Private Sub OpenMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ManualAddressInput(sender, TryCast(e, DevExpress.XtraBars.ItemClickEventArgs))
+        OpenSelectedFolder(sender, TryCast(e, DevExpress.XtraBars.ItemClickEventArgs))
     End Sub
     Private Sub NavRoute(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _fileList.Click
     End Sub
@@ -48,7 +48,7 @@ Public Class FolderListForm
         Try : Process.Start(_fileList.SelectedItems(0).SubItems(1).Text) : Catch ex As Exception : ErrorLogger.ReportException(ex) : End Try
         Me.Cursor = Cursors.Default
     End Sub
-    Private Sub ManualAddressInput(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tbAdd.ItemClick
+    Private Sub OpenSelectedFolder(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tbAdd.ItemClick
         Try
             If _fileList.SelectedItems.Count = 0 Then Exit Sub
             ListView_DoubleClick(Nothing, Nothing)
@@ -56,7 +56,7 @@ Public Class FolderListForm
             ErrorLogger.ReportException(ex)
         End Try
     End Sub
-    Private Sub AddTask(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tbBrowse.ItemClick
+    Private Sub EditSelectedLocation(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tbBrowse.ItemClick
         Try
             If _fileList.SelectedItems.Count = 0 Then Exit Sub
             RegistryEditorForm.ListOwner = Me
