@@ -99,7 +99,7 @@ Public Class ScrollingBanner
             MyBase.OnPaint(e)
 
             Dim backPen As New Drawing.Pen(AppTheme.ActivePipeColor1)
-            Dim progressPen As Drawing.Brush = backPen.Brush
+            Dim progressBrush As Drawing.Brush = backPen.Brush
 
             Dim xOffset As Integer = Me.Width * Me.progressOffset \ Me.Width
             graphics.DrawImage(Me.progressImage, xOffset - Me.progressImageWidth \ 2, 1)
@@ -109,7 +109,7 @@ Public Class ScrollingBanner
             graphics.DrawRectangle(borderPen, barRect)
 
             If Me.currentProgressWidth > 0 Then
-                graphics.DrawString((Me.currentProgressWidth * 100 \ Me.Width).ToString() & "%", Me.Font, progressPen, CSng(Me.Width \ 2 - 10), 1.0F)
+                graphics.DrawString((Me.currentProgressWidth * 100 \ Me.Width).ToString() & "%", Me.Font, progressBrush, CSng(Me.Width \ 2 - 10), 1.0F)
             End If
             backPen.Dispose()
             borderPen.Dispose()
