@@ -82,7 +82,7 @@ Partial Public Class BusyDialog
         Me.Name = "WaiterConnect"
         Me.ShowInTaskbar = False
         Me.Text = Localizator.[Shared].Translate("Ïîäîæäèòå", 1889)
-        AddHandler Me.Shown, AddressOf Me.WaiterConnect_Shown
+        AddHandler Me.Shown, AddressOf Me.BusyDialog_Shown
         Me.ContentPanel.ResumeLayout(False)
         CType(Me.GroupControl1, ISupportInitialize).EndInit()
         Me.GroupControl1.ResumeLayout(False)

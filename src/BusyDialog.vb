@@ -66,7 +66,7 @@ Partial Public Class BusyDialog
 
 #End Region
 
-    Private Sub WaiterConnect_Shown(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BusyDialog_Shown(ByVal sender As Object, ByVal e As EventArgs)
         Try
             Me.PictureBoxEx1.StartAnimation()
 

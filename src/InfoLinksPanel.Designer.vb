@@ -134,7 +134,7 @@ Partial Class InfoLinksPanel
         Me.lnkBuyNow.TabIndex = 17
         Me.lnkBuyNow.TabStop = True
         Me.lnkBuyNow.Text = "Buy now"
-        AddHandler Me.lnkBuyNow.LinkClicked, New System.Windows.Forms.LinkLabelLinkClickedEventHandler(AddressOf Me.linkLabel2_LinkClicked)
+        AddHandler Me.lnkBuyNow.LinkClicked, New System.Windows.Forms.LinkLabelLinkClickedEventHandler(AddressOf Me.lnkBuyNow_LinkClicked)
         ' 
         ' imgLogo
         ' 

@@ -90,7 +90,7 @@ Partial Public Class InfoLinksPanel
         End Try
     End Sub
 
-    Private Sub linkLabel2_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub lnkBuyNow_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
         PasswordDialog.ShowPasswordDialog()
     End Sub
 
