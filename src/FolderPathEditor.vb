@@ -6,7 +6,7 @@ Public Class FolderPathEditor
 
 #Region "Fields"
 
-    Private m_key As String
+    Private m_folderPath As String
     Private m_defaultValue As String
     Private m_modified As Boolean
     Private m_toolTip As ToolTip
@@ -35,11 +35,11 @@ Public Class FolderPathEditor
 
     Public Property FolderPath() As String
         Get
-            Return m_key
+            Return m_folderPath
         End Get
         Set(ByVal value As String)
-            m_key = value
-            If m_key Is Nothing OrElse m_key.Trim.Length = 0 Then
+            m_folderPath = value
+            If m_folderPath Is Nothing OrElse m_folderPath.Trim.Length = 0 Then
                 lblDocumentFolder.Text = Localizator.[Shared].Translate("as", 1177, New Object() {})
                 Exit Property
             End If
