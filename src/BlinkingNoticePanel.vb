@@ -7,8 +7,8 @@ Public Class BlinkingNoticePanel
         LabelControl1.Text = Localizator.[Shared].Translate("Mask:", 1879, New Object() {})
         CheckEdit1.Properties.Caption = Localizator.[Shared].Translate("Note the settings below will apply only for relative path", 1092, New Object() {})
     End Sub
-    Public Sub SetCheckText(ByVal cap As String)
-        CheckEdit1.Text = cap
+    Public Sub SetCheckText(ByVal caption As String)
+        CheckEdit1.Text = caption
     End Sub
     Public Sub SetDescriptionText(ByVal descriptionText As String)
         LabelControl1.Text = descriptionText
@@ -30,11 +30,11 @@ Public Class BlinkingNoticePanel
     Public Sub StopBlinking()
         isBlinking = False
     End Sub
-    Public Sub SetLinkText(ByVal txt As String)
-        LinkLabel1.Text = txt
+    Public Sub SetLinkText(ByVal text As String)
+        LinkLabel1.Text = text
     End Sub
-    Public Sub SetLinkEnabled(ByVal val As Boolean)
-        LinkLabel1.Enabled = val
+    Public Sub SetLinkEnabled(ByVal enabled As Boolean)
+        LinkLabel1.Enabled = enabled
     End Sub
     Private Sub BlinkEffect()
         While isBlinking AndAlso Not Me.IsDisposed
