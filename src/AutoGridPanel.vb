@@ -66,25 +66,23 @@ Partial Public Class AutoGridPanel
         table.Location = New Point(FormMargin, ColumnsMargin + TitleLabel.Height)
 
         table.RowCount = childControls.Length \ _columns + If((childControls.Length Mod _columns) > 0, 1, 0)
-        Dim posx As Integer = 0
+        Dim totalHeight As Integer = 0
         Dim posy As Integer = 0
         While posy < childControls.Length
             table.Controls.Add(childControls(posy), posy Mod _columns, posy \ _columns)
             If (posy Mod _columns) = 0 Then
-                posx += RowHeight(childControls, posy)
+                totalHeight += RowHeight(childControls, posy)
             End If
             posy += 1
         End While
 
         posy = 0
         While posy < table.RowCount
-            Dim ss As Integer = RowHeight(childControls, posy * _columns)
-
-            table.RowStyles.Add(New RowStyle(SizeType.Percent, CSng(ss) / CSng(posx)))
+            table.RowStyles.Add(New RowStyle(SizeType.Percent, CSng(RowHeight(childControls, posy * _columns)) / CSng(totalHeight)))
             posy += 1
         End While
 
-        Dim tableHeight As Integer = CInt(Fix(posx * 1.2))
+        Dim tableHeight As Integer = CInt(Fix(totalHeight * 1.2))
         table.Height = tableHeight
         If Not _isHeightFixed Then
             Height = tableHeight + FormMargin + TitleLabel.Height
