@@ -7,34 +7,34 @@ Partial Public Class StatusPanel2
     Inherits System.Windows.Forms.UserControl
 
 #Region "Start constructors events"
-    Public Sub New(ByVal obj As RegistryHiveBackup, ByVal owner As IBooleanTweaker)
+    Public Sub New(ByVal backup As RegistryHiveBackup, ByVal tweaker As IBooleanTweaker)
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        _toggle.Tweaker = owner
+        _toggle.Tweaker = tweaker
 
-        _captionLabel.Text = obj._sourcePath
+        _captionLabel.Text = backup._sourcePath
 
-        _prop = New DownloadProgress(_toggle, _firstLabel, _secondLabel, _thirdLabel, obj)
+        _progress = New DownloadProgress(_toggle, _firstLabel, _secondLabel, _thirdLabel, backup)
     End Sub
 #End Region
 
 #Region "Properties"
-    Private _prop As DownloadProgress
+    Private _progress As DownloadProgress
 #End Region
 
     Public Function RunCheck() As Boolean
         Try
             Me.Cursor = Cursors.WaitCursor
-            Return _prop.UpdateProgress()
+            Return _progress.UpdateProgress()
         Finally
             Me.Cursor = Cursors.Default
         End Try
     End Function
 
     Public Sub ReplaceHive()
-        _prop.Finish()
+        _progress.Finish()
     End Sub
 End Class
