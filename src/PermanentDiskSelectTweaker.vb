@@ -32,8 +32,7 @@ Friend Class PermanentDiskSelectTweaker
             tw.Group = DirectCast(TweakerList, SingleStringTweaker())
         Next
 
-        Dim res = RecentCleaner.VirtualDriveWrapper.GetPermanentVirtualDisk()
-        For Each element As String In res
+        For Each element As String In RecentCleaner.VirtualDriveWrapper.GetPermanentVirtualDisk()
             For Each twk As SingleStringTweaker In TweakerList
                 If element = twk.Directory.ToString() Then
                     twk.IsCurrent = True
