@@ -240,13 +240,13 @@ Public Class ItemListPanel
     Public Function IsLoaded() As Boolean
         Return loadedState
     End Function
-    Private Function IToggleable_a() As Boolean Implements IToggleable.IsActive
+    Private Function IToggleable_IsActive() As Boolean Implements IToggleable.IsActive
         Return Me.IsLoaded()
     End Function
     Public Sub SetLoaded(ByVal value As Boolean)
         loadedState = value
     End Sub
-    Private Sub IToggleable_a(ByVal value As Boolean) Implements IToggleable.SetActive
+    Private Sub IToggleable_SetActive(ByVal value As Boolean) Implements IToggleable.SetActive
         Me.SetLoaded(value)
     End Sub
     Private ReadOnly Property CurrentListView As ListView

@@ -69,11 +69,11 @@ Public Class ProcessesPage
         If tree.FocusedNode IsNot Nothing AndAlso Not ProcessUtilities.ProcessEntries.Contains(tree.FocusedNode) Then ProcessUtilities.ProcessEntries.Add(tree.FocusedNode)
     End Sub
 
-    Private Function IToggleable_a() As Boolean Implements IToggleable.IsActive
+    Private Function IToggleable_IsActive() As Boolean Implements IToggleable.IsActive
         Return activated
     End Function
 
-    Private Sub IToggleable_a(ByVal value As Boolean) Implements IToggleable.SetActive
+    Private Sub IToggleable_SetActive(ByVal value As Boolean) Implements IToggleable.SetActive
         activated = value
     End Sub
 
