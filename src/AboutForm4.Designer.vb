@@ -20,7 +20,7 @@ Partial Class AboutForm4
     '
     Me.TitleLabel.Location = New System.Drawing.Point(0, 0)
     Me.TitleLabel.Size = New System.Drawing.Size(476, 18)
-    Me.TitleLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate(DecryptString("", 16), 1370), 1370)
+    Me.TitleLabel.Text = Localizator.[Shared].Translate(DecryptString("", 16), 1370)
     '
     'InfoLink
     '
@@ -44,7 +44,7 @@ Partial Class AboutForm4
     'AboutForm4
     '
     Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-    Me.Title = Localizator.[Shared].Translate(Localizator.[Shared].Translate(DecryptString("", 16), 1370), 1370)
+    Me.Title = Localizator.[Shared].Translate(DecryptString("", 16), 1370)
     Me.Controls.Add(Me.InfoLink)
     Me.Controls.Add(Me.DescriptionLabel)
     Me.Name = DecryptString("", 16)

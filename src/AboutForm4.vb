@@ -13,9 +13,9 @@ Public Class AboutForm4
   End Sub
 
   Public Sub RefreshText()
-    TitleLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate(DecryptString("", 14), 1370), 1370)
+    TitleLabel.Text = Localizator.[Shared].Translate(DecryptString("", 14), 1370)
     DescriptionLabel.Text = Localizator.[Shared].Translate(DecryptString("", 14), 1371)
-    Title = Localizator.[Shared].Translate(Localizator.[Shared].Translate(DecryptString("", 14), 1370), 1370)
+    Title = Localizator.[Shared].Translate(DecryptString("", 14), 1370)
   End Sub
 
 

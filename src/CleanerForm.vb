@@ -36,8 +36,8 @@ Public Class CleanerForm
 
     Public Sub ApplyLocalizedText()
         Const titleKey As Integer = 19
-        Me.TitleLabel.Text = [Shared].Translate([Shared].Translate(DecryptString("", titleKey), 1118, New Object() {}), 1118, New Object() {})
-        Me.Title = [Shared].Translate([Shared].Translate(DecryptString("", titleKey), 1118, New Object() {}), 1118, New Object() {})
+        Me.TitleLabel.Text = [Shared].Translate(DecryptString("", titleKey), 1118, New Object() {})
+        Me.Title = [Shared].Translate(DecryptString("", titleKey), 1118, New Object() {})
     End Sub
 
 End Class

@@ -88,10 +88,10 @@ Partial Public Class DetailsPanel
             BottomRightEdit1.Text = String.Format(Module1.DecryptString("", 17), source.Memory.GetClock())
             BottomRightEdit2.Enabled = False
             BottomRightLabel2.Enabled = False
-            BottomRightEdit3.Text = String.Format(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), 1411), 1411), 1411), source.Memory.GetCasLatency())
-            BottomRightEdit4.Text = String.Format(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), 1411), 1411), 1411), source.Memory.GetRasToCasDelay())
-            BottomRightEdit5.Text = String.Format(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), 1411), 1411), 1411), source.Memory.GetRasPrecharge())
-            BottomRightEdit6.Text = String.Format(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), 1411), 1411), 1411), source.Memory.GetCycleTime())
+            BottomRightEdit3.Text = String.Format(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), source.Memory.GetCasLatency())
+            BottomRightEdit4.Text = String.Format(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), source.Memory.GetRasToCasDelay())
+            BottomRightEdit5.Text = String.Format(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), source.Memory.GetRasPrecharge())
+            BottomRightEdit6.Text = String.Format(Localizator.Shared.Translate(Module1.DecryptString("", 17), 1411), source.Memory.GetCycleTime())
             BottomRightEdit7.Enabled = False
             BottomRightLabel7.Enabled = False
             BottomRightEdit8.Text = String.Format(Module1.DecryptString("", 17), source.Memory.GetCommandRate())

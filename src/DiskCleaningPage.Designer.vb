@@ -51,7 +51,7 @@ Partial Class DiskCleaningPage
         '
         Me.TitleLabel.Location = New System.Drawing.Point(0, 0)
         Me.TitleLabel.Size = New System.Drawing.Size(863, 18)
-        Me.TitleLabel.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 5), 1092), 1092)
+        Me.TitleLabel.Text = Localizator.Shared.Translate(Module1.DecryptString("", 5), 1092)
         '
         'startButton
         '
@@ -217,7 +217,7 @@ Partial Class DiskCleaningPage
         'DiskCleaningPage
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.Title = Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 5), 1092), 1092)
+        Me.Title = Localizator.Shared.Translate(Module1.DecryptString("", 5), 1092)
         Me.Controls.Add(Me.launcherButton)
         Me.Controls.Add(Me.fileListView)
         Me.Controls.Add(Me.filesLabel)

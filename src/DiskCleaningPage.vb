@@ -41,7 +41,7 @@ Partial Public Class DiskCleaningPage
 #Region " Localization Functions "
 
 	Public Sub ApplyLocalizedText()
-		Me.TitleLabel.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 0), 1092), 1092)
+		Me.TitleLabel.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1092)
 
 		Me.startButton.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1297)
 		Me.optionsButton.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1298)
@@ -64,7 +64,7 @@ Partial Public Class DiskCleaningPage
 		Me.primaryColumn.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1308)
 		Me.launcherButton.Text = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1309)
 
-		Me.Title = Localizator.Shared.Translate(Localizator.Shared.Translate(Module1.DecryptString("", 0), 1092), 1092)
+		Me.Title = Localizator.Shared.Translate(Module1.DecryptString("", 0), 1092)
 	End Sub
 
 #End Region

@@ -638,7 +638,7 @@ Partial Class DriveDetailsControl
         Me.SerialTextbox.ReadOnly = True
         Me.SerialTextbox.Size = New System.Drawing.Size(193, 20)
         Me.SerialTextbox.TabIndex = 10
-        Me.SerialTextbox.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate("", 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325)
+        Me.SerialTextbox.Text = Localizator.Shared.Translate("", 1325)
         Me.SerialTextbox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'ModelLabel
@@ -666,7 +666,7 @@ Partial Class DriveDetailsControl
         Me.ModelTextBox.ReadOnly = True
         Me.ModelTextBox.Size = New System.Drawing.Size(193, 20)
         Me.ModelTextBox.TabIndex = 12
-        Me.ModelTextBox.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate("", 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325)
+        Me.ModelTextBox.Text = Localizator.Shared.Translate("", 1325)
         Me.ModelTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'CapacityLabel
@@ -685,7 +685,7 @@ Partial Class DriveDetailsControl
         Me.CapacityTextBox.ReadOnly = True
         Me.CapacityTextBox.Size = New System.Drawing.Size(193, 20)
         Me.CapacityTextBox.TabIndex = 14
-        Me.CapacityTextBox.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate("", 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325)
+        Me.CapacityTextBox.Text = Localizator.Shared.Translate("", 1325)
         Me.CapacityTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'FirmwareLabel
@@ -704,7 +704,7 @@ Partial Class DriveDetailsControl
         Me.FirmwareTextBox.ReadOnly = True
         Me.FirmwareTextBox.Size = New System.Drawing.Size(193, 20)
         Me.FirmwareTextBox.TabIndex = 16
-        Me.FirmwareTextBox.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate("", 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325)
+        Me.FirmwareTextBox.Text = Localizator.Shared.Translate("", 1325)
         Me.FirmwareTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'SerialNumberLabel
@@ -723,7 +723,7 @@ Partial Class DriveDetailsControl
         Me.SerialNumberTextBox.ReadOnly = True
         Me.SerialNumberTextBox.Size = New System.Drawing.Size(193, 20)
         Me.SerialNumberTextBox.TabIndex = 18
-        Me.SerialNumberTextBox.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate("", 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325)
+        Me.SerialNumberTextBox.Text = Localizator.Shared.Translate("", 1325)
         Me.SerialNumberTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'TransferLabel
@@ -742,7 +742,7 @@ Partial Class DriveDetailsControl
         Me.TransferTextBox.ReadOnly = True
         Me.TransferTextBox.Size = New System.Drawing.Size(193, 20)
         Me.TransferTextBox.TabIndex = 20
-        Me.TransferTextBox.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate("", 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325)
+        Me.TransferTextBox.Text = Localizator.Shared.Translate("", 1325)
         Me.TransferTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'DriveLetterLabel
@@ -761,7 +761,7 @@ Partial Class DriveDetailsControl
         Me.DriveLetterTextBox.ReadOnly = True
         Me.DriveLetterTextBox.Size = New System.Drawing.Size(193, 20)
         Me.DriveLetterTextBox.TabIndex = 22
-        Me.DriveLetterTextBox.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate("", 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325)
+        Me.DriveLetterTextBox.Text = Localizator.Shared.Translate("", 1325)
         Me.DriveLetterTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'ATAVersionLabel
@@ -780,7 +780,7 @@ Partial Class DriveDetailsControl
         Me.ATAVersionTextBox.ReadOnly = True
         Me.ATAVersionTextBox.Size = New System.Drawing.Size(193, 20)
         Me.ATAVersionTextBox.TabIndex = 24
-        Me.ATAVersionTextBox.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate("", 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325)
+        Me.ATAVersionTextBox.Text = Localizator.Shared.Translate("", 1325)
         Me.ATAVersionTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'LastTestLabel
@@ -799,7 +799,7 @@ Partial Class DriveDetailsControl
         Me.LastTestTextBox.ReadOnly = True
         Me.LastTestTextBox.Size = New System.Drawing.Size(193, 20)
         Me.LastTestTextBox.TabIndex = 26
-        Me.LastTestTextBox.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate("", 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325)
+        Me.LastTestTextBox.Text = Localizator.Shared.Translate("", 1325)
         Me.LastTestTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'BufferLabel
@@ -818,7 +818,7 @@ Partial Class DriveDetailsControl
         Me.BufferTextBox.ReadOnly = True
         Me.BufferTextBox.Size = New System.Drawing.Size(193, 20)
         Me.BufferTextBox.TabIndex = 28
-        Me.BufferTextBox.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate("", 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325)
+        Me.BufferTextBox.Text = Localizator.Shared.Translate("", 1325)
         Me.BufferTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'WorkedLabel
@@ -837,7 +837,7 @@ Partial Class DriveDetailsControl
         Me.WorkedTextBox.ReadOnly = True
         Me.WorkedTextBox.Size = New System.Drawing.Size(193, 20)
         Me.WorkedTextBox.TabIndex = 30
-        Me.WorkedTextBox.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate("", 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325)
+        Me.WorkedTextBox.Text = Localizator.Shared.Translate("", 1325)
         Me.WorkedTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'FeaturesLabel
@@ -856,7 +856,7 @@ Partial Class DriveDetailsControl
         Me.FeaturesTextBox.ReadOnly = True
         Me.FeaturesTextBox.Size = New System.Drawing.Size(193, 20)
         Me.FeaturesTextBox.TabIndex = 32
-        Me.FeaturesTextBox.Text = Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate(Localizator.Shared.Translate("", 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325), 1325)
+        Me.FeaturesTextBox.Text = Localizator.Shared.Translate("", 1325)
         Me.FeaturesTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'AtaTable

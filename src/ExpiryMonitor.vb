@@ -124,13 +124,13 @@ Public Module ExpiryMonitor
 
             If (SystemState.IsVista()) Then
                 If (SettingsStore.GetValue(Module1.DecryptString("", 18), False)) Then Exit Sub
-                AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), 1009), 1009), String.Format(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1858), Module1.DecryptString("", 18), Module1.DecryptString("", 18))))
+                AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), String.Format(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1858), Module1.DecryptString("", 18), Module1.DecryptString("", 18))))
                 SettingsStore.SetValue(Module1.DecryptString("", 18), True)
                 Exit Sub
             End If
 
             If (SettingsStore.GetValue(Module1.DecryptString("", 18), False)) Then Exit Sub
-            AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), 1009), 1009), String.Format(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1857), 1857), SystemState.GetVersionName(), Module1.DecryptString("", 18))))
+            AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), String.Format(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1857), SystemState.GetVersionName(), Module1.DecryptString("", 18))))
             SettingsStore.SetValue(Module1.DecryptString("", 18), True)
 
         ElseIf (AppTheme.IsWin7OrLater) Then
@@ -141,7 +141,7 @@ Public Module ExpiryMonitor
             If (Not result) Then
 
                 If (SettingsStore.GetValue(Module1.DecryptString("", 18), False)) Then Exit Sub
-                AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), 1009), 1009), String.Format(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1857), 1857), SystemState.GetVersionName(), Module1.DecryptString("", 18))))
+                AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 18), NotificationKind.Warning, Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1009), String.Format(Localizator.[Shared].Translate(Module1.DecryptString("", 18), 1857), SystemState.GetVersionName(), Module1.DecryptString("", 18))))
                 SettingsStore.SetValue(Module1.DecryptString("", 18), True)
 
             End If
@@ -155,13 +155,13 @@ Public Module ExpiryMonitor
         Try
             lastRun = SettingsStore.GetValue(Module1.DecryptString("", 14), DateTime.MinValue)
             If (lastRun.AddDays(30) <= DateTime.Now) Then
-                AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 14), NotificationKind.Reminder, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1864), 1864), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1865), 1865), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1866), 1866), AddressOf CheckNeroShowDialog))
+                AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 14), NotificationKind.Reminder, Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1864), Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1865), Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1866), AddressOf CheckNeroShowDialog))
             Else
                 AppLog.Withdraw(Module1.DecryptString("", 14))
             End If
         Catch ex As Exception
             ErrorLogger.LogException(ex)
-            AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 14), NotificationKind.Reminder, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1864), 1864), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1865), 1865), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1866), 1866), AddressOf CheckNeroShowDialog))
+            AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 14), NotificationKind.Reminder, Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1864), Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1865), Localizator.[Shared].Translate(Module1.DecryptString("", 14), 1866), AddressOf CheckNeroShowDialog))
         End Try
     End Sub
 
@@ -171,13 +171,13 @@ Public Module ExpiryMonitor
         Try
             lastRun = SettingsStore.GetValue(Module1.DecryptString("", 1), DateTime.MinValue)
             If (lastRun.AddDays(14) <= DateTime.Now) Then
-                AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 1), NotificationKind.Reminder, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1871), 1871), Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1872), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1873), 1873), AddressOf CheckOldShowDialog))
+                AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 1), NotificationKind.Reminder, Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1871), Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1872), Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1873), AddressOf CheckOldShowDialog))
             Else
                 AppLog.Withdraw(Module1.DecryptString("", 1))
             End If
         Catch ex As Exception
             ErrorLogger.LogException(ex)
-            AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 1), NotificationKind.Reminder, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1871), 1871), Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1872), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1873), 1873), AddressOf CheckOldShowDialog))
+            AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 1), NotificationKind.Reminder, Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1871), Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1872), Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1873), AddressOf CheckOldShowDialog))
         End Try
     End Sub
 
@@ -199,14 +199,14 @@ Public Module ExpiryMonitor
         Try
             lastRun = SettingsStore.GetValue(Module1.DecryptString("", 2), DateTime.MinValue)
             If (lastRun.AddDays(14) <= DateTime.Now) Then
-                AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 2), NotificationKind.Recommendation, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1859), 1859), Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1860), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1861), 1861), AddressOf CheckOldUnusedShowDialog))
+                AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 2), NotificationKind.Recommendation, Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1859), Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1860), Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1861), AddressOf CheckOldUnusedShowDialog))
             Else
                 AppLog.Withdraw(Module1.DecryptString("", 2))
             End If
         Catch ex As Exception
             ErrorLogger.LogException(ex)
 
-            AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 2), NotificationKind.Recommendation, Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1859), 1859), Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1862), Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1861), 1861), AddressOf CheckOldUnusedShowDialog))
+            AppLog.Notify(New NotificationInfo(Module1.DecryptString("", 2), NotificationKind.Recommendation, Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1859), Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1862), Localizator.[Shared].Translate(Module1.DecryptString("", 2), 1861), AddressOf CheckOldUnusedShowDialog))
 
         End Try
 

@@ -114,12 +114,12 @@ Partial Public Class FileListPopulator
                     sItems(7) = PathResolver.ResolveExecutablePath(sItems(3))
                     If sItems(7) <> "" Then
                         If PathResolver.FileOrDirectoryExists(sItems(7)) Then
-                            sItems(4) = Localizator.[Shared].Translate(Localizator.[Shared].Translate(DecryptString("", 18), 1034, New Object() {}), 1034, New Object() {})
+                            sItems(4) = Localizator.[Shared].Translate(DecryptString("", 18), 1034, New Object() {})
                         Else
-                            sItems(4) = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate("No data", 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {})
+                            sItems(4) = Localizator.[Shared].Translate("No data", 1237, New Object() {})
                         End If
                     Else
-                        sItems(4) = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate("No data", 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {})
+                        sItems(4) = Localizator.[Shared].Translate("No data", 1237, New Object() {})
                     End If
                     Try
                         sItems(5) = GetFileDate(sItems(7))
@@ -129,7 +129,7 @@ Partial Public Class FileListPopulator
                     sItems(8) = _currentItem.FileSystemPath.ToString()
                     lvItm = New System.Windows.Forms.ListViewItem(sItems)
                     FillItemDetails(lvItm, sItems(7))
-                    If sItems(4) = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate("No data", 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}), 1237, New Object() {}) Then
+                    If sItems(4) = Localizator.[Shared].Translate("No data", 1237, New Object() {}) Then
                         lvItm.ForeColor = System.Drawing.Color.Maroon
                     End If
                     Ico = IconExtractor.GetFileIcon(sItems(7), IconExtractor.IconSize.Small, "")

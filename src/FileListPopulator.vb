@@ -80,7 +80,7 @@ Partial Public Class FileListPopulator
             For Each service As ServiceController In services
                 Dim i As ListViewItem = list.Items.Add(service.DisplayName, 0)
                 i.SubItems.Add(GetStatusText(service.Status))
-                Dim startValue As String = CStr(Registry.GetValue("" & service.ServiceName, "", [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Defragmentor", 1237), 1237), 1237), 1237), 1237), 1237)))
+                Dim startValue As String = CStr(Registry.GetValue("" & service.ServiceName, "", [Shared].Translate("Defragmentor", 1237)))
                 If Math.Abs(Val(startValue) - 2) < 0.01 Then
                     i.SubItems.Add([Shared].Translate("Defragmentor", 1777))
                 ElseIf Math.Abs(Val(startValue) - 4) < 0.01 Then
@@ -90,7 +90,7 @@ Partial Public Class FileListPopulator
                 Else
                     i.SubItems.Add("")
                 End If
-                Dim imagePath As String = CStr(Registry.GetValue("" & service.ServiceName, "", [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Defragmentor", 1237), 1237), 1237), 1237), 1237), 1237)))
+                Dim imagePath As String = CStr(Registry.GetValue("" & service.ServiceName, "", [Shared].Translate("Defragmentor", 1237)))
                 i.SubItems.Add(imagePath)
                 i.SubItems.Add(GetFileDate(PathResolver.ResolveExecutablePath(imagePath)))
                 FillServiceDetails(i, service)

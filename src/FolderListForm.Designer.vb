@@ -71,7 +71,7 @@ Partial Class FolderListForm
         '
         'nameColumn
         '
-        Me.nameColumn.Text = [Shared].Translate([Shared].Translate("", 1654), 1654)
+        Me.nameColumn.Text = [Shared].Translate("", 1654)
         Me.nameColumn.Width = 150
         '
         'command
@@ -81,7 +81,7 @@ Partial Class FolderListForm
         '
         'key
         '
-        Me.key.Text = [Shared].Translate([Shared].Translate("", 1654), 1654)
+        Me.key.Text = [Shared].Translate("", 1654)
         Me.key.Width = 0
         '
         'UserId
@@ -110,12 +110,12 @@ Partial Class FolderListForm
         '
         'tbEdit
         '
-        Me.tbEdit.BarName = [Shared].Translate([Shared].Translate("", 1081), 1081)
+        Me.tbEdit.BarName = [Shared].Translate("", 1081)
         Me.tbEdit.DockCol = 0
         Me.tbEdit.DockRow = 1
         Me.tbEdit.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
         Me.tbEdit.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbAdd, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbBrowse, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph)})
-        Me.tbEdit.Text = [Shared].Translate([Shared].Translate("", 1081), 1081)
+        Me.tbEdit.Text = [Shared].Translate("", 1081)
         '
         'tbAdd
         '
@@ -133,13 +133,13 @@ Partial Class FolderListForm
         '
         'mmMainMenu
         '
-        Me.mmMainMenu.BarName = [Shared].Translate([Shared].Translate("", 1252), 1252)
+        Me.mmMainMenu.BarName = [Shared].Translate("", 1252)
         Me.mmMainMenu.DockCol = 0
         Me.mmMainMenu.DockRow = 0
         Me.mmMainMenu.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
         Me.mmMainMenu.OptionsBar.MultiLine = True
         Me.mmMainMenu.OptionsBar.UseWholeRow = True
-        Me.mmMainMenu.Text = [Shared].Translate([Shared].Translate("", 1252), 1252)
+        Me.mmMainMenu.Text = [Shared].Translate("", 1252)
         '
         'BarAndDockingController1
         '

@@ -23,16 +23,16 @@ Public Class FolderListForm
     End Sub
     'Язик інтерфейсу
     Public Sub ApplyLocalization()
-        nameColumn.Text = [Shared].Translate([Shared].Translate("", &H676), &H676)
+        nameColumn.Text = [Shared].Translate("", &H676)
         command.Text = [Shared].Translate("", &H677)
-        key.Text = [Shared].Translate([Shared].Translate("", &H676), &H676)
+        key.Text = [Shared].Translate("", &H676)
         UserId.Text = [Shared].Translate("", &H678)
-        tbEdit.BarName = [Shared].Translate([Shared].Translate("", &H439), &H439)
-        tbEdit.Text = [Shared].Translate([Shared].Translate("", &H439), &H439)
+        tbEdit.BarName = [Shared].Translate("", &H439)
+        tbEdit.Text = [Shared].Translate("", &H439)
         tbAdd.Caption = [Shared].Translate("", &H674)
         tbBrowse.Caption = [Shared].Translate("", &H675)
-        mmMainMenu.BarName = [Shared].Translate([Shared].Translate("", &H4E4), &H4E4)
-        mmMainMenu.Text = [Shared].Translate([Shared].Translate("", &H4E4), &H4E4)
+        mmMainMenu.BarName = [Shared].Translate("", &H4E4)
+        mmMainMenu.Text = [Shared].Translate("", &H4E4)
         tbDelete.Caption = [Shared].Translate("", &H679)
     End Sub
     Private Sub EditMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

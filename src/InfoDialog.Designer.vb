@@ -228,9 +228,9 @@ Partial Class InfoDialog
         Me.gridColumn2.AppearanceCell.ForeColor = System.Drawing.Color.Navy
         Me.gridColumn2.AppearanceCell.Options.UseFont = True
         Me.gridColumn2.AppearanceCell.Options.UseForeColor = True
-        Me.gridColumn2.Caption = Localizator.[Shared].Translate(Localizator.[Shared].Translate("gridColumn2", 1223), 1223)
-        Me.gridColumn2.FieldName = Localizator.[Shared].Translate(Localizator.[Shared].Translate("gridColumn2", 1223), 1223)
-        Me.gridColumn2.Name = Localizator.[Shared].Translate(Localizator.[Shared].Translate("gridColumn2", 1223), 1223)
+        Me.gridColumn2.Caption = Localizator.[Shared].Translate("gridColumn2", 1223)
+        Me.gridColumn2.FieldName = Localizator.[Shared].Translate("gridColumn2", 1223)
+        Me.gridColumn2.Name = Localizator.[Shared].Translate("gridColumn2", 1223)
         Me.gridColumn2.OptionsColumn.AllowEdit = False
         Me.gridColumn2.OptionsColumn.ReadOnly = True
         Me.gridColumn2.UnboundType = DevExpress.Data.UnboundColumnType.[String]

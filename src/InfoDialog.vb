@@ -31,9 +31,9 @@ Partial Public Class InfoDialog
 
     Public Sub RefreshTexts()
         Me.btnOK.Text = Localizator.[Shared].Translate("OK", 1011)
-        Me.gridColumn2.Caption = Localizator.[Shared].Translate(Localizator.[Shared].Translate("gridColumn2", 1223), 1223)
-        Me.gridColumn2.FieldName = Localizator.[Shared].Translate(Localizator.[Shared].Translate("gridColumn2", 1223), 1223)
-        Me.gridColumn2.Name = Localizator.[Shared].Translate(Localizator.[Shared].Translate("gridColumn2", 1223), 1223)
+        Me.gridColumn2.Caption = Localizator.[Shared].Translate("gridColumn2", 1223)
+        Me.gridColumn2.FieldName = Localizator.[Shared].Translate("gridColumn2", 1223)
+        Me.gridColumn2.Name = Localizator.[Shared].Translate("gridColumn2", 1223)
         Me.Text = Localizator.[Shared].Translate("Информация о системе", 1236)
     End Sub
 

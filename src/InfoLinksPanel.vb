@@ -23,7 +23,7 @@ Partial Public Class InfoLinksPanel
     End Sub
 
     Private Sub InitializeLocals()
-        TitleLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate("", 1365), 1365)
+        TitleLabel.Text = Localizator.[Shared].Translate("", 1365)
         lblProductsHome.Text = Localizator.[Shared].Translate("", 1366)
         linkLabel1.Text = Localizator.[Shared].Translate("", 1367)
         lblEmail.Text = Localizator.[Shared].Translate("", 1367)
@@ -32,7 +32,7 @@ Partial Public Class InfoLinksPanel
         lblCheckedLabel.Text = Localizator.[Shared].Translate("", 1361)
         lblChecked.Text = Localizator.[Shared].Translate("", 1363)
         Me.lnkBuyNow.Text = Localizator.[Shared].Translate("", 1077)
-        Me.Title = Localizator.[Shared].Translate(Localizator.[Shared].Translate("", 1365), 1365)
+        Me.Title = Localizator.[Shared].Translate("", 1365)
         lblLongOldFashionPosts.Text = String.Format(Localizator.[Shared].Translate("", 950), "")
     End Sub
 
@@ -75,7 +75,7 @@ Partial Public Class InfoLinksPanel
 
         If Not LoginManager.IsLocked() Then
             lblChecked.Visible = False
-            lblCheckedLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate("", 1364), 1364)
+            lblCheckedLabel.Text = Localizator.[Shared].Translate("", 1364)
             Return
         End If
 
@@ -86,7 +86,7 @@ Partial Public Class InfoLinksPanel
         Try
             lblChecked.Text = If(AppTheme.ForceUserToInputLicenseKey, "", SettingsStore.GetValue(Of String)(Localizator.[Shared].Translate("", 1362), Localizator.[Shared].Translate("", 1363)))
         Catch
-            lblChecked.Visible = False : lblCheckedLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate("", 1364), 1364)
+            lblChecked.Visible = False : lblCheckedLabel.Text = Localizator.[Shared].Translate("", 1364)
         End Try
     End Sub
 

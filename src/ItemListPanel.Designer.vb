@@ -74,12 +74,12 @@ Partial Class ItemListPanel
         '
         'ToolsBar
         '
-        Me.ToolsBar.BarName = [Shared].Translate([Shared].Translate(Module1.DecryptString("TTU][R\d", key), 1081), 1081)
+        Me.ToolsBar.BarName = [Shared].Translate(Module1.DecryptString("TTU][R\d", key), 1081)
         Me.ToolsBar.DockCol = 0
         Me.ToolsBar.DockRow = 1
         Me.ToolsBar.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
         Me.ToolsBar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.ChangeIconButton, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.RenameButton, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.RestoreButton, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.RestoreAllButton, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.ApplyButton, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph)})
-        Me.ToolsBar.Text = [Shared].Translate([Shared].Translate(Module1.DecryptString("TTU][R\d", key), 1081), 1081)
+        Me.ToolsBar.Text = [Shared].Translate(Module1.DecryptString("TTU][R\d", key), 1081)
         '
         'ChangeIconButton
         '
@@ -123,13 +123,13 @@ Partial Class ItemListPanel
         '
         'Bar2
         '
-        Me.Bar2.BarName = [Shared].Translate([Shared].Translate(Module1.DecryptString("_x[vGmqw^_Kj_g_Td", key), 1252), 1252)
+        Me.Bar2.BarName = [Shared].Translate(Module1.DecryptString("_x[vGmqw^_Kj_g_Td", key), 1252)
         Me.Bar2.DockCol = 0
         Me.Bar2.DockRow = 0
         Me.Bar2.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
         Me.Bar2.OptionsBar.MultiLine = True
         Me.Bar2.OptionsBar.UseWholeRow = True
-        Me.Bar2.Text = [Shared].Translate([Shared].Translate(Module1.DecryptString("_x[vGmqw^_Kj_g_Td", key), 1252), 1252)
+        Me.Bar2.Text = [Shared].Translate(Module1.DecryptString("_x[vGmqw^_Kj_g_Td", key), 1252)
         '
         'BarAndDockingController1
         '

@@ -17,15 +17,15 @@ Public Class ItemListPanel
     End Sub
     Public Sub ApplyCaptions()
         Dim key As Integer = 1
-        ToolsBar.BarName = [Shared].Translate([Shared].Translate(Module1.DecryptString("x\d", key), 1081), 1081)
-        ToolsBar.Text = [Shared].Translate([Shared].Translate(Module1.DecryptString("x\d", key), 1081), 1081)
+        ToolsBar.BarName = [Shared].Translate(Module1.DecryptString("x\d", key), 1081)
+        ToolsBar.Text = [Shared].Translate(Module1.DecryptString("x\d", key), 1081)
         ChangeIconButton.Caption = [Shared].Translate(Module1.DecryptString("]t}\ctm{", key), 1565)
         RenameButton.Caption = [Shared].Translate(Module1.DecryptString("", key), 1563)
         RestoreButton.Caption = [Shared].Translate(Module1.DecryptString("`\x[bt`{", key), 1566)
         RestoreAllButton.Caption = [Shared].Translate(Module1.DecryptString("hJ]", key), 1567)
         ApplyButton.Caption = [Shared].Translate(Module1.DecryptString("JE]", key), 1568)
-        Bar2.BarName = [Shared].Translate([Shared].Translate(Module1.DecryptString("ipVx]x", key), 1252), 1252)
-        Bar2.Text = [Shared].Translate([Shared].Translate(Module1.DecryptString("ipVx]x", key), 1252), 1252)
+        Bar2.BarName = [Shared].Translate(Module1.DecryptString("ipVx]x", key), 1252)
+        Bar2.Text = [Shared].Translate(Module1.DecryptString("ipVx]x", key), 1252)
         RefreshButton.Caption = [Shared].Translate(Module1.DecryptString("XuXbyƀEuȁ~x", key), 1607)
     End Sub
     Public Sub PopulateWithProgress()
@@ -57,9 +57,9 @@ Public Class ItemListPanel
         AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("]{VF", key), 1569), Module1.DecryptString("xb`p`", key), "", Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
         AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("_q_fx{p", key), 1115), Module1.DecryptString("", key), "", Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
         AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("_x`g_s_x`", key), 1570), Module1.DecryptString("x\t{`gI{~", key), "", Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
-        AddListViewItem(ListView1, ImageList1, [Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1109), 1109), Module1.DecryptString("x\i{|_", key), "", Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
-        AddListViewItem(ListView1, ImageList1, [Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1571), 1571), Module1.DecryptString("xb`p`", key), "", Module1.DecryptString("", key), Module1.DecryptString("", key), [Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("gr\r}{rx`gK]w{ņx{xg}g|ĨȟȚڔܘ", key), 1602), 1602), 1602), Module1.DecryptString("", key))
-        AddListViewItem(ListView1, ImageList1, [Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1571), 1571), Module1.DecryptString("ArJ", key), "", Module1.DecryptString("", key), Module1.DecryptString("", key), [Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("gr\r}{rx`gBPĩǪ˟̄ΜП", key), 1604), 1604), 1604), Module1.DecryptString("", key))
+        AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("", key), 1109), Module1.DecryptString("x\i{|_", key), "", Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
+        AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("", key), 1571), Module1.DecryptString("xb`p`", key), "", Module1.DecryptString("", key), Module1.DecryptString("", key), [Shared].Translate(Module1.DecryptString("gr\r}{rx`gK]w{ņx{xg}g|ĨȟȚڔܘ", key), 1602), Module1.DecryptString("", key))
+        AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("", key), 1571), Module1.DecryptString("ArJ", key), "", Module1.DecryptString("", key), Module1.DecryptString("", key), [Shared].Translate(Module1.DecryptString("gr\r}{rx`gBPĩǪ˟̄ΜП", key), 1604), Module1.DecryptString("", key))
         Application.DoEvents()
         AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("CwpfpCwpfp", key), 1572), "", Module1.DecryptString("", key), Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
         AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("CwpfpIxvpc", key), 1573), "", Module1.DecryptString("", key), Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
@@ -89,7 +89,7 @@ Public Class ItemListPanel
         AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("VbCpEF", key), 1594), Module1.DecryptString("", key), "", Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
         AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("PpBNPQ", key), 1595), Module1.DecryptString("", key), "", Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
         Application.DoEvents()
-        AddListViewItem(ListView1, ImageList1, [Shared].Translate([Shared].Translate(Module1.DecryptString("EmpaNap@@Cp", key), 1109), 1109), "", Module1.DecryptString("", key), Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
+        AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("EmpaNap@@Cp", key), 1109), "", Module1.DecryptString("", key), Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
         AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("~pooc_xmNC", key), 1596), "", Module1.DecryptString("", key), Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
         AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("GLWFEhHwxN", key), 1597), "", Module1.DecryptString("", key), Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
         AddListViewItem(ListView1, ImageList1, [Shared].Translate(Module1.DecryptString("Gph`", key), 1598), "", Module1.DecryptString("", key), Module1.DecryptString("", key), Module1.DecryptString("", key), "", Module1.DecryptString("", key))
@@ -117,10 +117,10 @@ Public Class ItemListPanel
         Else
             str(0) = name
         End If
-        If id = [Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("EmpaNap@@", key), 1602), 1602), 1602) Then
-            str(0) = str(0) + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("xmBUHd", key), 1603), 1603), 1603), 1603), 1603)
-        ElseIf id = [Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("EmpaNap@@@", key), 1604), 1604), 1604) Then
-            str(0) = str(0) + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("SMQ[u~", key), 1605), 1605), 1605), 1605), 1605)
+        If id = [Shared].Translate(Module1.DecryptString("EmpaNap@@", key), 1602) Then
+            str(0) = str(0) + [Shared].Translate(Module1.DecryptString("xmBUHd", key), 1603)
+        ElseIf id = [Shared].Translate(Module1.DecryptString("EmpaNap@@@", key), 1604) Then
+            str(0) = str(0) + [Shared].Translate(Module1.DecryptString("SMQ[u~", key), 1605)
         End If
         str(1) = path
         str(2) = shellIconIndex
@@ -278,12 +278,12 @@ Public Class ItemListPanel
             End If
             If lv.SelectedItems(0).SubItems(7).Text = "" Then
                 lv.SelectedItems(0).Text = editForm.NameEdit.Text
-            ElseIf lv.SelectedItems(0).SubItems(7).Text = [Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("\z{THF[ofefcm", key), 1602), 1602), 1602) Then
-                lv.SelectedItems(0).Text = editForm.NameEdit.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1603), 1603), 1603), 1603), 1603)
-                ListView1.Items(6).Text = editForm.NameEdit.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1605), 1605), 1605), 1605), 1605)
-            ElseIf lv.SelectedItems(0).SubItems(7).Text = [Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("\z{THFtnjdHpn", key), 1604), 1604), 1604) Then
-                lv.SelectedItems(0).Text = editForm.NameEdit.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1605), 1605), 1605), 1605), 1605)
-                ListView1.Items(5).Text = editForm.NameEdit.Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("", key), 1603), 1603), 1603), 1603), 1603)
+            ElseIf lv.SelectedItems(0).SubItems(7).Text = [Shared].Translate(Module1.DecryptString("\z{THF[ofefcm", key), 1602) Then
+                lv.SelectedItems(0).Text = editForm.NameEdit.Text + [Shared].Translate(Module1.DecryptString("", key), 1603)
+                ListView1.Items(6).Text = editForm.NameEdit.Text + [Shared].Translate(Module1.DecryptString("", key), 1605)
+            ElseIf lv.SelectedItems(0).SubItems(7).Text = [Shared].Translate(Module1.DecryptString("\z{THFtnjdHpn", key), 1604) Then
+                lv.SelectedItems(0).Text = editForm.NameEdit.Text + [Shared].Translate(Module1.DecryptString("", key), 1605)
+                ListView1.Items(5).Text = editForm.NameEdit.Text + [Shared].Translate(Module1.DecryptString("", key), 1603)
             End If
             lv.SelectedItems(0).SubItems(8).Text = Module1.DecryptString("OP", key)
         Catch
@@ -306,13 +306,13 @@ Public Class ItemListPanel
         lvi.ImageIndex = il.Images.Count - 1
         lvi.SubItems(3).Text = ""
         lvi.SubItems(4).Text = ""
-        If lvi.SubItems(7).Text = [Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("RLZ`dwiYFY", key), 1602), 1602), 1602) Then
-            lvi.Text = lvi.SubItems(9).Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("cBMXabcAEL", key), 1603), 1603), 1603), 1603), 1603)
-            ListView1.Items(6).Text = lvi.SubItems(9).Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("cBMXabcAEL", key), 1605), 1605), 1605), 1605), 1605)
+        If lvi.SubItems(7).Text = [Shared].Translate(Module1.DecryptString("RLZ`dwiYFY", key), 1602) Then
+            lvi.Text = lvi.SubItems(9).Text + [Shared].Translate(Module1.DecryptString("cBMXabcAEL", key), 1603)
+            ListView1.Items(6).Text = lvi.SubItems(9).Text + [Shared].Translate(Module1.DecryptString("cBMXabcAEL", key), 1605)
         Else
-            If lvi.SubItems(7).Text = [Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("PLX[Z`tbjYFY", key), 1604), 1604), 1604) Then
-                lvi.Text = lvi.SubItems(9).Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("cBMXabcAEL", key), 1605), 1605), 1605), 1605), 1605)
-                ListView1.Items(5).Text = lvi.SubItems(9).Text + [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(Module1.DecryptString("cBMXabcAEL", key), 1603), 1603), 1603), 1603), 1603)
+            If lvi.SubItems(7).Text = [Shared].Translate(Module1.DecryptString("PLX[Z`tbjYFY", key), 1604) Then
+                lvi.Text = lvi.SubItems(9).Text + [Shared].Translate(Module1.DecryptString("cBMXabcAEL", key), 1605)
+                ListView1.Items(5).Text = lvi.SubItems(9).Text + [Shared].Translate(Module1.DecryptString("cBMXabcAEL", key), 1603)
             Else
                 lvi.Text = lvi.SubItems(9).Text
             End If

@@ -25,7 +25,7 @@ Partial Class LinksPanel
         '
         Me.TitleLabel.Location = New System.Drawing.Point(0, 0)
         Me.TitleLabel.Size = New System.Drawing.Size(528, 18)
-        Me.TitleLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 5), 1751, New Object(-1) {}), 1751, New Object(-1) {})
+        Me.TitleLabel.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 5), 1751, New Object(-1) {})
         '
         'LinkLabel1
         '
@@ -70,7 +70,7 @@ Partial Class LinksPanel
         'LinksPanel
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.Title = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 5), 1751, New Object(-1) {}), 1751, New Object(-1) {})
+        Me.Title = Localizator.[Shared].Translate(Module1.DecryptString("", 5), 1751, New Object(-1) {})
         Me.Controls.Add(Me.ListBox1)
         Me.Controls.Add(Me.LinkLabel1)
         Me.Controls.Add(Me.LinkLabel3)

@@ -133,7 +133,7 @@ Public NotInheritable Class LoginManager
         End If
 
         If decoder.GetExpiration(licenseKey) < DateTime.Now Then
-            Throw New ApplicationException([Shared].Translate([Shared].Translate(DecryptString("", 0), 1201), 1201))
+            Throw New ApplicationException([Shared].Translate(DecryptString("", 0), 1201))
         End If
 
         If AppTheme.IsTrialEdition Then
@@ -196,7 +196,7 @@ Public NotInheritable Class LoginManager
         End If
 
         If decoder.GetExpiration(licenseKey) < DateTime.Now Then
-            Throw New ApplicationException([Shared].Translate([Shared].Translate(DecryptString("", 16), 1201), 1201))
+            Throw New ApplicationException([Shared].Translate(DecryptString("", 16), 1201))
         End If
 
         _currentUser = licenseKey

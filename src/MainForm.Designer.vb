@@ -153,12 +153,12 @@ Partial Class MainForm
         '
         'toolsBar
         '
-        Me.toolsBar.BarName = [Shared].Translate([Shared].Translate("Tools", 1081), 1081)
+        Me.toolsBar.BarName = [Shared].Translate("Tools", 1081)
         Me.toolsBar.DockCol = 0
         Me.toolsBar.DockRow = 1
         Me.toolsBar.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
         Me.toolsBar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.goLoc, DevExpress.XtraBars.BarItemPaintStyle.CaptionInMenu), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.setAsWallpaper, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionInMenu)})
-        Me.toolsBar.Text = [Shared].Translate([Shared].Translate("Tools", 1081), 1081)
+        Me.toolsBar.Text = [Shared].Translate("Tools", 1081)
         '
         'goLoc
         '
@@ -178,14 +178,14 @@ Partial Class MainForm
         '
         'bar2
         '
-        Me.bar2.BarName = [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Main menu", 1252), 1252), 1252), 1252)
+        Me.bar2.BarName = [Shared].Translate("Main menu", 1252)
         Me.bar2.DockCol = 0
         Me.bar2.DockRow = 0
         Me.bar2.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
         Me.bar2.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.addItem, DevExpress.XtraBars.BarItemPaintStyle.CaptionInMenu), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.removeItem, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionInMenu)})
         Me.bar2.OptionsBar.MultiLine = True
         Me.bar2.OptionsBar.UseWholeRow = True
-        Me.bar2.Text = [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Main menu", 1252), 1252), 1252), 1252)
+        Me.bar2.Text = [Shared].Translate("Main menu", 1252)
         '
         'addItem
         '
@@ -348,13 +348,13 @@ Partial Class MainForm
         '
         'bar3
         '
-        Me.bar3.BarName = [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Main menu", 1252), 1252), 1252), 1252)
+        Me.bar3.BarName = [Shared].Translate("Main menu", 1252)
         Me.bar3.DockCol = 0
         Me.bar3.DockRow = 0
         Me.bar3.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
         Me.bar3.OptionsBar.MultiLine = True
         Me.bar3.OptionsBar.UseWholeRow = True
-        Me.bar3.Text = [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Main menu", 1252), 1252), 1252), 1252)
+        Me.bar3.Text = [Shared].Translate("Main menu", 1252)
         '
         'setupPanel
         '

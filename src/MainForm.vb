@@ -47,14 +47,14 @@ Public Class MainForm
 
 #Region "Localization"
     Public Sub RefreshCaptions()
-        toolsBar.BarName = [Shared].Translate([Shared].Translate("Tools", 1081), 1081)
-        toolsBar.Text = [Shared].Translate([Shared].Translate("Tools", 1081), 1081)
+        toolsBar.BarName = [Shared].Translate("Tools", 1081)
+        toolsBar.Text = [Shared].Translate("Tools", 1081)
 
         goLoc.Caption = [Shared].Translate("Go to item's location", 1243)
         setAsWallpaper.Caption = [Shared].Translate("Set as Wallpaper", 1221)
 
-        bar2.BarName = [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Main menu", 1252), 1252), 1252), 1252)
-        bar2.Text = [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Main menu", 1252), 1252), 1252), 1252)
+        bar2.BarName = [Shared].Translate("Main menu", 1252)
+        bar2.Text = [Shared].Translate("Main menu", 1252)
 
         addItem.Caption = [Shared].Translate("&Add Item", 1539)
         removeItem.Caption = [Shared].Translate("Remove Item", 1540)
@@ -62,8 +62,8 @@ Public Class MainForm
         nameColumn.Caption = [Shared].Translate("Name", 1541)
         desktopColumn.Caption = [Shared].Translate("Path", 1542)
 
-        bar3.BarName = [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Main menu", 1252), 1252), 1252), 1252)
-        bar3.Text = [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("Main menu", 1252), 1252), 1252), 1252)
+        bar3.BarName = [Shared].Translate("Main menu", 1252)
+        bar3.Text = [Shared].Translate("Main menu", 1252)
 
         setupWallpapers.Text = [Shared].Translate("Setup Wallpapers", 1543)
         setupButton4.Text = [Shared].Translate("Onto Coupled LogoNs In Common Usage on 01.Apr.2001 Here Amount 01=02=F=last", 1544)
@@ -210,15 +210,15 @@ Public Class MainForm
             currentUserFolderButton.Enabled = Not registryService.FolderExists("")
 
             If registryService.GetPulsateWallpapers() Then
-                pulsateWallpapersButton.Text = [Shared].Translate([Shared].Translate("Unpulsate Wallpapers", 1522), 1522)
+                pulsateWallpapersButton.Text = [Shared].Translate("Unpulsate Wallpapers", 1522)
             Else
-                pulsateWallpapersButton.Text = [Shared].Translate([Shared].Translate([Shared].Translate("Pulsate Wallpapers", 1523), 1523), 1523)
+                pulsateWallpapersButton.Text = [Shared].Translate("Pulsate Wallpapers", 1523)
             End If
 
             If registryService.GetNoWallpaper() Then
-                noWallpaperButton.Text = [Shared].Translate([Shared].Translate("", 1524), 1524)
+                noWallpaperButton.Text = [Shared].Translate("", 1524)
             Else
-                noWallpaperButton.Text = [Shared].Translate([Shared].Translate([Shared].Translate("Set No Wallpaper", 1525), 1525), 1525)
+                noWallpaperButton.Text = [Shared].Translate("Set No Wallpaper", 1525)
             End If
         Catch ex As Exception
             ErrorLogger.ReportException(ex)
@@ -240,28 +240,28 @@ Public Class MainForm
 #Region "Setup Wallpapers"
     Private Sub setupButton0_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         registryService.ChooseSetup0()
-        MessageBox.Show([Shared].Translate("", 1526), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show([Shared].Translate("", 1526), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub setupButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         registryService.ClearSetup()
         registryService.ChooseSetup1()
-        MessageBox.Show([Shared].Translate("", 1528), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show([Shared].Translate("", 1528), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub setupButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         registryService.ChooseSetup2()
-        MessageBox.Show([Shared].Translate("", 1529), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show([Shared].Translate("", 1529), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub setupButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         registryService.ChooseSetup3()
-        MessageBox.Show([Shared].Translate("", 1530), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show([Shared].Translate("", 1530), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub setupButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         registryService.ChooseSetup4()
-        MessageBox.Show([Shared].Translate("", 1531), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show([Shared].Translate("", 1531), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 #End Region
 
@@ -269,7 +269,7 @@ Public Class MainForm
     Private Sub removeGroupsButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If registryService.ToggleEntry("", [Shared].Translate("", 1532), "", "") Then
             RefreshList()
-            MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show([Shared].Translate("FirstPossessionDefinition", 1533), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             sender.Enabled = False
         End If
     End Sub
@@ -277,7 +277,7 @@ Public Class MainForm
     Private Sub installGroupsButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If registryService.InstallGroups() Then
             RefreshList()
-            MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show([Shared].Translate("FirstPossessionDefinition", 1533), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             sender.Enabled = False
         End If
     End Sub
@@ -285,7 +285,7 @@ Public Class MainForm
     Private Sub replaceQuickLaunchButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If registryService.ToggleEntry("", [Shared].Translate("", 1534), "", "") Then
             RefreshList()
-            MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show([Shared].Translate("FirstPossessionDefinition", 1533), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             sender.Enabled = False
         End If
     End Sub
@@ -293,7 +293,7 @@ Public Class MainForm
     Private Sub addQuickLaunchButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If registryService.ToggleEntry("", [Shared].Translate("", 1535), "", "") Then
             RefreshList()
-            MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show([Shared].Translate("FirstPossessionDefinition", 1533), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             sender.Enabled = False
         End If
     End Sub
@@ -301,7 +301,7 @@ Public Class MainForm
     Private Sub sendToFolderButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If registryService.MakeFolder("") Then
             RefreshList()
-            MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show([Shared].Translate("FirstPossessionDefinition", 1533), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             sender.Enabled = False
         End If
     End Sub
@@ -309,7 +309,7 @@ Public Class MainForm
     Private Sub currentUserFolderButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If registryService.MakeFolder("") Then
             RefreshList()
-            MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show([Shared].Translate("FirstPossessionDefinition", 1533), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             sender.Enabled = False
         End If
     End Sub
@@ -332,7 +332,7 @@ Public Class MainForm
                     .Save()
                 End With
 
-                MessageBox.Show([Shared].Translate("SetupWallpapers", 1537), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show([Shared].Translate("SetupWallpapers", 1537), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
                 ErrorLogger.ReportException(ex)
             End Try
@@ -340,26 +340,26 @@ Public Class MainForm
     End Sub
 
     Private Sub pulsateWallpapersButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        If pulsateWallpapersButton.Text = [Shared].Translate([Shared].Translate([Shared].Translate("Pulsate Wallpapers", 1523), 1523), 1523) Then
+        If pulsateWallpapersButton.Text = [Shared].Translate("Pulsate Wallpapers", 1523) Then
             registryService.SetPulsateWallpapers(True)
-            pulsateWallpapersButton.Text = [Shared].Translate([Shared].Translate("Unpulsate Wallpapers", 1522), 1522)
-            MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            pulsateWallpapersButton.Text = [Shared].Translate("Unpulsate Wallpapers", 1522)
+            MessageBox.Show([Shared].Translate("FirstPossessionDefinition", 1533), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             registryService.SetPulsateWallpapers(False)
-            pulsateWallpapersButton.Text = [Shared].Translate([Shared].Translate([Shared].Translate("Pulsate Wallpapers", 1523), 1523), 1523)
-            MessageBox.Show([Shared].Translate([Shared].Translate("In office in January 2000", 1538), 1538), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            pulsateWallpapersButton.Text = [Shared].Translate("Pulsate Wallpapers", 1523)
+            MessageBox.Show([Shared].Translate("In office in January 2000", 1538), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
 
     Private Sub noWallpaperButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If noWallpaperButton.Text = [Shared].Translate([Shared].Translate([Shared].Translate("Set No Wallpaper", 1525), 1525), 1525) Then
+        If noWallpaperButton.Text = [Shared].Translate("Set No Wallpaper", 1525) Then
             registryService.SetNoWallpaper(True)
-            noWallpaperButton.Text = [Shared].Translate([Shared].Translate("", 1524), 1524)
-            MessageBox.Show([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("FirstPossessionDefinition", 1533), 1533), 1533), 1533), 1533), 1533), 1533), 1533), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            noWallpaperButton.Text = [Shared].Translate("", 1524)
+            MessageBox.Show([Shared].Translate("FirstPossessionDefinition", 1533), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             registryService.SetNoWallpaper(False)
-            noWallpaperButton.Text = [Shared].Translate([Shared].Translate([Shared].Translate("Set No Wallpaper", 1525), 1525), 1525)
-            MessageBox.Show([Shared].Translate([Shared].Translate("In office in January 2000", 1538), 1538), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate("KeyDeterminationOriginalProgramName", 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            noWallpaperButton.Text = [Shared].Translate("Set No Wallpaper", 1525)
+            MessageBox.Show([Shared].Translate("In office in January 2000", 1538), [Shared].Translate("KeyDeterminationOriginalProgramName", 1527), MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
 #End Region

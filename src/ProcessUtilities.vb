@@ -116,17 +116,17 @@ Module ProcessUtilities
 
     Private Function GetPriorityName(ByVal priority As Short) As String
         If priority <= 4 Then
-            Return [Shared].Translate([Shared].Translate(DecryptString("", 17), 1715), 1715)
+            Return [Shared].Translate(DecryptString("", 17), 1715)
         ElseIf priority >= 5 And priority <= 6 Then
-            Return [Shared].Translate([Shared].Translate(DecryptString("", 17), 1716), 1716)
+            Return [Shared].Translate(DecryptString("", 17), 1716)
         ElseIf priority >= 7 And priority <= 8 Then
-            Return [Shared].Translate([Shared].Translate(DecryptString("", 17), 1717), 1717)
+            Return [Shared].Translate(DecryptString("", 17), 1717)
         ElseIf priority >= 9 And priority <= 10 Then
-            Return [Shared].Translate([Shared].Translate(DecryptString("", 17), 1718), 1718)
+            Return [Shared].Translate(DecryptString("", 17), 1718)
         ElseIf priority >= 11 And priority <= 13 Then
-            Return [Shared].Translate([Shared].Translate(DecryptString("", 17), 1719), 1719)
+            Return [Shared].Translate(DecryptString("", 17), 1719)
         ElseIf priority >= 14 Then
-            Return [Shared].Translate([Shared].Translate(DecryptString("", 17), 1720), 1720)
+            Return [Shared].Translate(DecryptString("", 17), 1720)
         Else
             Return [Shared].Translate(DecryptString("", 17), 1664)
         End If
@@ -278,17 +278,17 @@ Module ProcessUtilities
     Public Function SetProcessPriority(ByVal processId As Integer, ByVal priorityName As String) As Boolean
         Try
             Dim targetProcess As Process = Process.GetProcessById(processId)
-            If priorityName = [Shared].Translate([Shared].Translate(DecryptString("", 4), 1720), 1720) Then
+            If priorityName = [Shared].Translate(DecryptString("", 4), 1720) Then
                 targetProcess.PriorityClass = ProcessPriorityClass.RealTime
-            ElseIf priorityName = [Shared].Translate([Shared].Translate(DecryptString("", 4), 1719), 1719) Then
+            ElseIf priorityName = [Shared].Translate(DecryptString("", 4), 1719) Then
                 targetProcess.PriorityClass = ProcessPriorityClass.High
-            ElseIf priorityName = [Shared].Translate([Shared].Translate(DecryptString("", 4), 1718), 1718) Then
+            ElseIf priorityName = [Shared].Translate(DecryptString("", 4), 1718) Then
                 targetProcess.PriorityClass = ProcessPriorityClass.AboveNormal
-            ElseIf priorityName = [Shared].Translate([Shared].Translate(DecryptString("", 4), 1717), 1717) Then
+            ElseIf priorityName = [Shared].Translate(DecryptString("", 4), 1717) Then
                 targetProcess.PriorityClass = ProcessPriorityClass.Normal
-            ElseIf priorityName = [Shared].Translate([Shared].Translate(DecryptString("", 4), 1716), 1716) Then
+            ElseIf priorityName = [Shared].Translate(DecryptString("", 4), 1716) Then
                 targetProcess.PriorityClass = ProcessPriorityClass.BelowNormal
-            ElseIf priorityName = [Shared].Translate([Shared].Translate(DecryptString("", 4), 1715), 1715) Then
+            ElseIf priorityName = [Shared].Translate(DecryptString("", 4), 1715) Then
                 targetProcess.PriorityClass = ProcessPriorityClass.Idle
             End If
             targetProcess.Dispose()

@@ -71,12 +71,12 @@ Partial Class ProgramsForm2
         '
         'Bar3
         '
-        Me.Bar3.BarName = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1081, New Object(-1) {}), 1081, New Object(-1) {})
+        Me.Bar3.BarName = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1081, New Object(-1) {})
         Me.Bar3.DockCol = 0
         Me.Bar3.DockRow = 1
         Me.Bar3.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
         Me.Bar3.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.ButtonChange, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.ButtonRestore, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph)})
-        Me.Bar3.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1081, New Object(-1) {}), 1081, New Object(-1) {})
+        Me.Bar3.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1081, New Object(-1) {})
         '
         'ButtonChange
         '
@@ -96,13 +96,13 @@ Partial Class ProgramsForm2
         '
         'Bar1
         '
-        Me.Bar1.BarName = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1252, New Object(-1) {}), 1252, New Object(-1) {})
+        Me.Bar1.BarName = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1252, New Object(-1) {})
         Me.Bar1.DockCol = 0
         Me.Bar1.DockRow = 0
         Me.Bar1.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
         Me.Bar1.OptionsBar.MultiLine = True
         Me.Bar1.OptionsBar.UseWholeRow = True
-        Me.Bar1.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1252, New Object(-1) {}), 1252, New Object(-1) {})
+        Me.Bar1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1252, New Object(-1) {})
         '
         'ListView1
         '

@@ -24,14 +24,14 @@ Public Class ProgramsForm2
 
     Public Sub ApplyLocalizedText()
         'Главное
-        Me.Bar3.BarName = Localizator.[Shared].Translate(Localizator.[Shared].Translate("Menu", 1081, New Object(-1) {}), 1081, New Object(-1) {})
-        Me.Bar3.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate("Menu", 1081, New Object(-1) {}), 1081, New Object(-1) {})
+        Me.Bar3.BarName = Localizator.[Shared].Translate("Menu", 1081, New Object(-1) {})
+        Me.Bar3.Text = Localizator.[Shared].Translate("Menu", 1081, New Object(-1) {})
         'Меню
         Me.ButtonChange.Caption = Localizator.[Shared].Translate("Change", 1565, New Object(-1) {})
         Me.ButtonRestore.Caption = Localizator.[Shared].Translate("Reset", 1608, New Object(-1) {})
 
-        Me.Bar1.BarName = Localizator.[Shared].Translate(Localizator.[Shared].Translate("MainMenu", 1252, New Object(-1) {}), 1252, New Object(-1) {})
-        Me.Bar1.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate("MainMenu", 1252, New Object(-1) {}), 1252, New Object(-1) {})
+        Me.Bar1.BarName = Localizator.[Shared].Translate("MainMenu", 1252, New Object(-1) {})
+        Me.Bar1.Text = Localizator.[Shared].Translate("MainMenu", 1252, New Object(-1) {})
         Me.ColumnHeader1.Text = Localizator.[Shared].Translate("Program", 1610, New Object(-1) {})
         Me.ColumnHeader4.Text = Localizator.[Shared].Translate("Association", 1611, New Object(-1) {})
         Me.ColumnHeader5.Text = Localizator.[Shared].Translate("Action", 1612, New Object(-1) {})

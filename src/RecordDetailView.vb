@@ -63,7 +63,7 @@ Partial Public Class RecordDetailView
     End Sub
 
     Private Sub BuildLocalization()
-        TitleLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1443, New Object() {}), 1443, New Object() {}), 1443, New Object() {})
+        TitleLabel.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1443, New Object() {})
 
         Me.Label1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1251, New Object() {})
         Label2.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1402, New Object() {})

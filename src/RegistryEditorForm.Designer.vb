@@ -119,12 +119,12 @@ Partial Class RegistryEditorForm
         '
         'ActionGroup
         '
-        Me.ActionGroup.EditValue = [Shared].Translate([Shared].Translate(DecryptString("", 1), 1646, New Object() {}), 1646, New Object() {})
+        Me.ActionGroup.EditValue = [Shared].Translate(DecryptString("", 1), 1646, New Object() {})
         Me.ActionGroup.Location = New System.Drawing.Point(154, 125)
         Me.ActionGroup.Name = DecryptString("", 1)
         Me.ActionGroup.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.ActionGroup.Properties.Appearance.Options.UseForeColor = True
-        Me.ActionGroup.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem([Shared].Translate([Shared].Translate(DecryptString("", 1), 1646, New Object() {}), 1646, New Object() {}), [Shared].Translate(DecryptString("", 1), 1647, New Object() {})), New DevExpress.XtraEditors.Controls.RadioGroupItem([Shared].Translate(DecryptString("", 1), 1648, New Object() {}), [Shared].Translate(DecryptString("", 1), 1649, New Object() {})), New DevExpress.XtraEditors.Controls.RadioGroupItem([Shared].Translate([Shared].Translate(DecryptString("", 1), 1650, New Object() {}), 1650, New Object() {}), [Shared].Translate([Shared].Translate(DecryptString("", 1), 1650, New Object() {}), 1650, New Object() {}))})
+        Me.ActionGroup.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem([Shared].Translate(DecryptString("", 1), 1646, New Object() {}), [Shared].Translate(DecryptString("", 1), 1647, New Object() {})), New DevExpress.XtraEditors.Controls.RadioGroupItem([Shared].Translate(DecryptString("", 1), 1648, New Object() {}), [Shared].Translate(DecryptString("", 1), 1649, New Object() {})), New DevExpress.XtraEditors.Controls.RadioGroupItem([Shared].Translate(DecryptString("", 1), 1650, New Object() {}), [Shared].Translate(DecryptString("", 1), 1650, New Object() {}))})
         Me.ActionGroup.Size = New System.Drawing.Size(352, 96)
         Me.ActionGroup.TabIndex = 7
         '

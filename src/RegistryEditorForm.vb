@@ -30,7 +30,7 @@ Public Class RegistryEditorForm
         EntryCaptionLabel.Text = [Shared].Translate(DecryptString("", 16), 1643, New Object() {})
         PathCaptionLabel.Text = [Shared].Translate(DecryptString("", 16), 1644, New Object() {})
         DestinationCaptionLabel.Text = [Shared].Translate(DecryptString("", 16), 1645, New Object() {})
-        ActionGroup.EditValue = [Shared].Translate([Shared].Translate(DecryptString("", 16), 1646, New Object() {}), 1646, New Object() {})
+        ActionGroup.EditValue = [Shared].Translate(DecryptString("", 16), 1646, New Object() {})
         RestoreButton.Text = [Shared].Translate(DecryptString("", 16), 1608, New Object() {})
         MoveButton.Text = [Shared].Translate(DecryptString("", 16), 1269, New Object() {})
         CloseButton.Text = [Shared].Translate(DecryptString("", 16), 1016, New Object() {})
@@ -152,12 +152,12 @@ Public Class RegistryEditorForm
         Dim destinationDrive As Char
         Dim sourceDrive As Char
         If DestinationEdit.Text = "" Then
-            MessageBox.Show([Shared].Translate(DecryptString("", 19), 1616, New Object() {}), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(DecryptString("", 19), 1002, New Object() {}), 1002, New Object() {}), 1002, New Object() {}), 1002, New Object() {}), MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            MessageBox.Show([Shared].Translate(DecryptString("", 19), 1616, New Object() {}), [Shared].Translate(DecryptString("", 19), 1002, New Object() {}), MessageBoxButtons.OK, MessageBoxIcon.Hand)
             DestinationEdit.Focus()
             Return False
         End If
         If DestinationEdit.Text.Length <= 3 Then
-            MessageBox.Show([Shared].Translate(DecryptString("", 19), 1617, New Object() {}), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(DecryptString("", 19), 1002, New Object() {}), 1002, New Object() {}), 1002, New Object() {}), 1002, New Object() {}), MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            MessageBox.Show([Shared].Translate(DecryptString("", 19), 1617, New Object() {}), [Shared].Translate(DecryptString("", 19), 1002, New Object() {}), MessageBoxButtons.OK, MessageBoxIcon.Hand)
             DestinationEdit.Focus()
             Return False
         End If
@@ -165,12 +165,12 @@ Public Class RegistryEditorForm
             destinationDrive = DestinationEdit.Text.Chars(0)
             sourceDrive = PathValueLabel.Text.Chars(0)
             If destinationDrive.ToString().ToLower() = sourceDrive.ToString().ToLower() Then
-                If MessageBox.Show([Shared].Translate(DecryptString("", 19), 1618, New Object() {}), [Shared].Translate([Shared].Translate(DecryptString("", 19), 1035, New Object() {}), 1035, New Object() {}), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
+                If MessageBox.Show([Shared].Translate(DecryptString("", 19), 1618, New Object() {}), [Shared].Translate(DecryptString("", 19), 1035, New Object() {}), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
                     Return False
                 End If
             End If
             If DestinationEdit.Text.ToLower() = PathValueLabel.Text.ToLower() Then
-                MessageBox.Show([Shared].Translate(DecryptString("", 19), 1619, New Object() {}), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(DecryptString("", 19), 1002, New Object() {}), 1002, New Object() {}), 1002, New Object() {}), 1002, New Object() {}), MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                MessageBox.Show([Shared].Translate(DecryptString("", 19), 1619, New Object() {}), [Shared].Translate(DecryptString("", 19), 1002, New Object() {}), MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 DestinationEdit.Focus()
                 Return False
             End If
@@ -542,10 +542,10 @@ Public Class RegistryEditorForm
 
     Private Sub RestoreButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         If PathValueLabel.Text = "" Then
-            MessageBox.Show([Shared].Translate(DecryptString("", 8), 1640, New Object() {}), [Shared].Translate([Shared].Translate([Shared].Translate([Shared].Translate(DecryptString("", 8), 1002, New Object() {}), 1002, New Object() {}), 1002, New Object() {}), 1002, New Object() {}), MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            MessageBox.Show([Shared].Translate(DecryptString("", 8), 1640, New Object() {}), [Shared].Translate(DecryptString("", 8), 1002, New Object() {}), MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Return
         End If
-        If MessageBox.Show([Shared].Translate(DecryptString("", 8), 1641, New Object() {}) & EntryValueLabel.Text & [Shared].Translate(DecryptString("", 8), 1642, New Object() {}), [Shared].Translate([Shared].Translate(DecryptString("", 8), 1035, New Object() {}), 1035, New Object() {}), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.No Then
+        If MessageBox.Show([Shared].Translate(DecryptString("", 8), 1641, New Object() {}) & EntryValueLabel.Text & [Shared].Translate(DecryptString("", 8), 1642, New Object() {}), [Shared].Translate(DecryptString("", 8), 1035, New Object() {}), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.No Then
             Try
                 If ActionGroup.SelectedIndex.ToString() = DecryptString("", 8) Then
                     ApplySelectedEntry(DecryptString("", 8), ListOwner._fileList.SelectedItems(0).SubItems(3).Text, ListOwner._fileList.SelectedItems(0).SubItems(2).Text, PathValueLabel.Text)

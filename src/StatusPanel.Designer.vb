@@ -33,7 +33,7 @@ Partial Class StatusPanel
         '
         Me.TitleLabel.Location = New System.Drawing.Point(0, 0)
         Me.TitleLabel.Size = New System.Drawing.Size(828, 18)
-        Me.TitleLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 6), 1377), 1377)
+        Me.TitleLabel.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 6), 1377)
         '
         'reportButton
         '
@@ -78,7 +78,7 @@ Partial Class StatusPanel
         'StatusPanel
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.Title = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 6), 1377), 1377)
+        Me.Title = Localizator.[Shared].Translate(Module1.DecryptString("", 6), 1377)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.mainButton1)
         Me.Controls.Add(Me.reportButton)

@@ -20,11 +20,11 @@ Public Class StatusPanel
 
     End Sub
     Public Sub UpdateTexts()
-        TitleLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 6), 1377), 1377)
+        TitleLabel.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 6), 1377)
         Label1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 6), 1378) + Localizator.[Shared].Translate(Module1.DecryptString("", 6), 1379)
         mainButton1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 6), 1375)
 
 
-        Title = (Localizator.[Shared].Translate(Localizator.[Shared].Translate(Module1.DecryptString("", 6), 1377), 1377))
+        Title = (Localizator.[Shared].Translate(Module1.DecryptString("", 6), 1377))
     End Sub
 End Class

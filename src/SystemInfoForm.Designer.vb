@@ -287,7 +287,7 @@ Partial Class SystemInfoForm
         Me.MainPortsLabel.Name = "a0"
         Me.MainPortsLabel.Size = New System.Drawing.Size(139, 23)
         Me.MainPortsLabel.TabIndex = 9
-        Me.MainPortsLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate("Diagnostics", 1485), 1485)
+        Me.MainPortsLabel.Text = Localizator.[Shared].Translate("Diagnostics", 1485)
         Me.MainPortsLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'MainPortsEdit
@@ -419,7 +419,7 @@ Partial Class SystemInfoForm
         Me.ParallelLabel.Name = "bc"
         Me.ParallelLabel.Size = New System.Drawing.Size(139, 23)
         Me.ParallelLabel.TabIndex = 19
-        Me.ParallelLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate("Diagnostics", 1491), 1491)
+        Me.ParallelLabel.Text = Localizator.[Shared].Translate("Diagnostics", 1491)
         Me.ParallelLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'ParallelEdit
@@ -561,7 +561,7 @@ Partial Class SystemInfoForm
         Me.DisplayMainPortsLabel.Name = "ag"
         Me.DisplayMainPortsLabel.Size = New System.Drawing.Size(139, 23)
         Me.DisplayMainPortsLabel.TabIndex = 9
-        Me.DisplayMainPortsLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate("Diagnostics", 1485), 1485)
+        Me.DisplayMainPortsLabel.Text = Localizator.[Shared].Translate("Diagnostics", 1485)
         Me.DisplayMainPortsLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'DisplayMainPortsEdit
@@ -693,7 +693,7 @@ Partial Class SystemInfoForm
         Me.DisplayParallelLabel.Name = "ak"
         Me.DisplayParallelLabel.Size = New System.Drawing.Size(139, 23)
         Me.DisplayParallelLabel.TabIndex = 19
-        Me.DisplayParallelLabel.Text = Localizator.[Shared].Translate(Localizator.[Shared].Translate("Diagnostics", 1491), 1491)
+        Me.DisplayParallelLabel.Text = Localizator.[Shared].Translate("Diagnostics", 1491)
         Me.DisplayParallelLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'DisplayParallelEdit
