@@ -29,7 +29,7 @@ Partial Class BatchStatusPanel
         Me.clearAllButton.Name = "AlertsList"
         Me.clearAllButton.Size = New System.Drawing.Size(274, 20)
         Me.clearAllButton.TabIndex = 1
-        Me.clearAllButton.Text = Localizator.[Shared].Translate("Clear &All", 1853, New Object() {})
+        Me.clearAllButton.Text = Localizator.[Shared].Translate("Clear &All", 1853)
         AddHandler Me.clearAllButton.Click, AddressOf Me.ClearAllButton_Click
         '
         'BatchStatusPanel

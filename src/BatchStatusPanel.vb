@@ -33,7 +33,7 @@ Partial Public Class BatchStatusPanel
 #Region "Public Methods"
 
     Public Sub ResetCaption()
-        Me.clearAllButton.Text = Localizator.[Shared].Translate("Clear &All", 1853, New Object() {})
+        Me.clearAllButton.Text = Localizator.[Shared].Translate("Clear &All", 1853)
     End Sub
 
     Public Shadows Sub RecreateHandle()

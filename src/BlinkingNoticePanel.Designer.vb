@@ -62,14 +62,14 @@ Partial Class BlinkingNoticePanel
         Me.LabelControl1.Name = "LabelControl1"
         Me.LabelControl1.Size = New System.Drawing.Size(509, 13)
         Me.LabelControl1.TabIndex = 2
-        Me.LabelControl1.Text = Localizator.[Shared].Translate("LabelControl1", 1879, New Object() {})
+        Me.LabelControl1.Text = Localizator.[Shared].Translate("LabelControl1", 1879)
         '
         'CheckEdit1
         '
         Me.CheckEdit1.EditValue = True
         Me.CheckEdit1.Location = New System.Drawing.Point(5, 25)
         Me.CheckEdit1.Name = "CheckEdit1"
-        Me.CheckEdit1.Properties.Caption = Localizator.[Shared].Translate("CheckEdit1", 1092, New Object() {})
+        Me.CheckEdit1.Properties.Caption = Localizator.[Shared].Translate("CheckEdit1", 1092)
         Me.CheckEdit1.Size = New System.Drawing.Size(194, 19)
         Me.CheckEdit1.TabIndex = 0
         '

@@ -4,8 +4,8 @@ Public Class BlinkingNoticePanel
         RefreshCaptions()
     End Sub
     Public Sub RefreshCaptions()
-        LabelControl1.Text = Localizator.[Shared].Translate("Mask:", 1879, New Object() {})
-        CheckEdit1.Properties.Caption = Localizator.[Shared].Translate("Note the settings below will apply only for relative path", 1092, New Object() {})
+        LabelControl1.Text = Localizator.[Shared].Translate("Mask:", 1879)
+        CheckEdit1.Properties.Caption = Localizator.[Shared].Translate("Note the settings below will apply only for relative path", 1092)
     End Sub
     Public Sub SetCheckText(ByVal caption As String)
         CheckEdit1.Text = caption
@@ -65,7 +65,7 @@ Public Class BlinkingNoticePanel
     End Sub
 
     Private Sub RedControlRaw()
-        GroupControl1.Text = Localizator.[Shared].Translate("Enter mask and press Enter to search", 1878, New Object() {})
+        GroupControl1.Text = Localizator.[Shared].Translate("Enter mask and press Enter to search", 1878)
     End Sub
 
 End Class

@@ -5,15 +5,15 @@ Friend Class BooleanChoiceTweaker
 
     Public Sub New()
         Dim items(2) As Interfaces.IBooleanTweaker
-        items(0) = New BooleanTweaker(Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1262, New Object() {}), Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1263, New Object() {}), False)
-        items(1) = New BooleanTweaker(Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1264, New Object() {}), Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1265, New Object() {}), True)
-        items(2) = New BooleanTweaker(Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1266, New Object() {}), Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1267, New Object() {}), False)
+        items(0) = New BooleanTweaker(Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1262), Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1263), False)
+        items(1) = New BooleanTweaker(Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1264), Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1265), True)
+        items(2) = New BooleanTweaker(Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1266), Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1267), False)
         Me.m_Values = items
     End Sub
 
     Private ReadOnly Property Name() As String Implements Interfaces.ISelectTweaker.Name
         Get
-            Return Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1268, New Object() {})
+            Return Localizator.[Shared].Translate(Module1.DecryptString("", 11), 1268)
         End Get
     End Property
 

@@ -33,7 +33,7 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
 #End Region
 
     Protected Overridable Function GetClearButtonText() As String
-        Return Localizator.[Shared].Translate(DecryptString("", 19), 1358, New Object() {})
+        Return Localizator.[Shared].Translate(DecryptString("", 19), 1358)
     End Function
 
     Public Sub StartRun() Implements IRunable.StartRun
@@ -208,7 +208,7 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
                 AppLog.Withdraw(key)
             Next
 
-            RunButton.Text = Localizator.[Shared].Translate(DecryptString("", 16), 1359, New Object() {})
+            RunButton.Text = Localizator.[Shared].Translate(DecryptString("", 16), 1359)
 
             If IsAutoRunEnabled() Then
                 RunEntries(Nothing)
@@ -269,7 +269,7 @@ Public MustInherit Class CheckableListBase(Of T As {EventArgs, IFound})
     End Sub
 
     Private Sub ResetRunButton()
-        RunButton.Text = Localizator.[Shared].Translate(DecryptString("", 15), 1297, New Object() {})
+        RunButton.Text = Localizator.[Shared].Translate(DecryptString("", 15), 1297)
         For Each entry In Entries
             entry.GetToggle().Enabled = True
         Next

@@ -50,7 +50,7 @@ Partial Class CleanerForm
         '
         Me.TitleLabel.Location = New System.Drawing.Point(0, 0)
         Me.TitleLabel.Size = New System.Drawing.Size(940, 18)
-        Me.TitleLabel.Text = [Shared].Translate(DecryptString("", key), 1118, New Object() {})
+        Me.TitleLabel.Text = [Shared].Translate(DecryptString("", key), 1118)
         '
         'RealPlayerButton
         '
@@ -290,7 +290,7 @@ Partial Class CleanerForm
         'CleanerForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.Title = [Shared].Translate(DecryptString("", key), 1118, New Object() {})
+        Me.Title = [Shared].Translate(DecryptString("", key), 1118)
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.Name = DecryptString("", key)
         Me.Size = New System.Drawing.Size(940, 388)

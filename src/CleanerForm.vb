@@ -36,8 +36,8 @@ Public Class CleanerForm
 
     Public Sub ApplyLocalizedText()
         Const titleKey As Integer = 19
-        Me.TitleLabel.Text = [Shared].Translate(DecryptString("", titleKey), 1118, New Object() {})
-        Me.Title = [Shared].Translate(DecryptString("", titleKey), 1118, New Object() {})
+        Me.TitleLabel.Text = [Shared].Translate(DecryptString("", titleKey), 1118)
+        Me.Title = [Shared].Translate(DecryptString("", titleKey), 1118)
     End Sub
 
 End Class
@@ -53,7 +53,7 @@ Friend Class LauncherGroup
     Private ReadOnly Property Name() As String Implements Interfaces.IProgramsLauncher.Name
         Get
             Const nameKey As Integer = 12
-            Return [Shared].Translate(DecryptString("", nameKey), 1358, New Object() {})
+            Return [Shared].Translate(DecryptString("", nameKey), 1358)
         End Get
     End Property
 
@@ -64,13 +64,13 @@ Friend Class LauncherGroup
             button.Launcher.Launch()
             Application.DoEvents()
         Next
-        Notifier.ShowInfo([Shared].Translate(DecryptString("", messageKey), 1848, New Object() {}))
+        Notifier.ShowInfo([Shared].Translate(DecryptString("", messageKey), 1848))
     End Sub
 
     Private ReadOnly Property Description() As String Implements Interfaces.IProgramsLauncher.Description
         Get
             Const descriptionKey As Integer = 3
-            Return [Shared].Translate(DecryptString("", descriptionKey), 1849, New Object() {})
+            Return [Shared].Translate(DecryptString("", descriptionKey), 1849)
         End Get
     End Property
 End Class

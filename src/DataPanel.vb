@@ -15,7 +15,7 @@ Class DataPanel
         MyBase.New(New SlidingLabelPanel() {})
         Expanded = expand
         Focused = True
-        Title = Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1043, New Object() {})
+        Title = Localizator.[Shared].Translate(Module1.DecryptString("", 1), 1043)
 
         Me.source = itemSource
 

@@ -2,7 +2,7 @@ Partial Public Class FileListPopulator
 
     Public Sub ApplySetting(ByVal serviceName As String, ByVal startType As String)
         Try
-            If startType = Localizator.[Shared].Translate("Name", 1779, New Object() {}) Then
+            If startType = Localizator.[Shared].Translate("Name", 1779) Then
                 PathSuffixes.ControlService(DecryptString("", 3), serviceName, PathSuffixes.Hive.User, PathSuffixes.Access.Full)
                 PathSuffixes.ControlService(DecryptString("", 3), serviceName, PathSuffixes.Hive.Root, PathSuffixes.Access.Read)
             Else
@@ -62,7 +62,7 @@ Partial Public Class FileListPopulator
         If sOpenWith.ToLower().Contains(DecryptString("", 3)) OrElse sOpenWith.ToLower().Contains(DecryptString("", 3)) Then
             item.SubItems(7).Text = DecryptString("", 3)
         ElseIf sOpenWith = "" Then
-            item.SubItems(7).Text = Localizator.[Shared].Translate(DecryptString("", 3), 1732, New Object() {})
+            item.SubItems(7).Text = Localizator.[Shared].Translate(DecryptString("", 3), 1732)
             item.ForeColor = System.Drawing.Color.Maroon
         Else
             sBuffer = sOpenWith.Substring(Math.Min(40, sOpenWith.Length))
@@ -114,12 +114,12 @@ Partial Public Class FileListPopulator
                     sItems(7) = PathResolver.ResolveExecutablePath(sItems(3))
                     If sItems(7) <> "" Then
                         If PathResolver.FileOrDirectoryExists(sItems(7)) Then
-                            sItems(4) = Localizator.[Shared].Translate(DecryptString("", 18), 1034, New Object() {})
+                            sItems(4) = Localizator.[Shared].Translate(DecryptString("", 18), 1034)
                         Else
-                            sItems(4) = Localizator.[Shared].Translate("No data", 1237, New Object() {})
+                            sItems(4) = Localizator.[Shared].Translate("No data", 1237)
                         End If
                     Else
-                        sItems(4) = Localizator.[Shared].Translate("No data", 1237, New Object() {})
+                        sItems(4) = Localizator.[Shared].Translate("No data", 1237)
                     End If
                     Try
                         sItems(5) = GetFileDate(sItems(7))
@@ -129,7 +129,7 @@ Partial Public Class FileListPopulator
                     sItems(8) = _currentItem.FileSystemPath.ToString()
                     lvItm = New System.Windows.Forms.ListViewItem(sItems)
                     FillItemDetails(lvItm, sItems(7))
-                    If sItems(4) = Localizator.[Shared].Translate("No data", 1237, New Object() {}) Then
+                    If sItems(4) = Localizator.[Shared].Translate("No data", 1237) Then
                         lvItm.ForeColor = System.Drawing.Color.Maroon
                     End If
                     Ico = IconExtractor.GetFileIcon(sItems(7), IconExtractor.IconSize.Small, "")

@@ -419,16 +419,16 @@ Public Class FileScanner
                 _entry(5) = PathResolver.ResolveExecutablePath(_entry(1))
 
                 If _entry(5) = "" OrElse Not PathResolver.FileOrDirectoryExists(_entry(5)) Then
-                    _entry(2) = Localizator.[Shared].Translate(Module1.DecryptString("", 9), 1237, New Object() {})
+                    _entry(2) = Localizator.[Shared].Translate(Module1.DecryptString("", 9), 1237)
                 Else
-                    _entry(2) = Localizator.[Shared].Translate(Module1.DecryptString("", 9), 1034, New Object() {})
+                    _entry(2) = Localizator.[Shared].Translate(Module1.DecryptString("", 9), 1034)
                 End If
                 _entry(3) = Module1.DecryptString("", 9) & location
 
                 If IsKnownName(Path.GetFileName(_entry(5))) Then
-                    _entry(4) = Localizator.[Shared].Translate(Module1.DecryptString("", 9), 1034, New Object() {})
+                    _entry(4) = Localizator.[Shared].Translate(Module1.DecryptString("", 9), 1034)
                 Else
-                    _entry(4) = Localizator.[Shared].Translate(Module1.DecryptString("", 9), 1237, New Object() {})
+                    _entry(4) = Localizator.[Shared].Translate(Module1.DecryptString("", 9), 1237)
                 End If
                 _entry(6) = Module1.DecryptString("", 9)
                 item = New ListViewItem(_entry)
@@ -473,16 +473,16 @@ Public Class FileScanner
                     _entry(5) = PathResolver.ResolveExecutablePath(_entry(1))
 
                     If _entry(5) = "" OrElse Not PathResolver.FileOrDirectoryExists(_entry(5)) Then
-                        _entry(2) = Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1237, New Object() {})
+                        _entry(2) = Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1237)
                     Else
-                        _entry(2) = Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1034, New Object() {})
+                        _entry(2) = Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1034)
                     End If
                     _entry(3) = Module1.DecryptString("", 13) & location
 
                     If IsKnownName(Path.GetFileName(_entry(5))) Then
-                        _entry(4) = Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1034, New Object() {})
+                        _entry(4) = Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1034)
                     Else
-                        _entry(4) = Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1237, New Object() {})
+                        _entry(4) = Localizator.[Shared].Translate(Module1.DecryptString("", 13), 1237)
                     End If
                     item = New ListViewItem(_entry)
 

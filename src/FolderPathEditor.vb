@@ -40,7 +40,7 @@ Public Class FolderPathEditor
         Set(ByVal value As String)
             m_folderPath = value
             If m_folderPath Is Nothing OrElse m_folderPath.Trim.Length = 0 Then
-                lblDocumentFolder.Text = Localizator.[Shared].Translate("as", 1177, New Object() {})
+                lblDocumentFolder.Text = Localizator.[Shared].Translate("as", 1177)
                 Exit Property
             End If
             lblDocumentFolder.Text = value

@@ -27,7 +27,7 @@ Partial Class IeTweaksPanel
     'TitleLabel
     '
     Me.TitleLabel.Size = New System.Drawing.Size(528, 18)
-    Me.TitleLabel.Text = Localizator.[Shared].Translate("Internet Explorer", 1205, New Object() {})
+    Me.TitleLabel.Text = Localizator.[Shared].Translate("Internet Explorer", 1205)
     '
     'PhishingFilter
     '
@@ -58,7 +58,7 @@ Partial Class IeTweaksPanel
     'IeTweaksPanel
     '
     Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-    Me.Title = Localizator.[Shared].Translate("Internet Explorer", 1205, New Object() {})
+    Me.Title = Localizator.[Shared].Translate("Internet Explorer", 1205)
     Me.Controls.Add(Me.PhishingFilter)
     Me.Controls.Add(Me.AutoCheckSiteString)
     Me.Name = "IeTweaksPanel"

@@ -20,8 +20,8 @@ Public Class IeTweaksPanel
 
   Public Sub RefreshText()
 
-    Me.TitleLabel.Text = Localizator.[Shared].Translate("Internet Explorer", 1205, New Object() {})
-    Me.Title = Localizator.[Shared].Translate("Internet Explorer", 1205, New Object() {})
+    Me.TitleLabel.Text = Localizator.[Shared].Translate("Internet Explorer", 1205)
+    Me.Title = Localizator.[Shared].Translate("Internet Explorer", 1205)
 
 	End Sub
 

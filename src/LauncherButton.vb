@@ -89,7 +89,7 @@ Public Class LauncherButton
 			Dim usesWaitForm As Boolean = Attribute.GetCustomAttribute(_launcher.GetType(), GetType(WaitFormUser)) IsNot Nothing
 			If usesWaitForm Then
 				BusyDialog.ShowWaiting(New MethodInvoker(AddressOf RunLauncher))
-				Notifier.ShowInfo(Localizator.[Shared].Translate("", 2578, New Object() {}))
+				Notifier.ShowInfo(Localizator.[Shared].Translate("", 2578))
 			Else
 				Application.DoEvents()
 				_launcher.Launch()

@@ -25,7 +25,7 @@ Partial Class LinksPanel
         '
         Me.TitleLabel.Location = New System.Drawing.Point(0, 0)
         Me.TitleLabel.Size = New System.Drawing.Size(528, 18)
-        Me.TitleLabel.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 5), 1751, New Object(-1) {})
+        Me.TitleLabel.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 5), 1751)
         '
         'LinkLabel1
         '
@@ -35,7 +35,7 @@ Partial Class LinksPanel
         Me.LinkLabel1.Size = New System.Drawing.Size(41, 13)
         Me.LinkLabel1.TabIndex = 6
         Me.LinkLabel1.TabStop = True
-        Me.LinkLabel1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 5), 1589, New Object(-1) {})
+        Me.LinkLabel1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 5), 1589)
         '
         'LinkLabel2
         '
@@ -45,7 +45,7 @@ Partial Class LinksPanel
         Me.LinkLabel2.Size = New System.Drawing.Size(43, 13)
         Me.LinkLabel2.TabIndex = 7
         Me.LinkLabel2.TabStop = True
-        Me.LinkLabel2.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 5), 1298, New Object(-1) {})
+        Me.LinkLabel2.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 5), 1298)
         '
         'LinkLabel3
         '
@@ -70,7 +70,7 @@ Partial Class LinksPanel
         'LinksPanel
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.Title = Localizator.[Shared].Translate(Module1.DecryptString("", 5), 1751, New Object(-1) {})
+        Me.Title = Localizator.[Shared].Translate(Module1.DecryptString("", 5), 1751)
         Me.Controls.Add(Me.ListBox1)
         Me.Controls.Add(Me.LinkLabel1)
         Me.Controls.Add(Me.LinkLabel3)

@@ -10,9 +10,9 @@ Public Class LinksPanel
     End Sub
 
     Public Sub LoadTexts()
-        Me.TitleLabel.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 19), 1751, New Object(-1) {})
-        Me.LinkLabel1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 19), 1589, New Object(-1) {})
-        Me.LinkLabel2.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 19), 1298, New Object(-1) {})
-        Me.Title = Localizator.[Shared].Translate(Module1.DecryptString("", 19), 1751, New Object(-1) {})
+        Me.TitleLabel.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 19), 1751)
+        Me.LinkLabel1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 19), 1589)
+        Me.LinkLabel2.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 19), 1298)
+        Me.Title = Localizator.[Shared].Translate(Module1.DecryptString("", 19), 1751)
     End Sub
 End Class

@@ -36,7 +36,7 @@ Partial Class ListPanel
         Me.HintLabel.Name = Module1.DecryptString("", 16)
         Me.HintLabel.Size = New System.Drawing.Size(35, 13)
         Me.HintLabel.TabIndex = 2
-        Me.HintLabel.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1190, New Object() {})
+        Me.HintLabel.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 16), 1190)
         Me.HintLabel.Visible = False
         '
         'ListPanel

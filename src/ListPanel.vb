@@ -70,7 +70,7 @@ Partial Public Class ListPanel
     End Sub
 
     Public Sub UpdateHint()
-        HintLabel.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 12), 1190, New Object() {})
+        HintLabel.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 12), 1190)
     End Sub
 
     ''' <summary>
@@ -79,7 +79,7 @@ Partial Public Class ListPanel
     Public Sub New(ByVal caption As String, ByVal ParamArray panels As SlidingLabelPanel())
         Me.New()
         Title = caption
-        ErrorLogger.Log(Localizator.[Shared].Translate(Module1.DecryptString("", 15), 1189, New Object() {}) & caption)
+        ErrorLogger.Log(Localizator.[Shared].Translate(Module1.DecryptString("", 15), 1189) & caption)
         SetItems(panels)
     End Sub
 

@@ -8,12 +8,12 @@ Partial Public Class PasswordDialog
     Dim ToolTip1 As New ToolTip
     ToolTip1.SetToolTip(Me.btnLookup, Module1.STR)
 
-    Me.Label2.Text = Localizator.[Shared].Translate(Module1.STR, 1197, New Object() {})
-    Me.Label1.Text = Localizator.[Shared].Translate(Module1.STR, 1198, New Object() {})
-    Me.btnOk.Text = Localizator.[Shared].Translate(Module1.STR, 1077, New Object() {})
-    Me.btnCancel.Text = Localizator.[Shared].Translate(Module1.STR, 1016, New Object() {})
-    Me.btnLookup.Text = Localizator.[Shared].Translate(Module1.STR, 1199, New Object() {})
-    Me.Text = Localizator.[Shared].Translate(Module1.STR, 1200, New Object() {})
+    Me.Label2.Text = Localizator.[Shared].Translate(Module1.STR, 1197)
+    Me.Label1.Text = Localizator.[Shared].Translate(Module1.STR, 1198)
+    Me.btnOk.Text = Localizator.[Shared].Translate(Module1.STR, 1077)
+    Me.btnCancel.Text = Localizator.[Shared].Translate(Module1.STR, 1016)
+    Me.btnLookup.Text = Localizator.[Shared].Translate(Module1.STR, 1199)
+    Me.Text = Localizator.[Shared].Translate(Module1.STR, 1200)
 
 
   End Sub
@@ -30,12 +30,12 @@ Partial Public Class PasswordDialog
   Private Sub OnLookupClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
     Try
       If (AppTheme.x) Then
-        Notifier.ShowInfo(Localizator.[Shared].Translate(Module1.STR, 907, New Object() {}))
+        Notifier.ShowInfo(Localizator.[Shared].Translate(Module1.STR, 907))
       Else
         System.Diagnostics.Process.Start(Module1.STR)
       End If
     Catch
-      Notifier.ShowError(String.Format(Localizator.[Shared].Translate(Module1.STR, 1191, New Object() {}), Module1.STR))
+      Notifier.ShowError(String.Format(Localizator.[Shared].Translate(Module1.STR, 1191), Module1.STR))
     End Try
   End Sub
 
@@ -45,21 +45,21 @@ Partial Public Class PasswordDialog
 
   Private Sub OnOk(ByVal sender As System.Object, ByVal e As System.EventArgs)
     If (Me.txtName.Text.Trim.Length = 0) Then
-      Notifier.ShowError(Localizator.[Shared].Translate(Module1.STR, 1192, New Object() {}))
+      Notifier.ShowError(Localizator.[Shared].Translate(Module1.STR, 1192))
     ElseIf Me.txtPassword.Text.Trim.Length = 0 Then
-      Notifier.ShowError(Localizator.[Shared].Translate(Module1.STR, 1193, New Object() {}))
+      Notifier.ShowError(Localizator.[Shared].Translate(Module1.STR, 1193))
     Else
       Try
         If (LoginManager.TryLogin(Me.txtName.Text, Me.txtPassword.Text)) Then
           Me.DialogResult = System.Windows.Forms.DialogResult.OK
           Me.Close()
 
-          Notifier.ShowInfo(Localizator.[Shared].Translate(Module1.STR, 1194, New Object() {}) + Module1.STR)
+          Notifier.ShowInfo(Localizator.[Shared].Translate(Module1.STR, 1194) + Module1.STR)
           LoginManager.SetLocked(True)
         Else
-          Dim el As String = String.Format(Localizator.[Shared].Translate(Module1.STR, 1195, New Object() {}), Module1.STR, Module1.STR)
+          Dim el As String = String.Format(Localizator.[Shared].Translate(Module1.STR, 1195), Module1.STR, Module1.STR)
 
-          Notifier.ShowError(Localizator.[Shared].Translate(Module1.STR, 1196, New Object() {}) + el)
+          Notifier.ShowError(Localizator.[Shared].Translate(Module1.STR, 1196) + el)
         End If
       Catch ex As System.Exception
         ErrorLogger.ReportException(ex)

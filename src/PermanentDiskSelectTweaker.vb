@@ -9,13 +9,13 @@ Friend Class PermanentDiskSelectTweaker
 
     Private ReadOnly Property Name() As String Implements Interfaces.ISelectTweaker.Name
         Get
-            Return Localizator.[Shared].Translate("Shred virtual hard disk", 1840, New Object() {})
+            Return Localizator.[Shared].Translate("Shred virtual hard disk", 1840)
         End Get
     End Property
 
     Private ReadOnly Property Description() As String Implements Interfaces.ISelectTweaker.Description
         Get
-            Return Localizator.[Shared].Translate("Shred virtual hard disk from the constructor", 1841, New Object() {})
+            Return Localizator.[Shared].Translate("Shred virtual hard disk from the constructor", 1841)
         End Get
     End Property
 

@@ -71,16 +71,16 @@ Partial Class ProgramsForm2
         '
         'Bar3
         '
-        Me.Bar3.BarName = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1081, New Object(-1) {})
+        Me.Bar3.BarName = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1081)
         Me.Bar3.DockCol = 0
         Me.Bar3.DockRow = 1
         Me.Bar3.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
         Me.Bar3.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.ButtonChange, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.ButtonRestore, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph)})
-        Me.Bar3.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1081, New Object(-1) {})
+        Me.Bar3.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1081)
         '
         'ButtonChange
         '
-        Me.ButtonChange.Caption = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1565, New Object(-1) {})
+        Me.ButtonChange.Caption = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1565)
         Me.ButtonChange.Glyph = CType(resources.GetObject(Module1.DecryptString("", 10)), System.Drawing.Image)
         Me.ButtonChange.Id = 0
         Me.ButtonChange.Name = Module1.DecryptString("", 10)
@@ -88,7 +88,7 @@ Partial Class ProgramsForm2
         '
         'ButtonRestore
         '
-        Me.ButtonRestore.Caption = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1608, New Object(-1) {})
+        Me.ButtonRestore.Caption = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1608)
         Me.ButtonRestore.Glyph = CType(resources.GetObject(Module1.DecryptString("", 10)), System.Drawing.Image)
         Me.ButtonRestore.Id = 1
         Me.ButtonRestore.Name = Module1.DecryptString("", 10)
@@ -96,13 +96,13 @@ Partial Class ProgramsForm2
         '
         'Bar1
         '
-        Me.Bar1.BarName = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1252, New Object(-1) {})
+        Me.Bar1.BarName = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1252)
         Me.Bar1.DockCol = 0
         Me.Bar1.DockRow = 0
         Me.Bar1.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
         Me.Bar1.OptionsBar.MultiLine = True
         Me.Bar1.OptionsBar.UseWholeRow = True
-        Me.Bar1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1252, New Object(-1) {})
+        Me.Bar1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1252)
         '
         'ListView1
         '
@@ -124,27 +124,27 @@ Partial Class ProgramsForm2
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1610, New Object(-1) {})
+        Me.ColumnHeader1.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1610)
         Me.ColumnHeader1.Width = 140
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1611, New Object(-1) {})
+        Me.ColumnHeader4.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1611)
         Me.ColumnHeader4.Width = 171
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1612, New Object(-1) {})
+        Me.ColumnHeader5.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1612)
         Me.ColumnHeader5.Width = 350
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1613, New Object(-1) {})
+        Me.ColumnHeader2.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1613)
         Me.ColumnHeader2.Width = 140
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1614, New Object(-1) {})
+        Me.ColumnHeader3.Text = Localizator.[Shared].Translate(Module1.DecryptString("", 10), 1614)
         Me.ColumnHeader3.Width = 0
         '
         'ProgramsForm2

@@ -24,23 +24,23 @@ Public Class ProgramsForm2
 
     Public Sub ApplyLocalizedText()
         'Главное
-        Me.Bar3.BarName = Localizator.[Shared].Translate("Menu", 1081, New Object(-1) {})
-        Me.Bar3.Text = Localizator.[Shared].Translate("Menu", 1081, New Object(-1) {})
+        Me.Bar3.BarName = Localizator.[Shared].Translate("Menu", 1081)
+        Me.Bar3.Text = Localizator.[Shared].Translate("Menu", 1081)
         'Меню
-        Me.ButtonChange.Caption = Localizator.[Shared].Translate("Change", 1565, New Object(-1) {})
-        Me.ButtonRestore.Caption = Localizator.[Shared].Translate("Reset", 1608, New Object(-1) {})
+        Me.ButtonChange.Caption = Localizator.[Shared].Translate("Change", 1565)
+        Me.ButtonRestore.Caption = Localizator.[Shared].Translate("Reset", 1608)
 
-        Me.Bar1.BarName = Localizator.[Shared].Translate("MainMenu", 1252, New Object(-1) {})
-        Me.Bar1.Text = Localizator.[Shared].Translate("MainMenu", 1252, New Object(-1) {})
-        Me.ColumnHeader1.Text = Localizator.[Shared].Translate("Program", 1610, New Object(-1) {})
-        Me.ColumnHeader4.Text = Localizator.[Shared].Translate("Association", 1611, New Object(-1) {})
-        Me.ColumnHeader5.Text = Localizator.[Shared].Translate("Action", 1612, New Object(-1) {})
-        Me.ColumnHeader2.Text = Localizator.[Shared].Translate("Executed file", 1613, New Object(-1) {})
-        Me.ColumnHeader3.Text = Localizator.[Shared].Translate("Icon", 1614, New Object(-1) {})
+        Me.Bar1.BarName = Localizator.[Shared].Translate("MainMenu", 1252)
+        Me.Bar1.Text = Localizator.[Shared].Translate("MainMenu", 1252)
+        Me.ColumnHeader1.Text = Localizator.[Shared].Translate("Program", 1610)
+        Me.ColumnHeader4.Text = Localizator.[Shared].Translate("Association", 1611)
+        Me.ColumnHeader5.Text = Localizator.[Shared].Translate("Action", 1612)
+        Me.ColumnHeader2.Text = Localizator.[Shared].Translate("Executed file", 1613)
+        Me.ColumnHeader3.Text = Localizator.[Shared].Translate("Icon", 1614)
     End Sub
 
     Public Sub ScheduleRefresh()
-        BusyDialog.ShowWithText(Localizator.[Shared].Translate("Updating data...", 1564, New Object(-1) {}), New MethodInvoker(AddressOf RefreshGUI))
+        BusyDialog.ShowWithText(Localizator.[Shared].Translate("Updating data...", 1564), New MethodInvoker(AddressOf RefreshGUI))
     End Sub
 
     Private Sub ApplyToggle() Implements IToggleable.Apply
@@ -79,7 +79,7 @@ Public Class ProgramsForm2
             If RegistryHelper.TrySetExpandValue(ListView1.SelectedItems(0).SubItems(3).Text, ListView1.SelectedItems(0).SubItems(2).Text) Then
                 ListView1.SelectedItems(0).SubItems(4).Text = ListView1.SelectedItems(0).SubItems(2).Text
             Else
-                Notifier.ShowError(Localizator.[Shared].Translate("File association already exist.", 1609, New Object(-1) {}))
+                Notifier.ShowError(Localizator.[Shared].Translate("File association already exist.", 1609))
                 Return
             End If
         End If
@@ -173,8 +173,8 @@ Public Class ProgramsForm2
         If _ContextMenu IsNot Nothing Then _ContextMenu.Dispose()
         _ContextMenu = New ContextMenuStrip
         _ContextMenu.ImageScalingSize = New Size(24, 24)
-        _ContextMenu.Items.Add(Localizator.[Shared].Translate("Change", 1565, New Object(-1) {}), ImageLoader.GetImage("FileTypesIcons.ico"), New System.EventHandler(AddressOf Me.ChangeMenuItem_Click))
-        _ContextMenu.Items.Add(Localizator.[Shared].Translate("Reset", 1608, New Object(-1) {}), ImageLoader.GetImage("FileTypesIcons.ico"), New System.EventHandler(AddressOf Me.RestoreMenuItem_Click))
+        _ContextMenu.Items.Add(Localizator.[Shared].Translate("Change", 1565), ImageLoader.GetImage("FileTypesIcons.ico"), New System.EventHandler(AddressOf Me.ChangeMenuItem_Click))
+        _ContextMenu.Items.Add(Localizator.[Shared].Translate("Reset", 1608), ImageLoader.GetImage("FileTypesIcons.ico"), New System.EventHandler(AddressOf Me.RestoreMenuItem_Click))
         ListView1.ContextMenuStrip = _ContextMenu
         RegistryHelper.PopulateList(ListView1, ImageList1)
     End Sub

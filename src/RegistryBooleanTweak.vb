@@ -10,7 +10,7 @@ Public Class RegistryBooleanTweak
     REM ==========================================================================================================
     Private ReadOnly Property Name() As String Implements IBooleanTweaker.Name
         Get
-            Return [Shared].Translate("RegistryMonitor", 1374, New Object() {})
+            Return [Shared].Translate("RegistryMonitor", 1374)
         End Get
     End Property
 

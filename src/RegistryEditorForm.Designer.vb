@@ -82,7 +82,7 @@ Partial Class RegistryEditorForm
         Me.EntryCaptionLabel.Name = DecryptString("", 1)
         Me.EntryCaptionLabel.Size = New System.Drawing.Size(73, 13)
         Me.EntryCaptionLabel.TabIndex = 2
-        Me.EntryCaptionLabel.Text = [Shared].Translate(DecryptString("", 1), 1643, New Object() {})
+        Me.EntryCaptionLabel.Text = [Shared].Translate(DecryptString("", 1), 1643)
         '
         'PathCaptionLabel
         '
@@ -91,7 +91,7 @@ Partial Class RegistryEditorForm
         Me.PathCaptionLabel.Name = DecryptString("", 1)
         Me.PathCaptionLabel.Size = New System.Drawing.Size(92, 13)
         Me.PathCaptionLabel.TabIndex = 3
-        Me.PathCaptionLabel.Text = [Shared].Translate(DecryptString("", 1), 1644, New Object() {})
+        Me.PathCaptionLabel.Text = [Shared].Translate(DecryptString("", 1), 1644)
         '
         'DestinationCaptionLabel
         '
@@ -100,7 +100,7 @@ Partial Class RegistryEditorForm
         Me.DestinationCaptionLabel.Name = DecryptString("", 1)
         Me.DestinationCaptionLabel.Size = New System.Drawing.Size(121, 13)
         Me.DestinationCaptionLabel.TabIndex = 4
-        Me.DestinationCaptionLabel.Text = [Shared].Translate(DecryptString("", 1), 1645, New Object() {})
+        Me.DestinationCaptionLabel.Text = [Shared].Translate(DecryptString("", 1), 1645)
         '
         'DestinationEdit
         '
@@ -119,12 +119,12 @@ Partial Class RegistryEditorForm
         '
         'ActionGroup
         '
-        Me.ActionGroup.EditValue = [Shared].Translate(DecryptString("", 1), 1646, New Object() {})
+        Me.ActionGroup.EditValue = [Shared].Translate(DecryptString("", 1), 1646)
         Me.ActionGroup.Location = New System.Drawing.Point(154, 125)
         Me.ActionGroup.Name = DecryptString("", 1)
         Me.ActionGroup.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
         Me.ActionGroup.Properties.Appearance.Options.UseForeColor = True
-        Me.ActionGroup.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem([Shared].Translate(DecryptString("", 1), 1646, New Object() {}), [Shared].Translate(DecryptString("", 1), 1647, New Object() {})), New DevExpress.XtraEditors.Controls.RadioGroupItem([Shared].Translate(DecryptString("", 1), 1648, New Object() {}), [Shared].Translate(DecryptString("", 1), 1649, New Object() {})), New DevExpress.XtraEditors.Controls.RadioGroupItem([Shared].Translate(DecryptString("", 1), 1650, New Object() {}), [Shared].Translate(DecryptString("", 1), 1650, New Object() {}))})
+        Me.ActionGroup.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem([Shared].Translate(DecryptString("", 1), 1646), [Shared].Translate(DecryptString("", 1), 1647)), New DevExpress.XtraEditors.Controls.RadioGroupItem([Shared].Translate(DecryptString("", 1), 1648), [Shared].Translate(DecryptString("", 1), 1649)), New DevExpress.XtraEditors.Controls.RadioGroupItem([Shared].Translate(DecryptString("", 1), 1650), [Shared].Translate(DecryptString("", 1), 1650))})
         Me.ActionGroup.Size = New System.Drawing.Size(352, 96)
         Me.ActionGroup.TabIndex = 7
         '
@@ -134,7 +134,7 @@ Partial Class RegistryEditorForm
         Me.RestoreButton.Name = DecryptString("", 1)
         Me.RestoreButton.Size = New System.Drawing.Size(112, 28)
         Me.RestoreButton.TabIndex = 8
-        Me.RestoreButton.Text = [Shared].Translate(DecryptString("", 1), 1608, New Object() {})
+        Me.RestoreButton.Text = [Shared].Translate(DecryptString("", 1), 1608)
         AddHandler Me.RestoreButton.Click, AddressOf Me.RestoreButton_Click
         '
         'IconPicture
@@ -150,7 +150,7 @@ Partial Class RegistryEditorForm
         Me.MoveButton.Name = DecryptString("", 1)
         Me.MoveButton.Size = New System.Drawing.Size(112, 28)
         Me.MoveButton.TabIndex = 10
-        Me.MoveButton.Text = [Shared].Translate(DecryptString("", 1), 1269, New Object() {})
+        Me.MoveButton.Text = [Shared].Translate(DecryptString("", 1), 1269)
         AddHandler Me.MoveButton.Click, AddressOf Me.MoveButton_Click
         '
         'CloseButton
@@ -159,7 +159,7 @@ Partial Class RegistryEditorForm
         Me.CloseButton.Name = DecryptString("", 1)
         Me.CloseButton.Size = New System.Drawing.Size(112, 28)
         Me.CloseButton.TabIndex = 11
-        Me.CloseButton.Text = [Shared].Translate(DecryptString("", 1), 1016, New Object() {})
+        Me.CloseButton.Text = [Shared].Translate(DecryptString("", 1), 1016)
         AddHandler Me.CloseButton.Click, AddressOf Me.CloseButton_Click
         '
         'RegistryEditorForm
@@ -168,7 +168,7 @@ Partial Class RegistryEditorForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(518, 280)
         Me.Name = DecryptString("", 1)
-        Me.Text = [Shared].Translate(DecryptString("", 1), 1651, New Object() {})
+        Me.Text = [Shared].Translate(DecryptString("", 1), 1651)
         Me.ContentPanel.ResumeLayout(False)
         Me.ContentPanel.PerformLayout()
         CType(Me.DestinationEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()

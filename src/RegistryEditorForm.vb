@@ -27,23 +27,23 @@ Public Class RegistryEditorForm
     End Sub
 
     Public Sub LocalizeTexts()
-        EntryCaptionLabel.Text = [Shared].Translate(DecryptString("", 16), 1643, New Object() {})
-        PathCaptionLabel.Text = [Shared].Translate(DecryptString("", 16), 1644, New Object() {})
-        DestinationCaptionLabel.Text = [Shared].Translate(DecryptString("", 16), 1645, New Object() {})
-        ActionGroup.EditValue = [Shared].Translate(DecryptString("", 16), 1646, New Object() {})
-        RestoreButton.Text = [Shared].Translate(DecryptString("", 16), 1608, New Object() {})
-        MoveButton.Text = [Shared].Translate(DecryptString("", 16), 1269, New Object() {})
-        CloseButton.Text = [Shared].Translate(DecryptString("", 16), 1016, New Object() {})
-        Me.Text = [Shared].Translate(DecryptString("", 16), 1651, New Object() {})
-        ActionGroup.Properties.Items(0).Description = [Shared].Translate(DecryptString("", 16), 1646, New Object() {})
-        ActionGroup.Properties.Items(1).Description = [Shared].Translate(DecryptString("", 16), 1648, New Object() {})
-        ActionGroup.Properties.Items(2).Description = [Shared].Translate(DecryptString("", 16), 1650, New Object() {})
+        EntryCaptionLabel.Text = [Shared].Translate(DecryptString("", 16), 1643)
+        PathCaptionLabel.Text = [Shared].Translate(DecryptString("", 16), 1644)
+        DestinationCaptionLabel.Text = [Shared].Translate(DecryptString("", 16), 1645)
+        ActionGroup.EditValue = [Shared].Translate(DecryptString("", 16), 1646)
+        RestoreButton.Text = [Shared].Translate(DecryptString("", 16), 1608)
+        MoveButton.Text = [Shared].Translate(DecryptString("", 16), 1269)
+        CloseButton.Text = [Shared].Translate(DecryptString("", 16), 1016)
+        Me.Text = [Shared].Translate(DecryptString("", 16), 1651)
+        ActionGroup.Properties.Items(0).Description = [Shared].Translate(DecryptString("", 16), 1646)
+        ActionGroup.Properties.Items(1).Description = [Shared].Translate(DecryptString("", 16), 1648)
+        ActionGroup.Properties.Items(2).Description = [Shared].Translate(DecryptString("", 16), 1650)
     End Sub
 
     Private Sub DestinationEdit_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim folder As String
         FolderBrowser.ShowNewFolderButton = True
-        FolderBrowser.Description = [Shared].Translate(DecryptString("", 16), 1615, New Object() {})
+        FolderBrowser.Description = [Shared].Translate(DecryptString("", 16), 1615)
         If FolderBrowser.ShowDialog() = DialogResult.OK Then
             folder = FolderBrowser.SelectedPath
             If Not folder.EndsWith(DecryptString("", 16)) Then
@@ -152,12 +152,12 @@ Public Class RegistryEditorForm
         Dim destinationDrive As Char
         Dim sourceDrive As Char
         If DestinationEdit.Text = "" Then
-            MessageBox.Show([Shared].Translate(DecryptString("", 19), 1616, New Object() {}), [Shared].Translate(DecryptString("", 19), 1002, New Object() {}), MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            MessageBox.Show([Shared].Translate(DecryptString("", 19), 1616), [Shared].Translate(DecryptString("", 19), 1002), MessageBoxButtons.OK, MessageBoxIcon.Hand)
             DestinationEdit.Focus()
             Return False
         End If
         If DestinationEdit.Text.Length <= 3 Then
-            MessageBox.Show([Shared].Translate(DecryptString("", 19), 1617, New Object() {}), [Shared].Translate(DecryptString("", 19), 1002, New Object() {}), MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            MessageBox.Show([Shared].Translate(DecryptString("", 19), 1617), [Shared].Translate(DecryptString("", 19), 1002), MessageBoxButtons.OK, MessageBoxIcon.Hand)
             DestinationEdit.Focus()
             Return False
         End If
@@ -165,12 +165,12 @@ Public Class RegistryEditorForm
             destinationDrive = DestinationEdit.Text.Chars(0)
             sourceDrive = PathValueLabel.Text.Chars(0)
             If destinationDrive.ToString().ToLower() = sourceDrive.ToString().ToLower() Then
-                If MessageBox.Show([Shared].Translate(DecryptString("", 19), 1618, New Object() {}), [Shared].Translate(DecryptString("", 19), 1035, New Object() {}), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
+                If MessageBox.Show([Shared].Translate(DecryptString("", 19), 1618), [Shared].Translate(DecryptString("", 19), 1035), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
                     Return False
                 End If
             End If
             If DestinationEdit.Text.ToLower() = PathValueLabel.Text.ToLower() Then
-                MessageBox.Show([Shared].Translate(DecryptString("", 19), 1619, New Object() {}), [Shared].Translate(DecryptString("", 19), 1002, New Object() {}), MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                MessageBox.Show([Shared].Translate(DecryptString("", 19), 1619), [Shared].Translate(DecryptString("", 19), 1002), MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 DestinationEdit.Focus()
                 Return False
             End If
@@ -211,51 +211,51 @@ Public Class RegistryEditorForm
         If LookupTables.Weights.TryGetValue(keyName, index) Then
             Select Case index
                 Case 0
-                    Return [Shared].Translate(DecryptString("", 15), 1620, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1620)
                 Case 1
-                    Return [Shared].Translate(DecryptString("", 15), 1621, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1621)
                 Case 2
-                    Return [Shared].Translate(DecryptString("", 15), 1622, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1622)
                 Case 3
-                    Return [Shared].Translate(DecryptString("", 15), 1623, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1623)
                 Case 4
-                    Return [Shared].Translate(DecryptString("", 15), 1153, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1153)
                 Case 5
-                    Return [Shared].Translate(DecryptString("", 15), 1624, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1624)
                 Case 6
-                    Return [Shared].Translate(DecryptString("", 15), 1625, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1625)
                 Case 7
-                    Return [Shared].Translate(DecryptString("", 15), 1626, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1626)
                 Case 8
-                    Return [Shared].Translate(DecryptString("", 15), 1627, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1627)
                 Case 9
-                    Return [Shared].Translate(DecryptString("", 15), 1628, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1628)
                 Case 10
-                    Return [Shared].Translate(DecryptString("", 15), 1629, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1629)
                 Case 11
-                    Return [Shared].Translate(DecryptString("", 15), 1630, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1630)
                 Case 12
-                    Return [Shared].Translate(DecryptString("", 15), 1631, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1631)
                 Case 13
-                    Return [Shared].Translate(DecryptString("", 15), 1632, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1632)
                 Case 14
-                    Return [Shared].Translate(DecryptString("", 15), 1633, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1633)
                 Case 15
-                    Return [Shared].Translate(DecryptString("", 15), 1634, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1634)
                 Case 16
-                    Return [Shared].Translate(DecryptString("", 15), 1635, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1635)
                 Case 17
-                    Return [Shared].Translate(DecryptString("", 15), 1636, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1636)
                 Case 18
-                    Return [Shared].Translate(DecryptString("", 15), 1637, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1637)
                 Case 19
-                    Return [Shared].Translate(DecryptString("", 15), 1137, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1137)
                 Case 20
-                    Return [Shared].Translate(DecryptString("", 15), 1638, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1638)
                 Case 21
-                    Return [Shared].Translate(DecryptString("", 15), 1639, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 1639)
                 Case 22
-                    Return [Shared].Translate(DecryptString("", 15), 2579, New Object() {})
+                    Return [Shared].Translate(DecryptString("", 15), 2579)
             End Select
         End If
         Return keyName
@@ -542,10 +542,10 @@ Public Class RegistryEditorForm
 
     Private Sub RestoreButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         If PathValueLabel.Text = "" Then
-            MessageBox.Show([Shared].Translate(DecryptString("", 8), 1640, New Object() {}), [Shared].Translate(DecryptString("", 8), 1002, New Object() {}), MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            MessageBox.Show([Shared].Translate(DecryptString("", 8), 1640), [Shared].Translate(DecryptString("", 8), 1002), MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Return
         End If
-        If MessageBox.Show([Shared].Translate(DecryptString("", 8), 1641, New Object() {}) & EntryValueLabel.Text & [Shared].Translate(DecryptString("", 8), 1642, New Object() {}), [Shared].Translate(DecryptString("", 8), 1035, New Object() {}), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.No Then
+        If MessageBox.Show([Shared].Translate(DecryptString("", 8), 1641) & EntryValueLabel.Text & [Shared].Translate(DecryptString("", 8), 1642), [Shared].Translate(DecryptString("", 8), 1035), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.No Then
             Try
                 If ActionGroup.SelectedIndex.ToString() = DecryptString("", 8) Then
                     ApplySelectedEntry(DecryptString("", 8), ListOwner._fileList.SelectedItems(0).SubItems(3).Text, ListOwner._fileList.SelectedItems(0).SubItems(2).Text, PathValueLabel.Text)

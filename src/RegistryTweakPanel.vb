@@ -24,11 +24,11 @@ Partial Public Class RegistryTweakPanel
     Private Sub Localize()
 
         'Localizing control's fields
-        UsernameLabel.Text = [Shared].Translate("Username", 1846, New Object() {})
+        UsernameLabel.Text = [Shared].Translate("Username", 1846)
 
-        PasswordLabel.Text = [Shared].Translate("Password", 1847, New Object() {})
+        PasswordLabel.Text = [Shared].Translate("Password", 1847)
         'Localizing tweaker's description
-        EnableAutologonTweaker.Properties.Caption = [Shared].Translate("Control_AutoLogon", 1844, New Object() {})
+        EnableAutologonTweaker.Properties.Caption = [Shared].Translate("Control_AutoLogon", 1844)
 
     End Sub
 
@@ -78,7 +78,7 @@ Partial Public Class RegistryTweakPanel
 
         Private ReadOnly Property Description() As String Implements Interfaces.IBooleanTweaker.Description
             Get
-                Return [Shared].Translate("Control_AutoLogon_Description", 1845, New Object() {})
+                Return [Shared].Translate("Control_AutoLogon_Description", 1845)
             End Get
         End Property
 
@@ -106,7 +106,7 @@ Partial Public Class RegistryTweakPanel
 
         Private ReadOnly Property Name() As String Implements Interfaces.IBooleanTweaker.Name
             Get
-                Return [Shared].Translate("Control_AutoLogon", 1844, New Object() {})
+                Return [Shared].Translate("Control_AutoLogon", 1844)
             End Get
         End Property
 

@@ -38,7 +38,7 @@ Public Class SlidingLabelPanel
     Public Sub New(ByVal titleText As String)
         Me.New()
         Me.Title = titleText
-        ErrorLogger.Log(Localizator.[Shared].Translate("", 1188, New Object() {}) & titleText)
+        ErrorLogger.Log(Localizator.[Shared].Translate("", 1188) & titleText)
     End Sub
 
     Public Sub New()
